@@ -1,0 +1,54 @@
+Partial Class Frm中药处方
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cbx药名39 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名39 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量38 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl克38 As System.Windows.Forms.Label
+    Friend WithEvents Cbx药名38 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名38 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量37 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl克37 As System.Windows.Forms.Label
+    Friend WithEvents Cbx药名37 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名37 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量36 As System.Windows.Forms.TextBox
+    Friend WithEvents Cbx药名36 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名36 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量35 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl克35 As System.Windows.Forms.Label
+    Friend WithEvents Cbx药名35 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名35 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量34 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl克34 As System.Windows.Forms.Label
+    Friend WithEvents Cbx药名34 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名34 As System.Windows.Forms.Label
+    Friend WithEvents Txt剂量33 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl克33 As System.Windows.Forms.Label
+    Friend WithEvents Cbx药名33 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl药名33 As System.Windows.Forms.Label
+    Friend WithEvents lbl药味数量 As System.Windows.Forms.Label
+    Friend WithEvents lbl主治剂量 As System.Windows.Forms.Label
+    Friend WithEvents lbl姓名 As System.Windows.Forms.Label
+    Friend WithEvents Txt姓名 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt年龄 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl性别 As System.Windows.Forms.Label
+    Friend WithEvents Cmb性别 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl年龄 As System.Windows.Forms.Label
+    Friend WithEvents lbl岁 As System.Windows.Forms.Label
+    Friend WithEvents Btn新建 As System.Windows.Forms.Button
+    Friend WithEvents Btn打印预览 As System.Windows.Forms.Button
+    Friend WithEvents Prt_中药打印输出 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Pdlg_中药打印预览 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents psd打印纸类 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents Cmb共剂 As ComboBox
+    Friend WithEvents Lbl共 As Label
+    Friend WithEvents Lbl剂 As Label
+    Friend WithEvents lbl备注 As Label
+    Friend WithEvents rtb主治 As RichTextBox
+    Friend WithEvents Txt备注 As TextBox
+    Friend WithEvents lbl主治 As Label
+    Friend WithEvents lbl剂量注意 As Label
+    Friend WithEvents rbt剂量 As RichTextBox
+    Friend WithEvents Txt克4 As TextBox
+    Friend WithEvents Txt克8 As TextBox
+End Class

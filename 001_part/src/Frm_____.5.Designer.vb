@@ -1,0 +1,56 @@
+Partial Class Frm_针灸处方
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Cmb中医诊断1 As System.Windows.Forms.ComboBox
+    Public WithEvents Txt既往史 As System.Windows.Forms.TextBox
+    Public WithEvents Txt体格检查 As System.Windows.Forms.TextBox
+    Public WithEvents Txt血压1 As System.Windows.Forms.TextBox
+    Public WithEvents Txt脉搏 As System.Windows.Forms.TextBox
+    Public WithEvents Txt辅助检查 As System.Windows.Forms.TextBox
+    Public WithEvents Txt年龄 As System.Windows.Forms.TextBox
+    Public WithEvents TimNow开穴 As System.Windows.Forms.Timer
+    Public WithEvents timMove As System.Windows.Forms.Timer
+    Public WithEvents Txt主诉 As System.Windows.Forms.TextBox
+    Public WithEvents lbl功能锻炼 As System.Windows.Forms.Label
+    Public WithEvents lbl操作 As System.Windows.Forms.Label
+    Public WithEvents lbl联系 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示5 As System.Windows.Forms.Label
+    Public WithEvents lbl第7 As System.Windows.Forms.Label
+    Public WithEvents lbl天7 As System.Windows.Forms.Label
+    Public WithEvents lbl时7 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示7 As System.Windows.Forms.Label
+    Public WithEvents lbl第6 As System.Windows.Forms.Label
+    Public WithEvents lbl天6 As System.Windows.Forms.Label
+    Public WithEvents lbl时6 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示6 As System.Windows.Forms.Label
+    Public WithEvents lbl第5 As System.Windows.Forms.Label
+    Public WithEvents lbl天5 As System.Windows.Forms.Label
+    Public WithEvents lbl时5 As System.Windows.Forms.Label
+    Public WithEvents lbl第4 As System.Windows.Forms.Label
+    Public WithEvents lbl天4 As System.Windows.Forms.Label
+    Public WithEvents lbl时4 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示4 As System.Windows.Forms.Label
+    Public WithEvents lbl第3 As System.Windows.Forms.Label
+    Public WithEvents lbl天3 As System.Windows.Forms.Label
+    Public WithEvents lbl时3 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示3 As System.Windows.Forms.Label
+    Public WithEvents lbl第2 As System.Windows.Forms.Label
+    Public WithEvents lbl天2 As System.Windows.Forms.Label
+    Public WithEvents lbl时2 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示1 As System.Windows.Forms.Label
+    Public WithEvents lbl编号 As System.Windows.Forms.Label
+    Public WithEvents lblNow开穴 As System.Windows.Forms.Label
+    Public WithEvents lblColorKaiXie As System.Windows.Forms.Label
+    Public WithEvents lbl西医诊断 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_8 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_7 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_6 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_5 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_4 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_3 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_2 As System.Windows.Forms.Label
+    Public WithEvents LblColorKX_1 As System.Windows.Forms.Label
+    Public WithEvents lbl岁 As System.Windows.Forms.Label
+    Public WithEvents lbl毫米汞柱 As System.Windows.Forms.Label
+    Public WithEvents lbl斜 As System.Windows.Forms.Label
+End Class

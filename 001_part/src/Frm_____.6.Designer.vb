@@ -1,0 +1,51 @@
+Partial Class Frm_针灸处方
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents lbl医嘱 As System.Windows.Forms.Label
+    Public WithEvents lbl其他治疗 As System.Windows.Forms.Label
+    Public WithEvents Lbl开穴显示2 As System.Windows.Forms.Label
+    Public WithEvents lbl时1 As System.Windows.Forms.Label
+    Public WithEvents lbl天1 As System.Windows.Forms.Label
+    Public WithEvents lbl第1 As System.Windows.Forms.Label
+    Public WithEvents lbl开穴 As System.Windows.Forms.Label
+    Public WithEvents lbl留针时间 As System.Windows.Forms.Label
+    Public WithEvents lbl针灸处方 As System.Windows.Forms.Label
+    Public WithEvents lbl中医诊断 As System.Windows.Forms.Label
+    Public WithEvents lbl辅助检查 As System.Windows.Forms.Label
+    Public WithEvents lbl血压 As System.Windows.Forms.Label
+    Public WithEvents lbl次 As System.Windows.Forms.Label
+    Public WithEvents lbl脉搏 As System.Windows.Forms.Label
+    Public WithEvents lbl体格检查 As System.Windows.Forms.Label
+    Public WithEvents lbl既往史 As System.Windows.Forms.Label
+    Public WithEvents lbl主诉 As System.Windows.Forms.Label
+    Public WithEvents lbl年龄 As System.Windows.Forms.Label
+    Public WithEvents lbl性别 As System.Windows.Forms.Label
+    Public WithEvents lbl姓名 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Txt姓名 As System.Windows.Forms.TextBox
+    Friend WithEvents Prt_打印输出 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Pdlg_打印预览 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents 中医适宜技术数据库DataSet1 As 中医适宜技术数据库DataSet
+    Friend WithEvents 病历处方表TableAdapter As 中医适宜技术数据库DataSetTableAdapters.病历处方表TableAdapter
+    Friend WithEvents Cmd添加_锻炼 As System.Windows.Forms.Button
+    Public WithEvents Rich_参考文本 As System.Windows.Forms.RichTextBox
+    Friend WithEvents ContextMenuStrip诊断打印 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 打印诊断参考ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Prdt_诊断参考打印 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents 打印医嘱ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印注意事项ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印诊断参考医嘱ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印诊断参考注意事项ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印疾病简述诊断参考医嘱ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印疾病简述诊断参考注意事项ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 复制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 粘贴ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印疾病简述医嘱ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印疾病简述注意事项ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedListBox功能锻炼 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Button锻炼边框外观 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox辩证1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox辩证2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox辩证3 As System.Windows.Forms.ComboBox
+    Friend WithEvents PrintDialog_ As System.Windows.Forms.PrintDialog
+End Class
