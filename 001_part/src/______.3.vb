@@ -88,7 +88,7 @@ Partial Module 针灸处方模块
         With Frm_针灸处方
             ' Operands are evaluated left to right, so G地支_时区Time_时辰StartTime() runs before gstr时辰
             ' is read.
-            .ChuFangJianStatusBar.Items.Item(0).Text = "开穴时间：输入0～23之间数字；开穴按时辰计算，北京时间(120°E)，当前时区" & gintJingDu & "°E，今天" & myclsKaiXie_Color.G地支_时区Time_时辰StartTime() & "（北京时间）定为‘ " & myclsKaiXie_Color.gstr时辰 & " ’ 时，如出现‘ - 、+ ’为前一天、后一天的时辰(时辰起点为准)；时辰起止（北京时间）= 时辰起止（地方真太阳时）+ 地方平太阳时差（" & Sht平太阳时差() & "分钟) - 平真太阳时差（" & gmy_Cls_真太阳时差.Sht真太阳时差(Today) & "分钟，四舍五入)。"
+            .ChuFangJianStatusBar.Items.Item(0).Text = "开穴时间：输入0～23之间数字；开穴按时辰计算，北京时间(120°E)，当前时区" & gintJingDu & "°E，今天" & myclsKaiXie_Color.G地支_时区Time_时辰StartTime(Nothing) & "（北京时间）定为‘ " & myclsKaiXie_Color.gstr时辰 & " ’ 时，如出现‘ - 、+ ’为前一天、后一天的时辰(时辰起点为准)；时辰起止（北京时间）= 时辰起止（地方真太阳时）+ 地方平太阳时差（" & Sht平太阳时差() & "分钟) - 平真太阳时差（" & gmy_Cls_真太阳时差.Sht真太阳时差(Today) & "分钟，四舍五入)。"
         End With
         Enter_背景前景颜色(Txt时)
 

@@ -162,7 +162,7 @@ Err_Renamed:
 
         ' Interval 8 is DateInterval.Minute. The added year matches the year added to dtmStart in
         ' G地支_时区Time_时辰StartTime; both sides of every window comparison must carry the same shift.
-        Mdtm时区 = DateAdd(int设定时间, (intShtTime - my_cls_真太阳时差.Sht真太阳时差(Dat长时间_真太阳)), DateAdd(DateInterval.Year, 1, dtmDate))
+        Mdtm时区 = DateAdd(CType(int设定时间, DateInterval), (intShtTime - my_cls_真太阳时差.Sht真太阳时差(Dat长时间_真太阳)), DateAdd(DateInterval.Year, 1, dtmDate))
 Exit_Here:
         Exit Function
 

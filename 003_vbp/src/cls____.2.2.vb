@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Module cls错误处理
+Public Module cls错误处理
     ''' <summary>
     ''' Always returns "". Shows the error in a message box and appends it to ErrText.Txt. Uses file
     ''' number 1, so no other FileOpen on number 1 may be open when this is called.
