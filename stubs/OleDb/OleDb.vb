@@ -102,6 +102,13 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Public Property SelectCommand As OleDbCommand
 
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal selectCommand As OleDbCommand)
+            Me.SelectCommand = selectCommand
+        End Sub
+
         ''' <summary>
         ''' Opens and closes the connection itself when it is closed, as the Jet adapter does.
         ''' </summary>

@@ -1,0 +1,26 @@
+#!/usr/bin/env bash
+# Installs what is missing (Mono with WinForms, data and SQLite, Xvfb, a CJK font, CUPS with the
+# cups-pdf printer, sqlite3), starts the PDF printer as the default queue, builds all parts and runs
+# the tests under Xvfb with the xunit console runner.
+set -eu
+cd "$(dirname "$0")/.."
+need=()
+for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil libmono-sqlite4.0-cil \
+         xvfb xauth fonts-wqy-microhei cups-daemon cups-client printer-driver-cups-pdf sqlite3 python3-aiosmtpd; do
+  dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
+done
+if [ ${#need[@]} -gt 0 ]; then
+  apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y "${need[@]}"
+fi
+pgrep -x cupsd >/dev/null || cupsd
+for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.25; done
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
+lpadmin -d PDF
+dotnet build tests/Tests.vbproj
+runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+log=$(mktemp)
+rc=0
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
+  { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
+exit $rc

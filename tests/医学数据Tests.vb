@@ -1,0 +1,26 @@
+' 003's built-in medical text, as the prescription windows look it up.
+Public Class 医学数据Tests
+    Private ReadOnly 医学数据 As New vbp医学数据.Cls医学数据
+
+    <Fact>
+    Public Sub 诊断辩证_按版本目录分开()
+        Assert.Equal("肝火扰心|痰热内扰|心脾两虚|心肾不交|心胆气虚|脾胃不和|", 医学数据.Gstr_诊断辩证("失眠", "300"))
+        Assert.Equal("半身不遂|闭证|脱证|", 医学数据.Gstr_诊断辩证("中风", "100"))
+        Assert.Equal("", 医学数据.Gstr_诊断辩证("中风", "200"))
+        Assert.Equal("", 医学数据.Gstr_诊断辩证("无此病", "100"))
+    End Sub
+
+    <Fact>
+    Public Sub 中药剂量_按药名()
+        Assert.Equal(Space(4) & "1.5～10克。宜先煎。解表生用，平喘炙用或生用。" & vbCrLf & Space(4) & "使用注意  本品发汗力较强，故表虚自汗及阴虚盗汗，喘咳由于肾不纳气者均应忌用。", 医学数据.Gstr_中药剂量("麻黄"))
+        Assert.Equal("", 医学数据.Gstr_中药剂量("无此药"))
+    End Sub
+
+    <Fact>
+    Public Sub 医嘱参考_先版本表再通用表()
+        Assert.StartsWith(Space(4) & "针灸治疗头痛，近期或远期均具有一定效果。", 医学数据.Gstr_医嘱参考("头痛", "100"))
+        Assert.StartsWith(Space(4) & "1.外感头痛一般病程短", 医学数据.Gstr_医嘱参考("头痛", "300"))
+        Assert.StartsWith(Space(4) & "1.在使用被动运动手法治疗时", 医学数据.Gstr_医嘱参考("颈椎病", "100"))
+        Assert.Equal("", 医学数据.Gstr_医嘱参考("无此病", "100"))
+    End Sub
+End Class

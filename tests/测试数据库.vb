@@ -1,0 +1,24 @@
+' Test helper: a fresh, empty database made from 001's schema script, with con_string pointed at it.
+Public Module 测试数据库
+
+    Public Function 新数据库() As String
+        Dim str文件 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸测试_" & Guid.NewGuid().ToString("N") & ".mdb")
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "中医适宜技术数据库.sql")), cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        针灸系统.Module_Const.con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str文件 & ";Jet OLEDB:Database password=;Persist Security Info=True"
+        Return str文件
+    End Function
+
+    ''' <summary>
+    ''' Runs SQL on the test database directly, to set up rows or read back what the program wrote.
+    ''' </summary>
+    Public Function 查询(ByVal str文件 As String, ByVal strSQL As String) As DataTable
+        Dim tbl As New DataTable
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), da As New Mono.Data.Sqlite.SqliteDataAdapter(strSQL, cn)
+            da.Fill(tbl)
+        End Using
+        Return tbl
+    End Function
+End Module
