@@ -13,6 +13,7 @@ Public Class Frm解剖图片
         Else
             mStr_path = CurDir() & "" & "解剖图片" & "\" '存放路径
         End If
+        mStr_path = mStr_path.Replace("\", IO.Path.DirectorySeparatorChar) 'Image.FromFile 不认反斜杠路径（Mono）
         Dim mStr_Pic_name As String
         If My.Computer.FileSystem.DirectoryExists(mStr_path) Then
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(mStr_path, _

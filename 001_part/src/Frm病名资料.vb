@@ -1,0 +1,52 @@
+''' <summary>
+''' 增改删病名资料: adds, edits and deletes the rows of 自定义疾病资料表 that the reference texts and
+''' the printing code look up by 病名.
+''' </summary>
+Public Class Frm病名资料
+    Private Sub 自定义疾病资料表BindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles 自定义疾病资料表BindingNavigatorSaveItem.Click
+        On Error GoTo L1
+        Me.Validate()
+        ' Commits the row still being edited, so the check below and UpdateAll both see it.
+        Me.自定义疾病资料表BindingSource.EndEdit()
+        ' The printing code reads 病名 and 知识介绍 with no DBNull check, so no row is saved without them.
+        For Each row As DataRow In Me.中医适宜技术数据库DataSet.自定义疾病资料表.Rows
+            If row.RowState <> DataRowState.Deleted Then
+                If IsDBNull(row("病名")) Or IsDBNull(row("知识介绍")) Then
+                    MsgBox("病名、知识介绍两栏为必须，因为缺少，保存失败。", vbOKOnly, "失败！")
+                    Exit Sub
+                End If
+            End If
+        Next
+        Me.TableAdapterManager.UpdateAll(Me.中医适宜技术数据库DataSet)
+
+        MsgBox("保存操作已经完成，即将关闭窗体。", MsgBoxStyle.OkOnly, "成功！")
+        Me.Close()
+L0:
+        Exit Sub
+L1:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "病名资料窗体：自定义疾病资料表BindingNavigatorSaveItem_Click")
+        Resume L0
+    End Sub
+
+    Private Sub Frm病名资料_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        On Error GoTo L1
+        Me.自定义疾病资料表TableAdapter.Fill(Me.中医适宜技术数据库DataSet.自定义疾病资料表)
+        ColMDICaptionAdd("病名资料窗体")
+L0:
+        Exit Sub
+L1:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "病名资料窗体：Frm病名资料_Load")
+        Resume L0
+    End Sub
+
+    Private Sub Frm病名资料_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        On Error GoTo L1
+        ' Must use the same text that Load passed to ColMDICaptionAdd.
+        ColMDICaptionRemove("病名资料窗体")
+L0:
+        Exit Sub
+L1:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "病名资料窗体：Frm病名资料_FormClosed")
+        Resume L0
+    End Sub
+End Class

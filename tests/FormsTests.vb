@@ -1,0 +1,112 @@
+' The four windows of the menus (关于软件, 医院名称 时区, 增改删病名资料, 数据库查询), each doing its job.
+Imports 针灸系统
+Imports 针灸系统.Module_Const
+
+Public Class FormsTests
+
+    <Fact>
+    Public Sub 关于软件_无数据库时显示版本_管理员密码打开数据库位置()
+        ' As when sjk路径默认_检测 finds no database: Load reads none, and with no 管理员表 the
+        ' administrator password is the program's default "00000".
+        con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"), "无.mdb") & ";Persist Security Info=True"
+        Dim frm As New Frm版本
+        frm.Show()
+        Assert.Contains("医学数据：针灸医学内容第", frm.Lbl版本.Text)
+        Assert.Contains("（" & mstr_版本号 & "）", frm.Lbl版本.Text)
+        Dim bln已答 As Boolean = False
+        Using dlg As New 对话框应答(Function(f)
+                                        If TypeOf f Is Frm路径密码 Then
+                                            If Not bln已答 Then
+                                                bln已答 = True
+                                                CType(f, Frm路径密码).TextBox密码.Text = "00000"
+                                                f.BeginInvoke(New Action(AddressOf CType(f, Frm路径密码).Btn确定.PerformClick))
+                                            End If
+                                            Return DialogResult.None
+                                        End If
+                                        Return DialogResult.Cancel
+                                    End Function)
+            frm.Btn数据库路径.PerformClick()
+            Assert.Equal(0S, gshr登录方式_数据库路径)
+            Assert.Equal({"打开数据库路径设置！", "数据库位置"}, dlg.消息.Distinct())
+        End Using
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 医院名称时区_确定保存设置并刷新经度()
+        新数据库()
+        Dim str键() As String = {"e", "f", "g", "小标题", "字号"}
+        Dim str旧 = str键.Select(Function(k) GetSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", k, Nothing)).ToArray()
+        Try
+            Dim dlg As New Dlg时区
+            dlg.Show()
+            dlg.Cmb省.SelectedItem = "北京"
+            dlg.Cmb地市.SelectedItem = "北京市"
+            dlg.Cmb县镇.SelectedItem = "通州区"
+            dlg.Txt医院名称.Text = "测试中医院"
+            dlg.Txt小标题.Text = "针灸科"
+            dlg.Nud字号.Value = 12
+            dlg.OK_Button.PerformClick()
+            Assert.Equal({"117", "北京市通州区", "测试中医院", "针灸科", "12"}, str键.Select(Function(k) Module_ZhuChe.ZCIDNameShuJiuKu_getSetting(k)))
+            Assert.Equal(117S, gintJingDu)
+            Assert.Equal("北京市通州区", gstrShiQuName)
+            Assert.Equal("测试中医院", gstrYiYanName)
+            Assert.Equal(12S, gshrt字号)
+            Assert.Equal(117S, myclsKaiXie_Color.RegJinDu)
+        Finally
+            For i As Integer = 0 To str键.Length - 1
+                If str旧(i) Is Nothing Then
+                    DeleteSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", str键(i))
+                Else
+                    SaveSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", str键(i), str旧(i))
+                End If
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名资料_缺知识介绍不保存_补全后保存到数据库()
+        Dim str文件 As String = 新数据库()
+        Dim frm As New Frm病名资料
+        frm.Show()
+        Using dlg As New 对话框应答()
+            frm.BindingNavigatorAddNewItem.PerformClick()
+            Dim row As DataRowView = frm.自定义疾病资料表BindingSource.Current
+            row("病名") = "测试病"
+            row("处方参考") = "合谷"
+            frm.自定义疾病资料表BindingNavigatorSaveItem.PerformClick()
+            Assert.Equal(0, 查询(str文件, "SELECT * FROM 自定义疾病资料表").Rows.Count)
+            row("知识介绍") = "测试病的知识介绍"
+            frm.自定义疾病资料表BindingNavigatorSaveItem.PerformClick()
+            Assert.Equal({"病名、知识介绍两栏为必须，因为缺少，保存失败。", "保存操作已经完成，即将关闭窗体。"}, dlg.消息)
+        End Using
+        Dim tbl As DataTable = 查询(str文件, "SELECT 病名, 处方参考, 知识介绍 FROM 自定义疾病资料表")
+        Assert.Equal({"测试病", "合谷", "测试病的知识介绍"}, tbl.Rows(0).ItemArray)
+        ' The reference text of the prescription window now finds the row.
+        Assert.Contains("合谷", 针灸处方模块.Str_加载文本_计算("穴位", "测试病"))
+    End Sub
+
+    <Fact>
+    Public Sub 数据库查询_按姓名查找并导入处方窗体()
+        新数据库()
+        Dim frm处方 As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
+        For Each str姓名 As String In {"王五", "李四"}
+            frm处方.Txt姓名.Text = str姓名
+            frm处方.Txt主诉.Text = str姓名 & "头痛三天"
+            frm处方.Txt血压1.Text = "120"
+            frm处方.Txt血压2.Text = "80"
+            针灸处方模块.TempSave_数据库保存病历()
+        Next
+        针灸处方模块.Refresh_针灸处方窗体()
+        Dim frm As Frm数据库查询 = Global.针灸系统.My.MyProject.Forms.Frm数据库查询
+        frm.Show()
+        frm.Txt姓名.Text = "李四"
+        frm.Btn查找.PerformClick()
+        Assert.Equal("2", frm.病历处方表BindingNavigator.PositionItem.Text)
+        frm.Btn导入.PerformClick()
+        Assert.Equal("李四", frm处方.Txt姓名.Text)
+        Assert.Equal("李四头痛三天", frm处方.Txt主诉.Text)
+        Assert.Equal("80", frm处方.Txt血压2.Text)
+        frm.Close()
+    End Sub
+End Class

@@ -1,0 +1,267 @@
+' The acupuncture prescription window Frm_针灸处方: its jobs with typed input, and the rules they rest on.
+Imports 针灸系统
+Imports 针灸系统.Module_Const
+
+Public Class PrescriptionTests
+    Private m库 As String
+
+    ''' <summary>
+    ''' A fresh database and working folder, the scale and font MDI_针灸_Load sets, and the program's own
+    ''' window shown and emptied (新建病历).
+    ''' </summary>
+    Private Function 打开窗体() As Frm_针灸处方
+        m库 = 新数据库()
+        Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸处方_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(str目录)
+        ChDir(str目录)
+        gscreen注册Width = 1
+        gscreen注册Height = 1
+        glstFont = New Font("宋体", 12)
+        gintJingDu = 120
+        myclsKaiXie_Color.RegJinDu = 120
+        Dim frm As Frm_针灸处方 = My.MyProject.Forms.Frm_针灸处方
+        ' An import makes the window a child of MDI_针灸, which these tests do not show.
+        frm.MdiParent = Nothing
+        frm.Show()
+        frm.Activate()
+        Refresh_针灸处方窗体()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Private Sub 费用表()
+        查询(m库, "INSERT INTO [其他治疗（费用）表] (名称, 费用) VALUES ('针灸费用', 20), ('挂号费用', 5), ('打印费用', 1), ('开穴', 3), ('艾灸', 10), ('拔罐', 15), ('刮痧', 8), ('推拿', 30), ('理疗', 12)")
+    End Sub
+
+    ''' <summary>Focus the control (its Enter runs, the previous one's Leave runs), then type the text.</summary>
+    Private Shared Sub 输入(ByVal ctl As Control, ByVal str As String)
+        ctl.Focus()
+        Application.DoEvents()
+        ctl.Text = str
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub 单击(ByVal btn As Button)
+        btn.Focus()
+        Application.DoEvents()
+        btn.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub 录入诊断穴位开穴锻炼其他治疗_状态栏显示费用()
+        Dim frm = 打开窗体()
+        Using dlg As New 对话框应答()
+            ' The fee rows, made in their own window as the program asks.
+            Dim frm费用 As New Frm_其他治疗费用
+            frm费用.Show()
+            For Each row In {New Object() {"针灸费用", 20D}, {"挂号费用", 5D}, {"打印费用", 1D}, {"开穴", 3D}, {"艾灸", 10D}, {"拔罐", 15D}, {"刮痧", 8D}, {"推拿", 30D}, {"理疗", 12D}}
+                frm费用.中医适宜技术数据库DataSet._其他治疗_费用_表.Rows.Add(row)
+            Next
+            frm费用.其他治疗_费用_表BindingNavigatorSaveItem.PerformClick()
+            Application.DoEvents()
+            Assert.Contains("艾灸", frm.Cmb其他治疗1.Items.Cast(Of String))
+            Assert.DoesNotContain("挂号费用", frm.Cmb其他治疗1.Items.Cast(Of String))
+
+            输入(frm.Txt姓名, "王五")
+            输入(frm.Cmb性别, "男")
+            输入(frm.Txt年龄, "45")
+            输入(frm.Cmb中医诊断1, "痹证")
+            输入(frm.ComboBox辩证1, "痛痹")
+            输入(frm.Cmb西医诊断1, "肩关节周围炎")
+            输入(frm.Cmb穴位1, "肩髃")
+            输入(frm.Cmb方法1, "电针-疏密波")
+            输入(frm.Cmb穴位2, "肩髎")
+            ' Day 1 fills itself on entering the hour, day 2 follows from day 1.
+            输入(frm.Txt时1, "10")
+            输入(frm.Txt时2, "15")
+            输入(frm.Cmb功能锻炼, "肩臂*蝎子爬墙")
+            Assert.True(frm.Cmd添加_锻炼.Visible)
+            单击(frm.Cmd添加_锻炼)
+            输入(frm.Cmb其他治疗1, "艾灸")
+            输入(frm.Cmb其他治疗2, "拔罐")
+            输入(frm.Cmb其他治疗3, "刮痧")
+            输入(frm.Cmb其他治疗4, "推拿")
+            ' Four treatments fill the row: 更多 moves them to the list, 添加 adds a fifth.
+            Assert.True(frm.Cmd更多_其他治疗.Visible)
+            单击(frm.Cmd更多_其他治疗)
+            Assert.True(frm.Cmd添加_其他治疗.Visible)
+            Assert.False(frm.Cmb其他治疗2.Visible)
+            输入(frm.Cmb其他治疗1, "理疗")
+            单击(frm.Cmd添加_其他治疗)
+            Assert.Empty(dlg.消息)
+        End Using
+
+        Assert.Equal("1", frm.Txt天1.Text)
+        Assert.Equal("2", frm.Txt天2.Text)
+        Assert.StartsWith("即：", frm.Lbl开穴显示1.Text)
+        Assert.Contains("开穴", frm.Lbl开穴显示2.Text)
+        Assert.Equal({"艾灸", "拔罐", "刮痧", "推拿", "理疗"}, frm.Listbox_其他治疗.Items.Cast(Of String))
+        ' (针灸 20 + 开穴 3 + 10 + 15 + 8 + 30 + 12) × 2 days + 挂号 5 + 打印 1.
+        Assert.Equal("202.00元", frm.ChuFangJianStatusBar.Items(2).Text)
+
+        G_Structure_病历处方_数据()
+        With g_Structure_病历处方
+            Assert.Equal("王五", New String(.姓名))
+            Assert.Equal("痹证", .中医诊断(1))
+            Assert.Equal("痛痹", .辩证(1))
+            Assert.Equal("肩关节周围炎", .西医诊断(1))
+            Assert.Equal({"肩髃", "肩髎"}, { .穴位(1), .穴位(2)})
+            Assert.Equal("电针-疏密波", .方法(1))
+            Assert.Equal("肩臂*蝎子爬墙", .功能锻炼(1))
+            Assert.Equal({"艾灸", "拔罐", "刮痧", "推拿", "理疗"}, .其他治疗.Skip(1))
+            Assert.Equal(frm.Lbl开穴显示2.Text, .开穴(2))
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub 新建病历_按钮与菜单清空窗体和更多集合()
+        Dim frm = 打开窗体()
+        费用表()
+        Using dlg As New 对话框应答()
+            输入(frm.Txt姓名, "甲")
+            输入(frm.Cmb其他治疗1, "艾灸")
+            输入(frm.Cmb其他治疗2, "拔罐")
+            输入(frm.Cmb其他治疗3, "刮痧")
+            输入(frm.Cmb其他治疗4, "推拿")
+            单击(frm.Cmd更多_其他治疗)
+            输入(frm.Txt时1, "9")
+            Assert.Equal(4, gCln_其他治疗_更多.Count)
+
+            单击(frm.Cmd_新建病历)
+            Assert.Equal("", frm.Txt姓名.Text)
+            Assert.Equal("", frm.Txt天1.Text)
+            Assert.Equal("", frm.Lbl开穴显示1.Text)
+            Assert.True(frm.Cmb其他治疗4.Visible)
+            Assert.False(frm.Cmd添加_其他治疗.Visible)
+            Assert.Empty(frm.Listbox_其他治疗.Items)
+            Assert.Equal(0, gCln_其他治疗_更多.Count)
+            Assert.Equal("", frm.ChuFangJianStatusBar.Items(2).Text)
+
+            输入(frm.Txt姓名, "乙")
+            输入(frm.Txt主诉, "肩痛")
+            My.MyProject.Forms.MDI_针灸.MnuRefreshbox.PerformClick()
+            Assert.Equal("", frm.Txt姓名.Text)
+            Assert.Equal("", frm.Txt主诉.Text)
+            Assert.Empty(dlg.消息)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 临时保存_菜单写入文件_导入窗体读回()
+        Dim frm = 打开窗体()
+        费用表()
+        Using dlg As New 对话框应答()
+            输入(frm.Txt姓名, "赵六")
+            输入(frm.Cmb性别, "女")
+            输入(frm.Txt年龄, "30")
+            输入(frm.Txt主诉, "腰痛三天")
+            输入(frm.Cmb中医诊断1, "腰痛")
+            输入(frm.Cmb穴位1, "合谷")
+            输入(frm.Cmb方法1, "泻法")
+            输入(frm.Cmb其他治疗1, "艾灸")
+            My.MyProject.Forms.MDI_针灸.MnuUpdateTemp.PerformClick()
+            Assert.Contains("文件名：‘赵六’成功写入。" & vbCrLf & "可从菜单<查询>中导入或删除", dlg.消息)
+        End Using
+        Assert.True(IO.File.Exists(IO.Path.Combine(CurDir(), "temp", "赵六")))
+
+        单击(frm.Cmd_新建病历)
+        Dim frm导入 As New Frm_导入
+        frm导入.Show()
+        frm导入.Lst_文件.SelectedItem = "赵六"
+        frm导入.Btn导入病历.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("赵六", Trim(frm.Txt姓名.Text))
+        Assert.Equal("女", Trim(frm.Cmb性别.Text))
+        Assert.Equal("腰痛三天", frm.Txt主诉.Text)
+        Assert.Equal("腰痛", frm.Cmb中医诊断1.Text)
+        Assert.Equal("合谷", frm.Cmb穴位1.Text)
+        Assert.Equal("泻法", frm.Cmb方法1.Text)
+        Assert.Equal("艾灸", frm.Cmb其他治疗1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 数据库保存_病历写入病历处方表()
+        Dim frm = 打开窗体()
+        费用表()
+        Using dlg As New 对话框应答()
+            输入(frm.Txt姓名, "钱七")
+            输入(frm.Cmb性别, "男")
+            输入(frm.Txt年龄, "60")
+            输入(frm.Txt血压1, "130")
+            输入(frm.Txt血压2, "85")
+            输入(frm.Cmb中医诊断1, "痹证")
+            输入(frm.ComboBox辩证1, "着痹")
+            输入(frm.Cmb西医诊断1, "颈椎病")
+            输入(frm.Cmb穴位1, "肩髃")
+            输入(frm.Cmb方法1, "电针")
+            输入(frm.Txt时1, "10")
+            输入(frm.Cmb其他治疗1, "推拿")
+            输入(frm.Txt操作, "")
+            TempSave_数据库保存病历()
+            Assert.Empty(dlg.消息)
+        End Using
+        Assert.False(gbln数据库保存)
+        Dim row As DataRow = 查询(m库, "SELECT * FROM 病历处方表").Rows(0)
+        Assert.Equal(Format(Today, "yyMMdd") & "000001001", row("编号"))
+        Assert.Equal({"钱七", "男", "60", "130/85"}, {row("姓名"), row("性别"), row("年龄"), row("血压")})
+        Assert.Equal("痹证-着痹|", row("中医诊断"))
+        Assert.Equal("颈椎病|", row("西医诊断"))
+        Assert.Equal("肩髃$电针|", row("穴位方法"))
+        Assert.Equal(frm.Lbl开穴显示1.Text & "|", row("开穴"))
+        Assert.Equal("推拿|", row("其他治疗"))
+        ' (针灸 20 + 开穴 3 + 推拿 30) × 1 day + 挂号 5 + 打印 1.
+        Assert.Equal(59D, CDec(row("费用")))
+    End Sub
+
+    <Fact>
+    Public Sub 医生姓名_菜单输入_状态栏显示并随病历保存()
+        Dim frm = 打开窗体()
+        费用表()
+        Using dlg As New 对话框应答(Function(f)
+                                        For Each ctl As Control In f.Controls
+                                            If TypeOf ctl Is TextBox Then ctl.Text = "孙医生"
+                                        Next
+                                        Return DialogResult.OK
+                                    End Function)
+            My.MyProject.Forms.MDI_针灸.MnuYishenName.PerformClick()
+            Assert.Equal("孙医生", frm.ChuFangJianStatusBar.Items(1).Text)
+            输入(frm.Txt姓名, "周八")
+            TempSave_数据库保存病历()
+        End Using
+        Assert.Equal("孙医生", 查询(m库, "SELECT 医生 FROM 病历处方表").Rows(0)("医生"))
+    End Sub
+
+    <Fact>
+    Public Sub 临时保存_姓名为空_拒绝且不写文件()
+        Dim frm = 打开窗体()
+        Using dlg As New 对话框应答()
+            输入(frm.Cmb性别, "男")
+            单击(frm.Cmd_临时保存)
+            Assert.Equal({"必须输入姓名"}, dlg.消息)
+        End Using
+        Assert.False(IO.Directory.Exists(IO.Path.Combine(CurDir(), "temp")))
+    End Sub
+
+    <Fact>
+    Public Sub 计算编号_当天第二份病历_序号为2()
+        m库 = 新数据库()
+        查询(m库, "INSERT INTO 病历处方表 (编号, 姓名) VALUES ('" & Format(Today, "yyMMdd") & "000001001', '甲')")
+        ' Row count + 1, then the sequence of the day: one record today already, so this is the second.
+        Assert.Equal("编号:" & Format(Today, "yyMMdd") & "000002002", 计算编号())
+    End Sub
+
+    <Fact>
+    Public Sub 病历费用_保留角分()
+        Dim frm = 打开窗体()
+        查询(m库, "INSERT INTO [其他治疗（费用）表] (名称, 费用) VALUES ('针灸费用', 12.5)")
+        Using dlg As New 对话框应答()
+            输入(frm.Txt姓名, "吴九")
+            输入(frm.Txt时1, "8")
+            输入(frm.Txt姓名, "吴九")
+        End Using
+        Assert.Equal("12.50元", frm.ChuFangJianStatusBar.Items(2).Text)
+        G_Structure_病历处方_数据()
+        Assert.Equal("12.50", New String(g_Structure_病历处方.费用))
+    End Sub
+End Class
