@@ -89,7 +89,11 @@ Public Class FormsTests
     <Fact>
     Public Sub 数据库查询_按姓名查找并导入处方窗体()
         新数据库()
+        Dim dlg As New 对话框应答()
         Dim frm处方 As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
+        ' The doctor and the fee the prescription window shows in its status bar.
+        frm处方.ChuFangJianStatusBar.Items(1).Text = "医生"
+        frm处方.ChuFangJianStatusBar.Items(2).Text = "35"
         For Each str姓名 As String In {"王五", "李四"}
             frm处方.Txt姓名.Text = str姓名
             frm处方.Txt主诉.Text = str姓名 & "头痛三天"
@@ -107,6 +111,8 @@ Public Class FormsTests
         Assert.Equal("李四", frm处方.Txt姓名.Text)
         Assert.Equal("李四头痛三天", frm处方.Txt主诉.Text)
         Assert.Equal("80", frm处方.Txt血压2.Text)
+        Assert.Empty(dlg.消息)
+        dlg.Dispose()
         frm.Close()
     End Sub
 End Class

@@ -10,6 +10,12 @@ Public Class PrescriptionTests
     ''' window shown and emptied (新建病历).
     ''' </summary>
     Private Function 打开窗体() As Frm_针灸处方
+        Dim frm As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
+        ' Leave what the last test left focused while its database is still in place.
+        Using dlg As New 对话框应答()
+            frm.Txt姓名.Focus()
+            Application.DoEvents()
+        End Using
         m库 = 新数据库()
         Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸处方_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(str目录)
@@ -19,7 +25,6 @@ Public Class PrescriptionTests
         glstFont = New Font("宋体", 12)
         gintJingDu = 120
         myclsKaiXie_Color.RegJinDu = 120
-        Dim frm As Frm_针灸处方 = My.MyProject.Forms.Frm_针灸处方
         ' An import makes the window a child of MDI_针灸, which these tests do not show.
         frm.MdiParent = Nothing
         frm.Show()
@@ -55,8 +60,13 @@ Public Class PrescriptionTests
             ' The fee rows, made in their own window as the program asks.
             Dim frm费用 As New Frm_其他治疗费用
             frm费用.Show()
-            For Each row In {New Object() {"针灸费用", 20D}, {"挂号费用", 5D}, {"打印费用", 1D}, {"开穴", 3D}, {"艾灸", 10D}, {"拔罐", 15D}, {"刮痧", 8D}, {"推拿", 30D}, {"理疗", 12D}}
-                frm费用.中医适宜技术数据库DataSet._其他治疗_费用_表.Rows.Add(row)
+            Dim str名称() As String = {"针灸费用", "挂号费用", "打印费用", "开穴", "艾灸", "拔罐", "刮痧", "推拿", "理疗"}
+            Dim dec费用() As Decimal = {20, 5, 1, 3, 10, 15, 8, 30, 12}
+            For i As Integer = 0 To str名称.Length - 1
+                frm费用.BindingNavigatorAddNewItem.PerformClick()
+                Dim row As DataRowView = frm费用.其他治疗_费用_表BindingSource.Current
+                row("名称") = str名称(i)
+                row("费用") = dec费用(i)
             Next
             frm费用.其他治疗_费用_表BindingNavigatorSaveItem.PerformClick()
             Application.DoEvents()
@@ -89,8 +99,9 @@ Public Class PrescriptionTests
             Assert.False(frm.Cmb其他治疗2.Visible)
             输入(frm.Cmb其他治疗1, "理疗")
             单击(frm.Cmd添加_其他治疗)
-            Assert.Empty(dlg.消息)
+            Assert.Equal({"保存操作已经完成，即将关闭窗体。"}, dlg.消息)
         End Using
+        Assert.Equal(9, 查询(m库, "SELECT * FROM [其他治疗（费用）表]").Rows.Count)
 
         Assert.Equal("1", frm.Txt天1.Text)
         Assert.Equal("2", frm.Txt天2.Text)
@@ -140,7 +151,7 @@ Public Class PrescriptionTests
 
             输入(frm.Txt姓名, "乙")
             输入(frm.Txt主诉, "肩痛")
-            My.MyProject.Forms.MDI_针灸.MnuRefreshbox.PerformClick()
+            Global.针灸系统.My.MyProject.Forms.MDI_针灸.MnuRefreshbox.PerformClick()
             Assert.Equal("", frm.Txt姓名.Text)
             Assert.Equal("", frm.Txt主诉.Text)
             Assert.Empty(dlg.消息)
@@ -160,7 +171,7 @@ Public Class PrescriptionTests
             输入(frm.Cmb穴位1, "合谷")
             输入(frm.Cmb方法1, "泻法")
             输入(frm.Cmb其他治疗1, "艾灸")
-            My.MyProject.Forms.MDI_针灸.MnuUpdateTemp.PerformClick()
+            Global.针灸系统.My.MyProject.Forms.MDI_针灸.MnuUpdateTemp.PerformClick()
             Assert.Contains("文件名：‘赵六’成功写入。" & vbCrLf & "可从菜单<查询>中导入或删除", dlg.消息)
         End Using
         Assert.True(IO.File.Exists(IO.Path.Combine(CurDir(), "temp", "赵六")))
@@ -224,7 +235,7 @@ Public Class PrescriptionTests
                                         Next
                                         Return DialogResult.OK
                                     End Function)
-            My.MyProject.Forms.MDI_针灸.MnuYishenName.PerformClick()
+            Global.针灸系统.My.MyProject.Forms.MDI_针灸.MnuYishenName.PerformClick()
             Assert.Equal("孙医生", frm.ChuFangJianStatusBar.Items(1).Text)
             输入(frm.Txt姓名, "周八")
             TempSave_数据库保存病历()

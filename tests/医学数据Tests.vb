@@ -23,4 +23,23 @@ Public Class 医学数据Tests
         Assert.StartsWith(Space(4) & "1.在使用被动运动手法治疗时", 医学数据.Gstr_医嘱参考("颈椎病", "100"))
         Assert.Equal("", 医学数据.Gstr_医嘱参考("无此病", "100"))
     End Sub
+
+    <Fact>
+    Public Sub 诊断参考_按病名()
+        Assert.StartsWith("1.突然一侧面部表情肌瘫痪", 医学数据.Gstr_诊断参考("面瘫"))
+        Assert.Equal(医学数据.Gstr_诊断参考("面瘫"), 医学数据.Gstr_诊断参考("面神经炎"))
+        Assert.StartsWith("1.腰痛伴一侧下肢放射痛", 医学数据.Gstr_诊断参考("腰椎间盘突出症"))
+        Assert.Equal("", 医学数据.Gstr_诊断参考("无此病"))
+    End Sub
+
+    <Fact>
+    Public Sub 疾病知识阐述_先版本表再通用表()
+        Assert.StartsWith("多因年老正衰", 医学数据.Gstr_疾病知识阐述("中风", "100"))
+        Assert.StartsWith("多因年老正衰", 医学数据.Gstr_疾病知识阐述("中风", "300"))
+        Assert.StartsWith("多因情志不舒", 医学数据.Gstr_疾病知识阐述("郁证", "300"))
+        Assert.Equal("", 医学数据.Gstr_疾病知识阐述("郁证", "100"))
+        Assert.StartsWith("因颈椎间盘退变", 医学数据.Gstr_疾病知识阐述("颈椎病", "100"))
+        Assert.Equal(医学数据.Gstr_疾病知识阐述("颈椎病", "100"), 医学数据.Gstr_疾病知识阐述("颈椎病", "300"))
+        Assert.Equal("", 医学数据.Gstr_疾病知识阐述("无此病", "100"))
+    End Sub
 End Class

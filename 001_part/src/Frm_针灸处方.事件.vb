@@ -64,6 +64,12 @@ Partial Public Class Frm_针灸处方
             ChuFangJianStatusBar.Items(1).Text = "医生"
         End If
 
+        ' MDI 菜单中作用于本窗体的项随窗体打开而可用；口令登录时医生姓名由登录确定，保持锁定（MDI_针灸_Load）。
+        MDI_针灸.MnuRefreshbox.Enabled = True
+        MDI_针灸.MnuUpdateTemp.Enabled = True
+        MDI_针灸.MnuPrintDayingyulan.Enabled = True
+        If Not ZCIDNameShuJiuKu_getSetting("bln口令登录", False) Then MDI_针灸.MnuYishenName.Enabled = True
+
         Call TimNow开穴_Tick(TimNow开穴, EventArgs.Empty)
         Call g控件_Enabled()
         Me.Cursor = Cursors.Default
@@ -78,6 +84,10 @@ Err_Handle:
         On Error GoTo Err_Handle
         ' 窗体再打开时列表是新的，集合也要从空开始。
         Call Cln_更多_集合清空()
+        MDI_针灸.MnuRefreshbox.Enabled = False
+        MDI_针灸.MnuUpdateTemp.Enabled = False
+        MDI_针灸.MnuPrintDayingyulan.Enabled = False
+        MDI_针灸.MnuYishenName.Enabled = False
         Call ColMDICaptionRemove("针灸处方窗体")
 Exit_Handle:
         Exit Sub

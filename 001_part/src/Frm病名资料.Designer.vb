@@ -125,6 +125,7 @@ Partial Class Frm病名资料
         Me.自定义疾病资料表DataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.病名DataGridViewTextBoxColumn, Me.处方参考DataGridViewTextBoxColumn, Me.其他治疗DataGridViewTextBoxColumn, Me.操作DataGridViewTextBoxColumn, Me.医嘱DataGridViewTextBoxColumn, Me.知识介绍DataGridViewTextBoxColumn, Me.诊断标准DataGridViewTextBoxColumn})
         Me.自定义疾病资料表DataGridView.DataSource = Me.自定义疾病资料表BindingSource
         Me.自定义疾病资料表DataGridView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.自定义疾病资料表DataGridView.AllowUserToAddRows = False
         Me.自定义疾病资料表DataGridView.DefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
         Me.自定义疾病资料表DataGridView.Location = New System.Drawing.Point(0, 25)
         Me.自定义疾病资料表DataGridView.Name = "自定义疾病资料表DataGridView"
