@@ -8,6 +8,7 @@ Public Class FormsTests
     Public Sub 关于软件_无数据库时显示版本_管理员密码打开数据库位置()
         ' As when sjk路径默认_检测 finds no database: Load reads none, and with no 管理员表 the
         ' administrator password is the program's default "00000".
+        Dim str连接 As String = con_string
         con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"), "无.mdb") & ";Persist Security Info=True"
         Dim frm As New Frm版本
         frm.Show()
@@ -30,16 +31,26 @@ Public Class FormsTests
             Assert.Equal({"打开数据库路径设置！", "数据库位置"}, dlg.消息.Distinct())
         End Using
         frm.Close()
+        con_string = str连接
     End Sub
 
     <Fact>
     Public Sub 医院名称时区_确定保存设置并刷新经度()
         新数据库()
         Dim str键() As String = {"e", "f", "g", "小标题", "字号"}
-        Dim str旧 = str键.Select(Function(k) GetSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", k, Nothing)).ToArray()
+        Dim str旧 = str键.Select(Function(k) GetSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", k, vbNullChar)).ToArray()
         Try
             Dim dlg As New Dlg时区
             dlg.Show()
+            ' A county the longitude table does not know keeps the dialog open.
+            Using 应答 As New 对话框应答()
+                dlg.Cmb省.SelectedItem = "湖北"
+                dlg.Cmb地市.SelectedItem = "武汉市"
+                dlg.Cmb县镇.SelectedItem = "硚口区"
+                dlg.OK_Button.PerformClick()
+                Assert.Equal({"没有找到湖北武汉市硚口区的经度，请选择邻近的县市区。"}, 应答.消息)
+            End Using
+            Assert.True(dlg.Visible)
             dlg.Cmb省.SelectedItem = "北京"
             dlg.Cmb地市.SelectedItem = "北京市"
             dlg.Cmb县镇.SelectedItem = "通州区"
@@ -55,7 +66,7 @@ Public Class FormsTests
             Assert.Equal(117S, myclsKaiXie_Color.RegJinDu)
         Finally
             For i As Integer = 0 To str键.Length - 1
-                If str旧(i) Is Nothing Then
+                If str旧(i) = vbNullChar Then
                     DeleteSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", str键(i))
                 Else
                     SaveSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", str键(i), str旧(i))

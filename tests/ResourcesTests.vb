@@ -24,7 +24,11 @@ Public Class ResourcesTests
         新数据库(IO.Path.Combine(m目录, "中医适宜技术数据库.mdb"))
         AppDomain.CurrentDomain.SetData("DataDirectory", m目录)
         ChDir(m目录)
-        If IO.Directory.Exists(m个人) Then IO.Directory.Move(m个人, m个人 & ".测试前")
+        If IO.Directory.Exists(m个人 & ".测试前") Then
+            If IO.Directory.Exists(m个人) Then IO.Directory.Delete(m个人, True) ' left by a test run that was stopped
+        ElseIf IO.Directory.Exists(m个人) Then
+            IO.Directory.Move(m个人, m个人 & ".测试前")
+        End If
         设置(注册, "bln口令登录", "False")
         设置(注册, "mdb_Ture", "false")
         设置(注册, "mdb_备份地址", "")
@@ -195,9 +199,11 @@ Public Class ResourcesTests
         Dim mdi = 启动(Function(f)
                          Dim frm = TryCast(f, 针灸系统.Frm_宣传文本)
                          If frm Is Nothing Then Return DialogResult.OK
-                         str原文 = frm.Txt宣传.Text
-                         frm.Txt宣传.Text = "针灸科 每日开诊"
-                         frm.But保存.PerformClick()
+                         If str原文 Is Nothing Then
+                             str原文 = frm.Txt宣传.Text
+                             frm.Txt宣传.Text = "针灸科 每日开诊"
+                             frm.BeginInvoke(New Action(AddressOf frm.But保存.PerformClick))
+                         End If
                          Return DialogResult.None
                      End Function)
         mdi.MnuXianChuan.PerformClick()
@@ -209,12 +215,16 @@ Public Class ResourcesTests
     <Fact>
     Public Sub 邮件_反馈带使用次数与评估_无服务器时报失败()
         ' The feedback window shows on close when the use counter reads 34447 (use count 1).
+        Dim bln已发 As Boolean = False
         Dim 应答 As Func(Of Form, DialogResult) = Function(f)
                                                      Dim frm = TryCast(f, 针灸系统.Frm邮件)
                                                      If frm Is Nothing Then Return DialogResult.OK
-                                                     frm.Rdb满意.Checked = True
-                                                     frm.tbx建议.Text = "很好用"
-                                                     frm.Btn发送.PerformClick()
+                                                     If Not bln已发 Then
+                                                         bln已发 = True
+                                                         frm.Rdb满意.Checked = True
+                                                         frm.tbx建议.Text = "很好用"
+                                                         frm.BeginInvoke(New Action(AddressOf frm.Btn发送.PerformClick))
+                                                     End If
                                                      Return DialogResult.None
                                                  End Function
         设置(注册, "c", StrReverse("3444711"))
@@ -239,6 +249,7 @@ Public Class ResourcesTests
                                    End Try
                                End Function))
                 设置(注册, "c", StrReverse("3444711"))
+                bln已发 = False
                 启动(应答).Close()
                 Assert.Contains("谢谢对我们反馈和建议的参与。", m应答.消息)
                 Dim str正文 As String = IO.File.ReadAllText(IO.Directory.GetFiles(str邮件).Single())

@@ -19,7 +19,7 @@ Public Class 对话框应答
     End Sub
 
     Private Sub m定时_Tick(sender As Object, e As EventArgs) Handles m定时.Tick
-        For Each f As Form In Application.OpenForms
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse() ' the newest dialog is the one on top
             If f.Modal AndAlso f.Visible Then
                 Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 消息.Add(If(fld Is Nothing, f.Text, CStr(fld.GetValue(f))))

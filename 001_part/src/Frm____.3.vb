@@ -25,10 +25,10 @@ Partial Public Class Frm中药处方
 
     ''' <summary>
     ''' Cln_Cbx药名 and Cln_Txt剂量 are Microsoft.VisualBasic.Collection objects, which index from 1
-    ''' rather than 0. Both stay Nothing until assigned, and any access before that throws.
+    ''' rather than 0. Both are created with the form.
     ''' </summary>
-    Private Cln_Cbx药名 As Collection
-    Private Cln_Txt剂量 As Collection
+    Private Cln_Cbx药名 As New Collection
+    Private Cln_Txt剂量 As New Collection
     ''' <summary>
     ''' An Int16 field starts at 0, and a VB Collection indexes from 1. Until this is assigned it is
     ''' therefore not a valid index into Cln_Cbx药名. Sixty rows sit well inside the Int16 range.

@@ -21,7 +21,7 @@ L1:
         ' Find returns the first row whose 姓名 equals the text, or -1.
         Dim intRow As Integer = Me.病历处方表BindingSource.Find("姓名", Trim(Txt姓名.Text))
         If intRow < 0 Then
-            MsgBox("没有找到姓名为“" & Trim(Txt姓名.Text) & "”的病历。", MsgBoxStyle.OkOnly, "查找！")
+            MsgBox("没有找到姓名为（" & Trim(Txt姓名.Text) & "）的病历。", MsgBoxStyle.OkOnly, "查找！")
         Else
             Me.病历处方表BindingSource.Position = intRow
         End If
