@@ -67,10 +67,14 @@ Public Class 中药Tests
 
         Dim frm2 As Frm中药处方 = 针灸系统.My.MyProject.Forms.Frm中药处方
         Dim bln已打印 As Boolean = False
+        ' The preview's print button: Mono's only writes "do print here", and its preview leaves the
+        ' document on its preview controller; .NET prints the document with its own controller.
         Using dlg As New 对话框应答(Function(f)
                                      If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
                                          bln已打印 = True
-                                         CType(f, PrintPreviewDialog).Document.Print()
+                                         Dim doc = CType(f, PrintPreviewDialog).Document
+                                         doc.PrintController = New Printing.StandardPrintController
+                                         doc.Print()
                                      End If
                                      Return DialogResult.OK
                                  End Function)

@@ -158,11 +158,18 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
         Dim HeaderString_医生 As String
         Dim strDate As String        '日期
 
-        intPageWidth = e.PageBounds.Width       ' 页面宽度
-        intLineWidth = e.MarginBounds.Width                    ' 行宽度 = 页面宽度-右边距
+        ' A printer page is laid out in points, as Mono's printing places text in points whatever the
+        ' page unit (its preview keeps hundredths of an inch); the bounds are converted.
+        Dim sng单位 As Single = 1
+        If Not Prt_中药打印输出.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            sng单位 = 0.72
+        End If
+        intPageWidth = e.PageBounds.Width * sng单位       ' 页面宽度
+        intLineWidth = e.MarginBounds.Width * sng单位                    ' 行宽度 = 页面宽度-右边距
 
-        intLeft = e.MarginBounds.Left     ' 左边距 x坐标
-        intTop = e.MarginBounds.Top
+        intLeft = e.MarginBounds.Left * sng单位     ' 左边距 x坐标
+        intTop = e.MarginBounds.Top * sng单位
 
         Using font1 As New Font("宋体", 28, FontStyle.Bold, GraphicsUnit.Point)
             MySizeF = e.Graphics.MeasureString("中药处方笺", font1)
@@ -290,7 +297,7 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
                 ' runs down to the bottom margin. It must be built before MySizeF is overwritten
                 ' on the next line. Because LineLimit is set, lines that do not fully fit inside
                 ' it are not drawn.
-                Dim rectangeX As RectangleF = New RectangleF(MySizeF.Width + 40, intTop, intLineWidth - (MySizeF.Width + 40), e.MarginBounds.Bottom - intTop)
+                Dim rectangeX As RectangleF = New RectangleF(MySizeF.Width + 40, intTop, intLineWidth - (MySizeF.Width + 40), e.MarginBounds.Bottom * sng单位 - intTop)
                 ' This is measured with the same wrap width as the box, so intTop advances by the
                 ' wrapped height.
                 MySizeF = e.Graphics.MeasureString(备注, myFont, intLineWidth - (MySizeF.Width + 40))
@@ -329,11 +336,14 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
 
 
     Private Sub Prt_中药打印输出_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Prt_中药打印输出.BeginPrint
+        ' Mono's preview control repaints while the page setup dialog is open and starts the print
+        ' again; that nested print skips the dialog, and the herb rows it used up are read again.
+        Static bln纸类设置中 As Boolean
         On Error GoTo Err
 
         Call Cln_药名剂量_清空集合()    '清空集合，无任何药名
 
-        If Not ShowDialog_true Then
+        If Not ShowDialog_true And Not bln纸类设置中 Then
             ' Margins are in hundredths of an inch, so a top margin of 150 leaves 1.5 inches above
             ' the title. They are set before the dialog opens, so the user sees them as the
             ' starting values.
@@ -341,7 +351,10 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
             Me.psd打印纸类.PageSettings.Margins.Right = 20
             Me.psd打印纸类.PageSettings.Margins.Bottom = 20
             Me.psd打印纸类.PageSettings.Margins.Top = 150
+            bln纸类设置中 = True
             Me.psd打印纸类.ShowDialog()
+            bln纸类设置中 = False
+            Call Cln_药名剂量_清空集合()
 
             If Me.psd打印纸类.PageSettings.PaperSize.Kind = Printing.PaperKind.A5 Or _
                 Me.psd打印纸类.PageSettings.PaperSize.Kind = Printing.PaperKind.A4 Then  '页数判断
