@@ -20,8 +20,8 @@ dotnet build tests/Tests.vbproj
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 log=$(mktemp)
 rc=0
-# A home of its own, so the tests start from no saved settings (Mono keeps them under ~/.mono).
-HOME=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
+# A registry of its own, so the tests start from no saved settings.
+MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
   { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
 exit $rc
