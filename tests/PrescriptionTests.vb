@@ -16,6 +16,7 @@ Public Class PrescriptionTests
             frm.Txt姓名.Focus()
             Application.DoEvents()
         End Using
+        Dim dlg打开 As New 对话框应答()
         m库 = 新数据库()
         Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸处方_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(str目录)
@@ -25,25 +26,35 @@ Public Class PrescriptionTests
         glstFont = New Font("宋体", 12)
         gintJingDu = 120
         myclsKaiXie_Color.RegJinDu = 120
-        ' An import makes the window a child of MDI_针灸, which these tests do not show.
-        frm.MdiParent = Nothing
         frm.Show()
         frm.Activate()
         Refresh_针灸处方窗体()
         Application.DoEvents()
+        dlg打开.Dispose()
+        Assert.Empty(dlg打开.消息)
         Return frm
     End Function
 
+    ''' <summary>
+    ''' The fee rows, and the treatment lists reloaded from them as Frm_其他治疗费用 does after saving.
+    ''' </summary>
     Private Sub 费用表()
         查询(m库, "INSERT INTO [其他治疗（费用）表] (名称, 费用) VALUES ('针灸费用', 20), ('挂号费用', 5), ('打印费用', 1), ('开穴', 3), ('艾灸', 10), ('拔罐', 15), ('刮痧', 8), ('推拿', 30), ('理疗', 12)")
+        Cmb其他治疗_加载()
     End Sub
 
-    ''' <summary>Focus the control (its Enter runs, the previous one's Leave runs), then type the text.</summary>
+    ''' <summary>
+    ''' Focus the control (its Enter runs, the previous one's Leave runs), then type the text a character at a
+    ''' time (Mono's ComboBox may raise no TextChanged when its whole text is set to a list item at once).
+    ''' </summary>
     Private Shared Sub 输入(ByVal ctl As Control, ByVal str As String)
         ctl.Focus()
         Application.DoEvents()
-        ctl.Text = str
-        Application.DoEvents()
+        ctl.Text = ""
+        For i As Integer = 1 To Len(str)
+            ctl.Text = Left(str, i)
+            Application.DoEvents()
+        Next
     End Sub
 
     Private Shared Sub 单击(ByVal btn As Button)
@@ -56,20 +67,8 @@ Public Class PrescriptionTests
     <Fact>
     Public Sub 录入诊断穴位开穴锻炼其他治疗_状态栏显示费用()
         Dim frm = 打开窗体()
+        费用表()
         Using dlg As New 对话框应答()
-            ' The fee rows, made in their own window as the program asks.
-            Dim frm费用 As New Frm_其他治疗费用
-            frm费用.Show()
-            Dim str名称() As String = {"针灸费用", "挂号费用", "打印费用", "开穴", "艾灸", "拔罐", "刮痧", "推拿", "理疗"}
-            Dim dec费用() As Decimal = {20, 5, 1, 3, 10, 15, 8, 30, 12}
-            For i As Integer = 0 To str名称.Length - 1
-                frm费用.BindingNavigatorAddNewItem.PerformClick()
-                Dim row As DataRowView = frm费用.其他治疗_费用_表BindingSource.Current
-                row("名称") = str名称(i)
-                row("费用") = dec费用(i)
-            Next
-            frm费用.其他治疗_费用_表BindingNavigatorSaveItem.PerformClick()
-            Application.DoEvents()
             Assert.Contains("艾灸", frm.Cmb其他治疗1.Items.Cast(Of String))
             Assert.DoesNotContain("挂号费用", frm.Cmb其他治疗1.Items.Cast(Of String))
 
@@ -82,9 +81,24 @@ Public Class PrescriptionTests
             输入(frm.Cmb穴位1, "肩髃")
             输入(frm.Cmb方法1, "电针-疏密波")
             输入(frm.Cmb穴位2, "肩髎")
-            ' Day 1 fills itself on entering the hour, day 2 follows from day 1.
+            ' Day 1 fills itself on entering the hour, each later day follows from the one above.
             输入(frm.Txt时1, "10")
             输入(frm.Txt时2, "15")
+            输入(frm.Txt时3, "8")
+            Assert.Equal({"1", "2", "3"}, {frm.Txt天1.Text, frm.Txt天2.Text, frm.Txt天3.Text})
+            Assert.StartsWith("即：", frm.Lbl开穴显示1.Text)
+            Assert.Contains("开穴", frm.Lbl开穴显示2.Text)
+            输入(frm.Txt时4, "9")
+            输入(frm.Txt时5, "10")
+            输入(frm.Txt时6, "11")
+            输入(frm.Txt时7, "12")
+            ' Seven days fill the rows: 更多 moves them to the list, 添加 adds day 8.
+            单击(frm.Cmd更多_开穴)
+            Assert.Equal("8", frm.Txt天1.Text)
+            输入(frm.Txt时1, "10")
+            单击(frm.Cmd添加_开穴)
+            Assert.Equal(8, frm.Listbox_开穴.Items.Count)
+            Assert.Equal("9", frm.Txt天1.Text)
             输入(frm.Cmb功能锻炼, "肩臂*蝎子爬墙")
             Assert.True(frm.Cmd添加_锻炼.Visible)
             单击(frm.Cmd添加_锻炼)
@@ -99,17 +113,12 @@ Public Class PrescriptionTests
             Assert.False(frm.Cmb其他治疗2.Visible)
             输入(frm.Cmb其他治疗1, "理疗")
             单击(frm.Cmd添加_其他治疗)
-            Assert.Equal({"保存操作已经完成，即将关闭窗体。"}, dlg.消息)
+            Assert.Empty(dlg.消息)
         End Using
-        Assert.Equal(9, 查询(m库, "SELECT * FROM [其他治疗（费用）表]").Rows.Count)
 
-        Assert.Equal("1", frm.Txt天1.Text)
-        Assert.Equal("2", frm.Txt天2.Text)
-        Assert.StartsWith("即：", frm.Lbl开穴显示1.Text)
-        Assert.Contains("开穴", frm.Lbl开穴显示2.Text)
         Assert.Equal({"艾灸", "拔罐", "刮痧", "推拿", "理疗"}, frm.Listbox_其他治疗.Items.Cast(Of String))
-        ' (针灸 20 + 开穴 3 + 10 + 15 + 8 + 30 + 12) × 2 days + 挂号 5 + 打印 1.
-        Assert.Equal("202.00元", frm.ChuFangJianStatusBar.Items(2).Text)
+        ' (针灸 20 + 开穴 3 + 10 + 15 + 8 + 30 + 12) × 8 days + 挂号 5 + 打印 1.
+        Assert.Equal("790.00元", frm.ChuFangJianStatusBar.Items(2).Text)
 
         G_Structure_病历处方_数据()
         With g_Structure_病历处方
@@ -121,7 +130,8 @@ Public Class PrescriptionTests
             Assert.Equal("电针-疏密波", .方法(1))
             Assert.Equal("肩臂*蝎子爬墙", .功能锻炼(1))
             Assert.Equal({"艾灸", "拔罐", "刮痧", "推拿", "理疗"}, .其他治疗.Skip(1))
-            Assert.Equal(frm.Lbl开穴显示2.Text, .开穴(2))
+            Assert.Equal(frm.Listbox_开穴.Items.Cast(Of String), .开穴.Skip(1))
+            Assert.Equal(8, Split(.开穴日期, "|").Length - 1)
         End With
     End Sub
 
@@ -177,18 +187,25 @@ Public Class PrescriptionTests
         Assert.True(IO.File.Exists(IO.Path.Combine(CurDir(), "temp", "赵六")))
 
         单击(frm.Cmd_新建病历)
-        Dim frm导入 As New Frm_导入
-        frm导入.Show()
-        frm导入.Lst_文件.SelectedItem = "赵六"
-        frm导入.Btn导入病历.PerformClick()
-        Application.DoEvents()
-        Assert.Equal("赵六", Trim(frm.Txt姓名.Text))
-        Assert.Equal("女", Trim(frm.Cmb性别.Text))
-        Assert.Equal("腰痛三天", frm.Txt主诉.Text)
-        Assert.Equal("腰痛", frm.Cmb中医诊断1.Text)
-        Assert.Equal("合谷", frm.Cmb穴位1.Text)
-        Assert.Equal("泻法", frm.Cmb方法1.Text)
-        Assert.Equal("艾灸", frm.Cmb其他治疗1.Text)
+        Try
+            Dim frm导入 As New Frm_导入
+            frm导入.Show()
+            frm导入.Lst_文件.SelectedItem = "赵六"
+            frm导入.Btn导入病历.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("赵六", Trim(frm.Txt姓名.Text))
+            Assert.Equal("女", Trim(frm.Cmb性别.Text))
+            Assert.Equal("腰痛三天", frm.Txt主诉.Text)
+            Assert.Equal("腰痛", frm.Cmb中医诊断1.Text)
+            Assert.Equal("合谷", frm.Cmb穴位1.Text)
+            Assert.Equal("泻法", frm.Cmb方法1.Text)
+            Assert.Equal("艾灸", frm.Cmb其他治疗1.Text)
+        Finally
+            ' The import made the window a child of MDI_针灸, which is not shown here: close it, and the
+            ' next test opens a new one as the menu does.
+            frm.Close()
+            frm.Dispose()
+        End Try
     End Sub
 
     <Fact>
@@ -238,6 +255,10 @@ Public Class PrescriptionTests
             Global.针灸系统.My.MyProject.Forms.MDI_针灸.MnuYishenName.PerformClick()
             Assert.Equal("孙医生", frm.ChuFangJianStatusBar.Items(1).Text)
             输入(frm.Txt姓名, "周八")
+            输入(frm.Txt时1, "10")
+            输入(frm.Txt姓名, "周八")
+            G_Structure_病历处方_数据()
+            Assert.Equal("孙医生", New String(g_Structure_病历处方.医生))
             TempSave_数据库保存病历()
         End Using
         Assert.Equal("孙医生", 查询(m库, "SELECT 医生 FROM 病历处方表").Rows(0)("医生"))
@@ -260,6 +281,19 @@ Public Class PrescriptionTests
         查询(m库, "INSERT INTO 病历处方表 (编号, 姓名) VALUES ('" & Format(Today, "yyMMdd") & "000001001', '甲')")
         ' Row count + 1, then the sequence of the day: one record today already, so this is the second.
         Assert.Equal("编号:" & Format(Today, "yyMMdd") & "000002002", 计算编号())
+    End Sub
+
+    <Fact>
+    Public Sub 数据库保存_未计费用的病历_费用记0()
+        Dim frm = 打开窗体()
+        ' Only a name and a diagnosis: nothing has run Sum_费用, so the fee in the status bar is empty.
+        Using dlg As New 对话框应答()
+            输入(frm.Txt姓名, "郑十")
+            输入(frm.Cmb中医诊断1, "头痛")
+            TempSave_数据库保存病历()
+            Assert.Empty(dlg.消息)
+        End Using
+        Assert.Equal(0D, CDec(查询(m库, "SELECT 费用 FROM 病历处方表").Rows(0)("费用")))
     End Sub
 
     <Fact>

@@ -3,7 +3,7 @@ Partial Public Class Frm_针灸处方
 
     Private Sub Frm_针灸处方_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error GoTo Err_Handle
-        Dim i As Integer, r As Integer
+        Dim i As Integer
         Dim arr方法() As String
         Dim str明细 As String
 
@@ -68,7 +68,7 @@ Partial Public Class Frm_针灸处方
         MDI_针灸.MnuRefreshbox.Enabled = True
         MDI_针灸.MnuUpdateTemp.Enabled = True
         MDI_针灸.MnuPrintDayingyulan.Enabled = True
-        If Not ZCIDNameShuJiuKu_getSetting("bln口令登录", False) Then MDI_针灸.MnuYishenName.Enabled = True
+        If Not CBool(ZCIDNameShuJiuKu_getSetting("bln口令登录", False)) Then MDI_针灸.MnuYishenName.Enabled = True
 
         Call TimNow开穴_Tick(TimNow开穴, EventArgs.Empty)
         Call g控件_Enabled()

@@ -335,10 +335,10 @@ ErrHand:
                 .其他治疗(4) = Trim(Frm_针灸处方.Cmb其他治疗4.Text)
             End If
             Str获取_费用 = Frm_针灸处方.ChuFangJianStatusBar.Items.Item(2).Text
-            ' This overrides the raw text set earlier. It drops the last four characters,
-            ' including "元"; otherwise the raw status text stays.
+            ' This overrides the raw text set earlier. It drops the trailing "元" and keeps the
+            ' cents; otherwise the raw status text stays.
             If Right(Str获取_费用, 1) = "元" Then
-                .费用 = Trim(Left(Str获取_费用, Len(Str获取_费用) - 4))
+                .费用 = Trim(Left(Str获取_费用, Len(Str获取_费用) - 1))
             End If
             strTest = Frm_针灸处方.ChuFangJianStatusBar.Items.Item(1).Text
             ' "医生" is the placeholder text and is stored as no doctor.

@@ -73,7 +73,7 @@ Partial Module 针灸处方模块
                     g_Structure_病历处方.联系, g_Structure_病历处方.主诉, g_Structure_病历处方.既往史, New String(g_Structure_病历处方.脉搏), New String(g_Structure_病历处方.血压1) & "/" & New String(g_Structure_病历处方.血压2), g_Structure_病历处方.体格检查, g_Structure_病历处方.辅助检查,
                     st中医诊断, st西医诊断, st穴位, New String(g_Structure_病历处方.留针时间), st功能锻炼, st开穴, st其他治疗, g_Structure_病历处方.操作,
                     g_Structure_病历处方.医嘱, New String(g_Structure_病历处方.医生), Today, "", g_Structure_病历处方.治疗类型,
-                        CDec(Microsoft.VisualBasic.Left(New String(g_Structure_病历处方.费用), Len(g_Structure_病历处方) - 1)))
+                        CDec(Val(Microsoft.VisualBasic.Left(New String(g_Structure_病历处方.费用), Len(g_Structure_病历处方) - 1))))
 
 
         adp.Update(tbl_Temp)
@@ -107,7 +107,7 @@ Err_Handler:
         If shr行数 = 0 Then
             str编号 = Format(Today, "yyMMdd") & "000000000"
         Else
-            For k As Integer = 1 To shr行数 - 1
+            For k As Integer = 0 To shr行数 - 1
                 str编号 = CStr(tbl.Rows(k)("编号"))
                 If Left(str编号, 6) = Format(Today, "yyMMdd") Then shr序号 = CShort(shr序号 + 1)
             Next

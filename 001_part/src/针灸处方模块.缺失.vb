@@ -13,6 +13,10 @@ Partial Module 针灸处方模块
         gstrEnter_其他治疗 = ""
         gbln功能锻炼 = False
         With Frm_针灸处方
+            ' 组合框不留选中项（Mono 中 Text = "" 不清除 SelectedIndex，再选同一项时不引发 TextChanged）。
+            For Each ctl As Control In .Controls
+                If TypeOf ctl Is ComboBox Then CType(ctl, ComboBox).SelectedIndex = -1
+            Next
             .lbl编号.Text = ""
             .Txt姓名.Text = ""
             .Cmb性别.Text = ""
