@@ -27,6 +27,9 @@ Public Class PrintTests
         End Using
         ChDir(m目录)
         gstrYiYanName = "测试中医院"
+        ' As MDI_针灸_Load sets them from the registered ratios.
+        gscreen注册Width = 1
+        gscreen注册Height = 1
         gbln_打印保存 = False
     End Sub
 
@@ -46,7 +49,9 @@ Public Class PrintTests
     ''' <summary>A patient typed into the shown prescription window, with an open point for tomorrow 10 o'clock.</summary>
     Private Shared Function 病历() As Frm_针灸处方
         Dim frm = 针灸系统.My.MyProject.Forms.Frm_针灸处方
-        frm.Show()
+        Using New 对话框应答()
+            frm.Show()
+        End Using
         针灸处方模块.Refresh_针灸处方窗体()
         frm.Txt姓名.Text = "张三"
         frm.Cmb性别.Text = "男"
@@ -66,7 +71,7 @@ Public Class PrintTests
         Return frm
     End Function
 
-    ''' <summary>Runs the print and returns the text of the PDF that cups-pdf writes for it.</summary>
+    ''' <summary>Runs the print and returns the text of the new PDF from cups-pdf that holds the patient's name.</summary>
     Private Shared Function 打印PDF(ByVal 打印 As Action) As String
         Dim str目录 As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim 旧 As New List(Of String)
@@ -76,11 +81,11 @@ Public Class PrintTests
             Threading.Thread.Sleep(500)
             If Not IO.Directory.Exists(str目录) Then Continue For
             For Each strPDF In IO.Directory.GetFiles(str目录, "*.pdf").Except(旧)
-                ' pdftotext fails until the file is complete.
+                ' pdftotext fails until the file is complete; other programs may print meanwhile.
                 Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & strPDF & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
                 Dim str As String = p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
-                If p.ExitCode = 0 AndAlso str.Trim() <> "" Then Return str
+                If p.ExitCode = 0 AndAlso str.Contains("张三") Then Return str
             Next
         Next
         Throw New TimeoutException("no PDF in " & str目录)
@@ -143,14 +148,16 @@ Public Class PrintTests
                                       Using dlg As New 对话框应答(Function(f)
                                                                  If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
                                                                      bln已打印 = True
-                                                                     CType(f, PrintPreviewDialog).Document.Print()
+                                                                     ' A click on the printer button, the first of the dialog's ToolBar under Mono.
+                                                                     Dim tb As ToolBar = f.Controls.OfType(Of ToolBar)().First()
+                                                                     GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, {New ToolBarButtonClickEventArgs(tb.Buttons(0))})
                                                                  End If
                                                                  Return DialogResult.OK
                                                              End Function)
                                           frm.Cmd_打印预览.PerformClick()
                                       End Using
                                   End Sub)
-        For Each s In {"测试中医院", "姓名:张三", "年龄:45岁", "头痛-肝阳上亢", "偏头痛", "合谷(泻法)", "太冲", "留针(置)时间：30分钟", "米字操", "开穴：", "(巳时)开穴:", "第1页"}
+        For Each s In {"测试中医院", "姓名:张三", "年龄:45岁", "头痛-肝阳上亢", "偏头痛", "合谷(泻法)", "太冲", "留针(置)时间：30分钟", "米字操", "开穴：", frm.Lbl开穴显示1.Text.Substring(2), "第1页"}
             Assert.Contains(s, str)
         Next
         无打印错误()

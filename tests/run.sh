@@ -1,17 +1,22 @@
 #!/usr/bin/env bash
-# Installs what is missing (Mono with WinForms, data and SQLite, Xvfb, a CJK font, CUPS with the
-# cups-pdf printer, sqlite3), starts the PDF printer as the default queue, builds all parts and runs
+# Installs what is missing (Mono with WinForms, data, SQLite and CJK encodings, the zh_CN.GBK locale,
+# Xvfb, a CJK font, CUPS with the cups-pdf printer, sqlite3), starts the PDF printer as the default queue, builds all parts and runs
 # the tests under Xvfb with the xunit console runner.
 set -eu
 cd "$(dirname "$0")/.."
 need=()
 for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil libmono-sqlite4.0-cil \
+         libmono-i18n-cjk4.0-cil locales \
          xvfb xauth fonts-wqy-microhei cups-daemon cups-client printer-driver-cups-pdf sqlite3 python3-aiosmtpd; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
   apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y "${need[@]}"
 fi
+# The program's ANSI code page is GBK, as on a Chinese Windows: Mono takes it from the locale.
+locale -a | grep -qix zh_CN.gbk || localedef -i zh_CN -f GBK zh_CN.GBK
+# The mail host Frm邮件 names points at this machine, where the tests start stubs/mail's server.
+grep -q "smtp.163.com" /etc/hosts || echo "127.0.0.1 smtp.163.com" >> /etc/hosts
 pgrep -x cupsd >/dev/null || cupsd
 for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.25; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
@@ -21,7 +26,7 @@ runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 log=$(mktemp)
 rc=0
 # A registry of its own, so the tests start from no saved settings.
-MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
+LANG=zh_CN.GBK LC_ALL=zh_CN.GBK MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
   { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
 exit $rc

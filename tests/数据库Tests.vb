@@ -118,7 +118,8 @@ Public Class 数据库Tests
         End Using
         Assert.Equal(1.5, 查询(m库, "SELECT 费用 FROM [其他治疗（费用）表] WHERE 名称 = '打印费用'").Rows(0)(0))
         Assert.Equal(4, 查询(m库, "SELECT * FROM [其他治疗（费用）表]").Rows.Count)
-        ' No treatment days entered: only the registration and printing fees.
+        ' A new record has no treatment days: only the registration and printing fees.
+        针灸系统.Refresh_针灸处方窗体()
         针灸系统.Sum_费用()
         Assert.Equal("6.50元", 针灸系统.My.MyProject.Forms.Frm_针灸处方.ChuFangJianStatusBar.Items(2).Text)
     End Sub

@@ -20,10 +20,10 @@ L1:
 
     Private Sub Frm_其他治疗费用_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error GoTo L1
-        ' Mono's grid loses rows filled while its new row is pending: no new row during Fill.
+        ' Mono's grid loses rows filled while its new row is pending, and saves an untouched new row:
+        ' rows are added with the navigator's 新添 instead.
         其他治疗_费用_表DataGridView.AllowUserToAddRows = False
         Me.其他治疗_费用_表TableAdapter.Fill(Me.中医适宜技术数据库DataSet._其他治疗_费用_表)
-        其他治疗_费用_表DataGridView.AllowUserToAddRows = True
         Lbl_说明.Text = "费用合计=" & vbCrLf & Space(5) & "挂号费用 + 打印费用 + （针灸费用+开穴+其他治疗1～n费用) * 疗程(天)总数"
 
 

@@ -55,6 +55,31 @@ Err_Handler:
     End Sub
 
     ''' <summary>
+    ''' Mono's preview dialog has a ToolBar whose printer button does nothing, and its preview leaves its own
+    ''' controller on the document. Here that button prints to the printer, as the button of .NET's dialog
+    ''' does (that dialog has a ToolStrip, so nothing is hooked there).
+    ''' </summary>
+    Private Sub Pdlg_打印预览_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Pdlg_打印预览.Shown
+        For Each tb As ToolBar In Pdlg_打印预览.Controls.OfType(Of ToolBar)()
+            RemoveHandler tb.ButtonClick, AddressOf 预览_打印按钮
+            AddHandler tb.ButtonClick, AddressOf 预览_打印按钮
+        Next
+    End Sub
+
+    Private Sub 预览_打印按钮(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        On Error GoTo Err_Handler
+        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then
+            Prt_打印输出.PrintController = New Printing.StandardPrintController
+            Prt_打印输出.Print()
+        End If
+exitsub:
+        Exit Sub
+Err_Handler:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "针灸处方窗体：预览_打印按钮")
+        Resume exitsub
+    End Sub
+
+    ''' <summary>
     ''' The diagnosis-reference printout: m_诊断参考ParagraphsToPrint, then the western-diagnosis pictures.
     ''' Its EndPrint (Frm_____.11.vb) resets the page count and the lists.
     ''' </summary>
@@ -79,35 +104,42 @@ Err_Handler:
         Format.FormatFlags = StringFormatFlags.LineLimit
         Format.Trimming = StringTrimming.Word
         m_PagesPrinted = m_PagesPrinted + 1
-        sngTop = e.MarginBounds.Top
+        ' The page is laid out in points: Mono's PostScript printing places text in points whatever the
+        ' page unit, so the margins (hundredths of an inch) are converted.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rect页 As New RectangleF(e.MarginBounds.Left * 0.72, e.MarginBounds.Top * 0.72, e.MarginBounds.Width * 0.72, e.MarginBounds.Height * 0.72)
+        sngTop = rect页.Top
 
         Using myFont As New Font("宋体", 8, GraphicsUnit.Point)
             For Each str页眉 As String In New String() {mStr_页眉2, mStr_页眉3, mStr_页眉4, mStr_眉脚虚线}
                 If str页眉 <> "" Then
-                    MySizeF = e.Graphics.MeasureString(str页眉, myFont, e.MarginBounds.Width, Format)
-                    e.Graphics.DrawString(str页眉, myFont, Brushes.Black, New RectangleF(e.MarginBounds.Left, sngTop, e.MarginBounds.Width, MySizeF.Height), Format)
+                    MySizeF = e.Graphics.MeasureString(str页眉, myFont, rect页.Width, Format)
+                    e.Graphics.DrawString(str页眉, myFont, Brushes.Black, New RectangleF(rect页.Left, sngTop, rect页.Width, MySizeF.Height), Format)
                     sngTop = sngTop + MySizeF.Height
                 End If
             Next
-            ' Footer: dashed line, the credit line and the page number.
+            ' Footer: dashed line with the page number at its right, then the credit line (up to two lines).
             MySizeF = e.Graphics.MeasureString("页", myFont)
-            sngBottom = e.MarginBounds.Bottom - MySizeF.Height * 2
-            e.Graphics.DrawString(mStr_眉脚虚线, myFont, Brushes.Black, e.MarginBounds.Left, sngBottom, Format)
-            e.Graphics.DrawString(mStr_页眉脚1 & "  第" & m_PagesPrinted & "页", myFont, Brushes.Black, e.MarginBounds.Left, sngBottom + MySizeF.Height, Format)
+            sngBottom = rect页.Bottom - MySizeF.Height * 3
+            e.Graphics.DrawString(mStr_眉脚虚线, myFont, Brushes.Black, rect页.Left, sngBottom, Format)
+            Format.Alignment = StringAlignment.Far
+            e.Graphics.DrawString("第" & m_PagesPrinted & "页", myFont, Brushes.Black, New RectangleF(rect页.Left, sngBottom, rect页.Width, MySizeF.Height), Format)
+            Format.Alignment = StringAlignment.Near
+            e.Graphics.DrawString(mStr_页眉脚1, myFont, Brushes.Black, New RectangleF(rect页.Left, sngBottom + MySizeF.Height, rect页.Width, MySizeF.Height * 2), Format)
         End Using
 
         If m_PagesPrinted = 1 Then
             Format.Alignment = StringAlignment.Center
             Using font1 As New Font("宋体", 28, FontStyle.Bold, GraphicsUnit.Point)
-                MySizeF = e.Graphics.MeasureString(mste_标题, font1, e.MarginBounds.Width, Format)
-                e.Graphics.DrawString(mste_标题, font1, Brushes.Black, New RectangleF(e.MarginBounds.Left, sngTop + MySizeF.Height * 0.2, e.MarginBounds.Width, MySizeF.Height), Format)
+                MySizeF = e.Graphics.MeasureString(mste_标题, font1, rect页.Width, Format)
+                e.Graphics.DrawString(mste_标题, font1, Brushes.Black, New RectangleF(rect页.Left, sngTop + MySizeF.Height * 0.2, rect页.Width, MySizeF.Height), Format)
                 sngTop = sngTop + MySizeF.Height * 1.3
             End Using
             If mstrPrint_编号 <> "" Then
                 Format.Alignment = StringAlignment.Far
                 Using myFont As New Font("宋体", 11, GraphicsUnit.Point)
                     MySizeF = e.Graphics.MeasureString("编号：" & mstrPrint_编号, myFont)
-                    e.Graphics.DrawString("编号：" & mstrPrint_编号, myFont, Brushes.Black, New RectangleF(e.MarginBounds.Left, sngTop, e.MarginBounds.Width, MySizeF.Height), Format)
+                    e.Graphics.DrawString("编号：" & mstrPrint_编号, myFont, Brushes.Black, New RectangleF(rect页.Left, sngTop, rect页.Width, MySizeF.Height), Format)
                     sngTop = sngTop + MySizeF.Height * 1.5
                 End Using
             End If
@@ -125,9 +157,9 @@ Err_Handler:
                 Case Else
                     Format.Alignment = stInfo.String_Alignment
                     Using myFont As New Font("宋体", stInfo.FontSize, GraphicsUnit.Point)
-                        MySizeF = e.Graphics.MeasureString(stInfo.Text, myFont, New SizeF(e.MarginBounds.Width, Math.Max(sngBottom - sngTop, 1)), Format, intChars, intLines)
+                        MySizeF = e.Graphics.MeasureString(stInfo.Text, myFont, New SizeF(rect页.Width, Math.Max(sngBottom - sngTop, 1)), Format, intChars, intLines)
                         If intChars > 0 Then
-                            e.Graphics.DrawString(stInfo.Text.Substring(0, intChars), myFont, Brushes.Black, New RectangleF(e.MarginBounds.Left, sngTop, e.MarginBounds.Width, MySizeF.Height + 1), Format)
+                            e.Graphics.DrawString(stInfo.Text.Substring(0, intChars), myFont, Brushes.Black, New RectangleF(rect页.Left, sngTop, rect页.Width, MySizeF.Height + 1), Format)
                             sngTop = sngTop + MySizeF.Height
                         End If
                     End Using
@@ -152,10 +184,10 @@ Err_Handler:
                 strFile = (CurDir() & "\解剖图片\" & strName & ".bmp").Replace("\", IO.Path.DirectorySeparatorChar)
                 If IO.File.Exists(strFile) Then
                     img = Image.FromFile(strFile)
-                    ' Size in hundredths of an inch, the unit of the page.
-                    sngW = img.Width / img.HorizontalResolution * 100
-                    sngH = img.Height / img.VerticalResolution * 100
-                    sngScale = Math.Min(1, Math.Min(e.MarginBounds.Width / sngW, e.MarginBounds.Height / 2 / sngH))
+                    ' One pixel to a hundredth of an inch (a bitmap may carry no resolution).
+                    sngW = img.Width * 0.72
+                    sngH = img.Height * 0.72
+                    sngScale = Math.Min(1, Math.Min(rect页.Width / sngW, rect页.Height / 2 / sngH))
                     Using myFont As New Font("宋体", 11, GraphicsUnit.Point)
                         MySizeF = e.Graphics.MeasureString(strName, myFont)
                         If sngTop + MySizeF.Height + sngH * sngScale > sngBottom Then
@@ -163,10 +195,10 @@ Err_Handler:
                             e.HasMorePages = True
                             Exit Sub
                         End If
-                        e.Graphics.DrawString(strName, myFont, Brushes.Black, e.MarginBounds.Left, sngTop)
+                        e.Graphics.DrawString(strName, myFont, Brushes.Black, rect页.Left, sngTop)
                         sngTop = sngTop + MySizeF.Height
                     End Using
-                    e.Graphics.DrawImage(img, e.MarginBounds.Left, sngTop, sngW * sngScale, sngH * sngScale)
+                    e.Graphics.DrawImage(img, rect页.Left, sngTop, sngW * sngScale, sngH * sngScale)
                     sngTop = sngTop + sngH * sngScale
                     img.Dispose()
                 End If
