@@ -237,7 +237,10 @@ Public Class ResourcesTests
         Do Until IO.Directory.Exists(IO.Path.Combine(str根, "stubs"))
             str根 = IO.Path.GetDirectoryName(str根.TrimEnd(IO.Path.DirectorySeparatorChar))
         Loop
-        Using 服务器 As Diagnostics.Process = Diagnostics.Process.Start("/usr/bin/python3", """" & IO.Path.Combine(str根, "stubs", "mail", "邮件服务器.py") & """ """ & str邮件 & """")
+        Dim psi As New Diagnostics.ProcessStartInfo("/usr/bin/python3", """" & IO.Path.Combine(str根, "stubs", "mail", "邮件服务器.py") & """ """ & str邮件 & """") With {.UseShellExecute = False}
+        ' Mono hands the arguments on in UTF-8, whatever the program's locale.
+        psi.EnvironmentVariables("LC_ALL") = "C.UTF-8"
+        Using 服务器 As Diagnostics.Process = Diagnostics.Process.Start(psi)
             Try
                 Assert.True(等待(Function()
                                    Try

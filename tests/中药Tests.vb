@@ -86,7 +86,7 @@ Public Class 中药Tests
             Threading.Thread.Sleep(500)
             If Not IO.Directory.Exists(str目录) Then Continue For
             For Each strPDF In IO.Directory.GetFiles(str目录, "*.pdf").Except(旧)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & strPDF & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & strPDF & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8})
                 str = p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
                 If p.ExitCode <> 0 OrElse str.Trim() = "" Then str = Nothing

@@ -69,6 +69,8 @@ Err_Handler:
     Private Sub 预览_打印按钮(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
         On Error GoTo Err_Handler
         If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then
+            ' Sending the preview to the printer saves the record (BeginPrint, Pdlg_打印预览_保存).
+            gbln_打印保存 = True
             Prt_打印输出.PrintController = New Printing.StandardPrintController
             Prt_打印输出.Print()
         End If
