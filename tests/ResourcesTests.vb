@@ -15,7 +15,7 @@ Public Class ResourcesTests
     Private m程序 As 针灸系统.MDI_针灸
 
     Public Sub New()
-        Dim strOut As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim strOut As String = 测试目录
         For Each str文件 As String In {"icoMDI.ico", "耳穴.rtf", "特殊检查.rtf", "X检查.rtf", "穴位歌.rtf", "针灸手册.rtf", "宣传文本.Txt", "随手笔记\笔记.txt", "解剖图片\空白1.bmp", "解剖图片\空白2.bmp"}
             str文件 = str文件.Replace("\", IO.Path.DirectorySeparatorChar)
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.Combine(m目录, str文件)))
@@ -61,7 +61,7 @@ Public Class ResourcesTests
     End Sub
 
     Private Shared Sub 新数据库(ByVal str文件 As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "中医适宜技术数据库.sql")), cn)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(测试目录, "中医适宜技术数据库.sql")), cn)
             cn.Open()
             cmd.ExecuteNonQuery()
         End Using
@@ -233,7 +233,7 @@ Public Class ResourcesTests
 
         ' The mail stand-in (stubs/mail) on 127.0.0.1:25; /etc/hosts points the code's host there.
         Dim str邮件 As String = IO.Path.Combine(m目录, "邮件")
-        Dim str根 As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim str根 As String = 测试目录
         Do Until IO.Directory.Exists(IO.Path.Combine(str根, "stubs"))
             str根 = IO.Path.GetDirectoryName(str根.TrimEnd(IO.Path.DirectorySeparatorChar))
         Loop

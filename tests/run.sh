@@ -26,7 +26,7 @@ runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 log=$(mktemp)
 rc=0
 # A registry of its own, so the tests start from no saved settings.
-LANG=zh_CN.GBK LC_ALL=zh_CN.GBK MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll 2>&1 | tee "$log" || rc=$?
+LANG=zh_CN.GBK LC_ALL=zh_CN.GBK MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain 2>&1 | tee "$log" || rc=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
   { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
 exit $rc

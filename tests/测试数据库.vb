@@ -1,12 +1,14 @@
 ' Test helper: a fresh, empty database made from 001's schema script in a folder of its own, which is
 ' also |DataDirectory|, with con_string pointed at it.
 Public Module 测试数据库
+    ''' <summary>The folder of the test assembly and of what the build copies beside it.</summary>
+    Public ReadOnly 测试目录 As String = IO.Path.GetDirectoryName(GetType(测试数据库).Assembly.Location)
 
     Public Function 新数据库() As String
         Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸测试_" & Guid.NewGuid().ToString("N"))
         Dim str文件 As String = IO.Path.Combine(IO.Directory.CreateDirectory(str目录).FullName, "中医适宜技术数据库.mdb")
         AppDomain.CurrentDomain.SetData("DataDirectory", str目录)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "中医适宜技术数据库.sql")), cn)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(测试目录, "中医适宜技术数据库.sql")), cn)
             cn.Open()
             cmd.ExecuteNonQuery()
         End Using
