@@ -21,7 +21,7 @@ Public Class ResourcesTests
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.Combine(m目录, str文件)))
             IO.File.Copy(IO.Path.Combine(strOut, str文件), IO.Path.Combine(m目录, str文件))
         Next
-        新数据库(IO.Path.Combine(m目录, "中医适宜技术数据库.mdb"))
+        建库(IO.Path.Combine(m目录, "中医适宜技术数据库.mdb"))
         AppDomain.CurrentDomain.SetData("DataDirectory", m目录)
         ChDir(m目录)
         If IO.Directory.Exists(m个人 & ".测试前") Then
@@ -58,13 +58,6 @@ Public Class ResourcesTests
         Dim str原 As String = GetSetting(应用, str节, str名, vbNullChar)
         m原设置.Add({str节, str名, If(str原 = vbNullChar, Nothing, str原)})
         SaveSetting(应用, str节, str名, str值)
-    End Sub
-
-    Private Shared Sub 新数据库(ByVal str文件 As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(测试目录, "中医适宜技术数据库.sql")), cn)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
     End Sub
 
     ''' <summary>Starts the program as My.Application does: the main form's default instance is shown.</summary>
@@ -144,7 +137,7 @@ Public Class ResourcesTests
     Public Sub 数据库备份_关闭时按日期复制()
         ' The personal database in My Documents\针灸系统 is the one in use; on close it is copied into a dated folder.
         IO.Directory.CreateDirectory(m个人)
-        新数据库(IO.Path.Combine(m个人, "中医适宜技术数据库.mdb"))
+        建库(IO.Path.Combine(m个人, "中医适宜技术数据库.mdb"))
         Dim str备份 As String = IO.Path.Combine(m目录, "备份")
         IO.Directory.CreateDirectory(str备份)
         设置(注册, "mdb_备份地址", str备份)

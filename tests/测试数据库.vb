@@ -8,13 +8,18 @@ Public Module 测试数据库
         Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸测试_" & Guid.NewGuid().ToString("N"))
         Dim str文件 As String = IO.Path.Combine(IO.Directory.CreateDirectory(str目录).FullName, "中医适宜技术数据库.mdb")
         AppDomain.CurrentDomain.SetData("DataDirectory", str目录)
+        建库(str文件)
+        针灸系统.Module_Const.con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str文件 & ";Jet OLEDB:Database password=;Persist Security Info=True"
+        Return str文件
+    End Function
+
+    ''' <summary>An empty database from the schema script at that path.</summary>
+    Public Sub 建库(ByVal str文件 As String)
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), cmd As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(测试目录, "中医适宜技术数据库.sql")), cn)
             cn.Open()
             cmd.ExecuteNonQuery()
         End Using
-        针灸系统.Module_Const.con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str文件 & ";Jet OLEDB:Database password=;Persist Security Info=True"
-        Return str文件
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Runs SQL on the test database directly, to set up rows or read back what the program wrote.
