@@ -309,4 +309,32 @@ Public Class PrescriptionTests
         G_Structure_病历处方_数据()
         Assert.Equal("12.50", New String(g_Structure_病历处方.费用))
     End Sub
+    <Fact>
+    Public Sub 更多列表_单击回传穴位方法()
+        Dim frm = 打开窗体()
+        Dim arr穴位() As String = {"合谷", "太冲", "足三里", "内关", "曲池", "三阴交", "百会", "风池"}
+        Using dlg As New 对话框应答()
+            For i As Integer = 0 To 7
+                输入(CType(frm.Controls.Find("Cmb穴位" & (i + 1), True)(0), ComboBox), arr穴位(i))
+            Next
+            输入(frm.Cmb方法1, "泻法")
+            单击(frm.Cmd更多_针灸处方)
+            输入(frm.Cmb穴位1, "列缺")
+            单击(frm.Cmd添加_针灸处方)
+            Assert.Equal(9, frm.Listbox_穴位方法.Items.Count)
+            Dim 单击列表 = Sub(str As String)
+                           frm.Listbox_穴位方法.SelectedItem = str
+                           GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.Listbox_穴位方法, {EventArgs.Empty})
+                       End Sub
+            ' More entries than rows: the clicked one goes back to row 1.
+            单击列表("合谷*泻法")
+            Assert.Equal({"合谷", "泻法"}, {frm.Cmb穴位1.Text, frm.Cmb方法1.Text})
+            Assert.Equal(8, frm.Listbox_穴位方法.Items.Count)
+            ' Eight left: all go back to the eight rows.
+            单击列表("百会")
+            Assert.Equal({"太冲", "足三里", "内关", "曲池", "三阴交", "百会", "风池", "列缺"}, {frm.Cmb穴位1.Text, frm.Cmb穴位2.Text, frm.Cmb穴位3.Text, frm.Cmb穴位4.Text, frm.Cmb穴位5.Text, frm.Cmb穴位6.Text, frm.Cmb穴位7.Text, frm.Cmb穴位8.Text})
+            Assert.Equal(0, gCln_穴位_更多.Count)
+            Assert.False(frm.Listbox_穴位方法.Visible)
+        End Using
+    End Sub
 End Class

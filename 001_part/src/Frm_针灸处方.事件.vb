@@ -487,4 +487,110 @@ Err_Handle:
         Resume Exit_Handle
     End Sub
 
+#Region "更多 list clicks"
+    ' As Listbox_其他治疗_Click: with no more entries than rows, all go back to the rows by position;
+    ' otherwise the clicked one goes to row 1 and leaves the list and its collections.
+    Private Sub Listbox_中医诊断_Click(sender As Object, e As EventArgs) Handles Listbox_中医诊断.Click
+        On Error GoTo err_
+        Dim str As String = Listbox_中医诊断.SelectedItem
+        If str <> "" Then
+            If Listbox_中医诊断.Items.Count <= 3 Then
+                Dim arr诊断() As ComboBox = {Cmb中医诊断1, Cmb中医诊断2, Cmb中医诊断3}
+                Dim arr辩证() As ComboBox = {ComboBox辩证1, ComboBox辩证2, ComboBox辩证3}
+                For i As Integer = 1 To gCln_中医诊断辩证_更多.Count
+                    arr诊断(i - 1).Text = Split(gCln_中医诊断辩证_更多(i), "-")(0)
+                    arr辩证(i - 1).Text = Split(gCln_中医诊断辩证_更多(i), "-")(1)
+                Next
+                Cmb中医诊断2.Visible = True
+                Cmb中医诊断3.Visible = True
+                ComboBox辩证2.Visible = True
+                ComboBox辩证3.Visible = True
+                Listbox_中医诊断.Visible = False
+                Cmd更多_中医诊断.Visible = True
+                Cmd添加_中医诊断.Visible = False
+                gCln_中医诊断辩证_更多.Clear()
+                Listbox_中医诊断.Items.Clear()
+            Else
+                Cmb中医诊断1.Text = Split(str, "-")(0)
+                ComboBox辩证1.Text = Split(str, "-")(1)
+                gCln_中医诊断辩证_更多.Remove(str)
+                Listbox_中医诊断.Items.Remove(str)
+            End If
+        End If
+exit_:
+        Exit Sub
+err_:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "针灸处方窗体：Listbox_中医诊断_Click")
+        Resume exit_
+    End Sub
+
+    Private Sub Listbox_西医诊断_Click(sender As Object, e As EventArgs) Handles Listbox_西医诊断.Click
+        On Error GoTo err_
+        Dim str As String = Listbox_西医诊断.SelectedItem
+        If str <> "" Then
+            If Listbox_西医诊断.Items.Count <= 3 Then
+                Dim arr诊断() As ComboBox = {Cmb西医诊断1, Cmb西医诊断2, Cmb西医诊断3}
+                For i As Integer = 1 To gCln_西医诊断_更多.Count
+                    arr诊断(i - 1).Text = gCln_西医诊断_更多(i)
+                Next
+                Cmb西医诊断2.Visible = True
+                Cmb西医诊断3.Visible = True
+                Listbox_西医诊断.Visible = False
+                Cmd更多_西医诊断.Visible = True
+                Cmd添加_西医诊断.Visible = False
+                gCln_西医诊断_更多.Clear()
+                Listbox_西医诊断.Items.Clear()
+            Else
+                Cmb西医诊断1.Text = str
+                gCln_西医诊断_更多.Remove(str)
+                Listbox_西医诊断.Items.Remove(str)
+            End If
+        End If
+exit_:
+        Exit Sub
+err_:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "针灸处方窗体：Listbox_西医诊断_Click")
+        Resume exit_
+    End Sub
+
+    ''' <summary>
+    ''' Entries are "穴位*方法" or the point alone; both collections are keyed by the point.
+    ''' </summary>
+    Private Sub Listbox_穴位方法_Click(sender As Object, e As EventArgs) Handles Listbox_穴位方法.Click
+        On Error GoTo err_
+        Dim str As String = Listbox_穴位方法.SelectedItem
+        If str <> "" Then
+            Dim arr穴位() As ComboBox = {Cmb穴位1, Cmb穴位2, Cmb穴位3, Cmb穴位4, Cmb穴位5, Cmb穴位6, Cmb穴位7, Cmb穴位8}
+            Dim arr方法() As ComboBox = {Cmb方法1, Cmb方法2, Cmb方法3, Cmb方法4, Cmb方法5, Cmb方法6, Cmb方法7, Cmb方法8}
+            If Listbox_穴位方法.Items.Count <= 8 Then
+                For i As Integer = 0 To 7
+                    If i < gCln_穴位_更多.Count Then
+                        arr穴位(i).Text = gCln_穴位_更多(i + 1)
+                        arr方法(i).Text = gCln_方法_更多(i + 1)
+                    End If
+                    arr穴位(i).Visible = True
+                    arr方法(i).Visible = True
+                Next
+                Listbox_穴位方法.Visible = False
+                Cmd更多_针灸处方.Visible = True
+                Cmd添加_针灸处方.Visible = False
+                gCln_穴位_更多.Clear()
+                gCln_方法_更多.Clear()
+                Listbox_穴位方法.Items.Clear()
+            Else
+                Dim str穴位 As String = Split(str, "*")(0)
+                Cmb穴位1.Text = str穴位
+                Cmb方法1.Text = gCln_方法_更多(str穴位)
+                gCln_穴位_更多.Remove(str穴位)
+                gCln_方法_更多.Remove(str穴位)
+                Listbox_穴位方法.Items.Remove(str)
+            End If
+        End If
+exit_:
+        Exit Sub
+err_:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "针灸处方窗体：Listbox_穴位方法_Click")
+        Resume exit_
+    End Sub
+#End Region
 End Class
