@@ -5,8 +5,6 @@
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
-        Implements IDisposable
-
         Public Property ConnectionString As String
         Friend Sqlite As Mono.Data.Sqlite.SqliteConnection
 
@@ -48,10 +46,6 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             If Sqlite IsNot Nothing Then Sqlite.Dispose()
             Sqlite = Nothing
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
         End Sub
     End Class
 
