@@ -51,8 +51,8 @@ Partial Module 针灸处方模块
                     For i As Integer = 1 To .中医诊断.Count - 1
                         ' Each value is also its own key, so a repeated diagnosis makes Add fail
                         ' and ends the import at err_.
-                        gCln_中医诊断辩证_更多.Add(.中医诊断(i), .中医诊断(i))
-                        Frm_针灸处方.Listbox_中医诊断.Items.Add(.中医诊断(i))
+                        gCln_中医诊断辩证_更多.Add(.中医诊断(i) & "-" & .辩证(i), .中医诊断(i) & "-" & .辩证(i))
+                        Frm_针灸处方.Listbox_中医诊断.Items.Add(.中医诊断(i) & "-" & .辩证(i))
                     Next
                     With Frm_针灸处方
                         .Controls.Add(.Listbox_中医诊断)
@@ -375,8 +375,8 @@ Partial Module 针灸处方模块
                 '*********中医诊断********************
                 If .中医诊断.Count - 1 > 3 Then
                     For i As Integer = 1 To .中医诊断.Count - 1
-                        gCln_中医诊断辩证_更多.Add(.中医诊断(i), .中医诊断(i))
-                        Frm_针灸处方.Listbox_中医诊断.Items.Add(.中医诊断(i))
+                        gCln_中医诊断辩证_更多.Add(.中医诊断(i) & "-", .中医诊断(i) & "-")
+                        Frm_针灸处方.Listbox_中医诊断.Items.Add(.中医诊断(i) & "-")
                     Next
                     With Frm_针灸处方
                         .Controls.Add(.Listbox_中医诊断)

@@ -42,6 +42,7 @@ Partial Module 针灸处方模块
                             Else
                                 Str_Return = Space(20) & Trim(Str_病名_参数) & vbCrLf & Str_GeneralValue & vbCrLf & Space(4) & "<自>" & Str_处方参考 & vbCrLf
                             End If
+                            Exit For
                         Else
                             If Str_GeneralValue = "" Then
                                 Str_Return = ""
@@ -71,6 +72,7 @@ Partial Module 针灸处方模块
                             Else
                                 Str_Return = Space(20) & Trim(Str_病名_参数) & vbCrLf & Str_GeneralValue & vbCrLf & Space(4) & "<自>" & Str_其他治疗 & vbCrLf
                             End If
+                            Exit For
                         Else
                             If Str_GeneralValue = "" Then
                                 Str_Return = ""
@@ -103,6 +105,7 @@ Partial Module 针灸处方模块
                             Else
                                 Str_Return = Trim(Str_GeneralValue) & Space(20) & Trim(Str_病名_参数) & vbCrLf & Space(4) & "<自>" & Str_操作 & vbCrLf
                             End If
+                            Exit For
                         Else
                             If Str_GeneralValue = "" Then
                                 Str_Return = ""
@@ -138,6 +141,7 @@ Partial Module 针灸处方模块
                             Else
                                 Str_Return = Str_GeneralValue & vbCrLf & Space(4) & "<自>" & Str_医嘱 & vbCrLf
                             End If
+                            Exit For
                         Else
                             If Trim(Str_GeneralValue) = "" Then
                                 Str_Return = ""
@@ -168,6 +172,7 @@ Partial Module 针灸处方模块
                                 Else
                                     Str_Return = Str_GeneralValue & vbCrLf & Space(4) & "<自>" & Str_知识介绍 & vbCrLf
                                 End If
+                                Exit For
                             Else
                                 If Str_GeneralValue = "" Then
                                     Str_Return = ""

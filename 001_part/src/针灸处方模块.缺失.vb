@@ -66,7 +66,7 @@ Partial Module 针灸处方模块
             Next
             .Cmb功能锻炼.Text = ""
             .Cmb功能锻炼.DropDownStyle = ComboBoxStyle.DropDown
-            For Each r As Object In .CheckedListBox功能锻炼.CheckedIndices
+            For r As Integer = 0 To .CheckedListBox功能锻炼.Items.Count - 1
                 .CheckedListBox功能锻炼.SetItemChecked(r, False)
             Next
             .CheckedListBox功能锻炼.Visible = False

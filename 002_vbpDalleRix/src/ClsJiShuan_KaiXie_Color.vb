@@ -36,9 +36,9 @@ Public Class ClsJiShuan_KaiXie_Color
 
         If garr时辰_int日期 = 1 Or garr时辰_int日期 = 2 Or garr时辰_int日期 = 3 Then
             ' #1/2/0001# is the midnight after the default date, so this tests for a start at or
-            ' after 18:44. Such a 子, 丑 or 寅 period is labelled with the next day's stem and "时+".
+            ' after 18:44. Such a 子, 丑 or 寅 period takes its point from the next day's stem and is labelled "时+".
             If #6:44:00 PM# <= mdtm_StartTime And mdtm_StartTime <= #1/2/0001# Then
-                G通用开穴 = Format(dtmKXDate, "yyyy年M月d日") & "(" & myclsi穴位_干支.Gstr开穴干支(int60 + 1) & "日)" & G地支_时区Time_时辰StartTime(dtm时区) & "(" & gstr时辰 & "时+)开穴: " & myclsi穴位_干支.G开穴穴位(Left(myclsi穴位_干支.Gstr开穴干支(int60), 1), gstr时辰)
+                G通用开穴 = Format(dtmKXDate, "yyyy年M月d日") & "(" & myclsi穴位_干支.Gstr开穴干支(int60) & "日)" & G地支_时区Time_时辰StartTime(dtm时区) & "(" & gstr时辰 & "时+)开穴: " & myclsi穴位_干支.G开穴穴位(Left(myclsi穴位_干支.Gstr开穴干支((int60 + 1) Mod 60), 1), gstr时辰)
             Else
                 G通用开穴 = Format(dtmKXDate, "yyyy年M月d日") & "(" & myclsi穴位_干支.Gstr开穴干支(int60) & "日)" & G地支_时区Time_时辰StartTime(dtm时区) & "(" & gstr时辰 & "时)开穴: " & myclsi穴位_干支.G开穴穴位(Left(myclsi穴位_干支.Gstr开穴干支(int60), 1), gstr时辰)
             End If
@@ -93,7 +93,7 @@ Err_Renamed:
             If Today <= Now And Now < DateAdd(DateInterval.Minute, 1124, Today) Then
                 GNow开穴 = myclsi穴位_干支.G开穴穴位(strNow开穴, gstr时辰) & "(" & strNow开穴 & "日" & gstr时辰 & "时)*"
             Else
-                str当天开穴 = Left(myclsi穴位_干支.Gstr开穴干支(int60 + 1), 1)
+                str当天开穴 = Left(myclsi穴位_干支.Gstr开穴干支((int60 + 1) Mod 60), 1)
                 GNow开穴 = myclsi穴位_干支.G开穴穴位(str当天开穴, gstr时辰) & "(当前:" & strNow开穴 & "日 → 开穴:" & str当天开穴 & "日" & gstr时辰 & "时)*"
             End If
         ElseIf garr时辰_int日期 = 12 Or garr时辰_int日期 = 11 Or garr时辰_int日期 = 10 Then
