@@ -76,7 +76,7 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub 病名资料_缺知识介绍不保存_补全后保存到数据库()
+    Public Sub 病名资料_保存到数据库()
         Dim str文件 As String = 新数据库()
         Dim frm As New Frm病名资料
         frm.Show()
@@ -85,11 +85,9 @@ Public Class FormsTests
             Dim row As DataRowView = frm.自定义疾病资料表BindingSource.Current
             row("病名") = "测试病"
             row("处方参考") = "合谷"
-            frm.自定义疾病资料表BindingNavigatorSaveItem.PerformClick()
-            Assert.Equal(0, 查询(str文件, "SELECT * FROM 自定义疾病资料表").Rows.Count)
             row("知识介绍") = "测试病的知识介绍"
             frm.自定义疾病资料表BindingNavigatorSaveItem.PerformClick()
-            Assert.Equal({"病名、知识介绍两栏为必须，因为缺少，保存失败。", "保存操作已经完成，即将关闭窗体。"}, dlg.消息)
+            Assert.Equal({"保存操作已经完成，即将关闭窗体。"}, dlg.消息)
         End Using
         Dim tbl As DataTable = 查询(str文件, "SELECT 病名, 处方参考, 知识介绍 FROM 自定义疾病资料表")
         Assert.Equal({"测试病", "合谷", "测试病的知识介绍"}, tbl.Rows(0).ItemArray)
@@ -98,7 +96,16 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub 数据库查询_按姓名查找并导入处方窗体()
+    Public Sub 病名资料_参考文本找到每一行_不只最后一行()
+        Dim str文件 As String = 新数据库()
+        查询(str文件, "INSERT INTO 自定义疾病资料表 (病名, 处方参考, 知识介绍) VALUES ('甲病', '甲病处方', '甲病知识'), ('乙病', '乙病处方', '乙病知识')")
+        Assert.Contains("<自>甲病处方", 针灸处方模块.Str_加载文本_计算("穴位", "甲病"))
+        Assert.Contains("<自>甲病知识", 针灸处方模块.Str_加载文本_计算("鉴别诊断", "甲病"))
+        Assert.Contains("<自>乙病知识", 针灸处方模块.Str_加载文本_计算("鉴别诊断", "乙病"))
+    End Sub
+
+    <Fact>
+    Public Sub 数据库查询_移到病历并导入处方窗体()
         新数据库()
         Dim dlg As New 对话框应答()
         Dim frm处方 As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
@@ -115,8 +122,7 @@ Public Class FormsTests
         针灸处方模块.Refresh_针灸处方窗体()
         Dim frm As Frm数据库查询 = Global.针灸系统.My.MyProject.Forms.Frm数据库查询
         frm.Show()
-        frm.Txt姓名.Text = "李四"
-        frm.Btn查找.PerformClick()
+        frm.BindingNavigatorMoveNextItem.PerformClick()
         Assert.Equal("2", frm.病历处方表BindingNavigator.PositionItem.Text)
         frm.Btn导入.PerformClick()
         Assert.Equal("李四", frm处方.Txt姓名.Text)

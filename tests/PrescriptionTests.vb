@@ -148,8 +148,11 @@ Public Class PrescriptionTests
             单击(frm.Cmd更多_其他治疗)
             输入(frm.Txt时1, "9")
             Assert.Equal(4, gCln_其他治疗_更多.Count)
+            frm.CheckedListBox功能锻炼.SetItemChecked(0, True)
+            frm.CheckedListBox功能锻炼.SetItemChecked(2, True)
 
             单击(frm.Cmd_新建病历)
+            Assert.Empty(frm.CheckedListBox功能锻炼.CheckedItems)
             Assert.Equal("", frm.Txt姓名.Text)
             Assert.Equal("", frm.Txt天1.Text)
             Assert.Equal("", frm.Lbl开穴显示1.Text)
@@ -206,6 +209,35 @@ Public Class PrescriptionTests
             frm.Close()
             frm.Dispose()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub 导入病历_中医诊断多于三个_列表保留辩证()
+        Dim frm = 打开窗体()
+        Using dlg As New 对话框应答()
+            For Each i As Integer In {1, 2, 3}
+                输入(CType(frm.Controls.Find("Cmb中医诊断" & i, True)(0), ComboBox), {"腰痛", "痹证", "头痛"}(i - 1))
+                输入(CType(frm.Controls.Find("ComboBox辩证" & i, True)(0), ComboBox), {"瘀血腰痛", "痛痹", "肝阳头痛"}(i - 1))
+            Next
+            单击(frm.Cmd更多_中医诊断)
+            输入(frm.Cmb中医诊断1, "眩晕")
+            输入(frm.ComboBox辩证1, "痰湿中阻")
+            单击(frm.Cmd添加_中医诊断)
+            G_Structure_病历处方_数据()
+            单击(frm.Cmd_新建病历)
+            Try
+                g_Structure_bln病历处方_新 = True
+                G_Structure_病历处方_导入()
+                Assert.Equal({"腰痛-瘀血腰痛", "痹证-痛痹", "头痛-肝阳头痛", "眩晕-痰湿中阻"}, frm.Listbox_中医诊断.Items.Cast(Of String))
+                ' Saved again, each entry keeps its syndrome.
+                G_Structure_病历处方_数据()
+                Assert.Equal({"瘀血腰痛", "痛痹", "肝阳头痛", "痰湿中阻"}, g_Structure_病历处方.辩证.Skip(1))
+                Assert.Empty(dlg.消息)
+            Finally
+                frm.Close()
+                frm.Dispose()
+            End Try
+        End Using
     End Sub
 
     <Fact>
@@ -276,14 +308,6 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub 计算编号_当天第二份病历_序号为2()
-        m库 = 新数据库()
-        查询(m库, "INSERT INTO 病历处方表 (编号, 姓名) VALUES ('" & Format(Today, "yyMMdd") & "000001001', '甲')")
-        ' Row count + 1, then the sequence of the day: one record today already, so this is the second.
-        Assert.Equal("编号:" & Format(Today, "yyMMdd") & "000002002", 计算编号())
-    End Sub
-
-    <Fact>
     Public Sub 数据库保存_未计费用的病历_费用记0()
         Dim frm = 打开窗体()
         ' Only a name and a diagnosis: nothing has run Sum_费用, so the fee in the status bar is empty.
@@ -336,5 +360,15 @@ Public Class PrescriptionTests
             Assert.Equal(0, gCln_穴位_更多.Count)
             Assert.False(frm.Listbox_穴位方法.Visible)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub 当前开穴_定时刷新标题()
+        Dim frm = 打开窗体()
+        frm.lblNow开穴.Text = ""
+        GetType(Frm_针灸处方).GetMethod("TimNow开穴_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.TimNow开穴, EventArgs.Empty})
+        Assert.Equal("当前开穴：" & myclsKaiXie_Color.GNow开穴(), frm.lblNow开穴.Text)
+        ' A point, then the stem and the period of this hour.
+        Assert.Matches("^当前开穴：[^(]+\(.*日" & myclsKaiXie_Color.gstr时辰 & "时\)\*$", frm.lblNow开穴.Text)
     End Sub
 End Class

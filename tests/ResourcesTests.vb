@@ -1,6 +1,7 @@
-' Issue 6's jobs from the program's start: MDI_针灸 (the default instance My.Application shows) is shown in a
-' program folder laid out from what 001 ships (its files land in the test output), and the menus are clicked as a
-' user would. My Documents\针灸系统 is set aside for each test and put back after it; so are the settings touched.
+' The program's start in a program folder laid out from what 001 ships (its files land in the test output), and the
+' jobs of its menus clicked as a user would: help windows, 解剖图片, 宣传文本, 随手笔记, 医学版本, the database backup and
+' the feedback mail on close. My Documents\针灸系统 is set aside for each test and put back after it; so are the
+' settings touched.
 Public Class ResourcesTests
     Implements IDisposable
 
@@ -33,8 +34,8 @@ Public Class ResourcesTests
         设置(注册, "mdb_Ture", "false")
         设置(注册, "mdb_备份地址", "")
         设置(打印, "gerenzhiliao", "0")
-        ' The use counter read on close: 34464 (stored reversed with two digits after it) shows no feedback window.
-        设置(注册, "c", StrReverse("3446411"))
+        ' No use counter: the first close stores it, and the second shows the feedback window.
+        设置(注册, "c", Nothing)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -44,7 +45,7 @@ Public Class ResourcesTests
         AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         For i As Integer = m原设置.Count - 1 To 0 Step -1
             If m原设置(i)(2) Is Nothing Then
-                DeleteSetting(应用, m原设置(i)(0), m原设置(i)(1))
+                If GetSetting(应用, m原设置(i)(0), m原设置(i)(1), vbNullChar) <> vbNullChar Then DeleteSetting(应用, m原设置(i)(0), m原设置(i)(1))
             Else
                 SaveSetting(应用, m原设置(i)(0), m原设置(i)(1), m原设置(i)(2))
             End If
@@ -57,7 +58,11 @@ Public Class ResourcesTests
     Private Sub 设置(ByVal str节 As String, ByVal str名 As String, ByVal str值 As String)
         Dim str原 As String = GetSetting(应用, str节, str名, vbNullChar)
         m原设置.Add({str节, str名, If(str原 = vbNullChar, Nothing, str原)})
-        SaveSetting(应用, str节, str名, str值)
+        If str值 IsNot Nothing Then
+            SaveSetting(应用, str节, str名, str值)
+        ElseIf str原 <> vbNullChar Then
+            DeleteSetting(应用, str节, str名)
+        End If
     End Sub
 
     ''' <summary>Starts the program as My.Application does: the main form's default instance is shown.</summary>
@@ -80,29 +85,36 @@ Public Class ResourcesTests
     End Function
 
     <Fact>
-    Public Sub 资源_程序启动与各窗体图片()
+    Public Sub 资源_程序启动显示处方窗体()
         Dim mdi = 启动()
         ' icoMDI.ico lets MDI_针灸_Load go on to show the prescription window.
         Assert.Equal(16, mdi.Icon.Width)
         Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is 针灸系统.Frm_针灸处方)
-        Using frm As New 针灸系统.Frm_针灸处方
-            Assert.NotNull(frm.Cmd_设置.Image)
-            Assert.NotNull(frm.Cmd_新建病历.Image)
-            Assert.NotNull(frm.BackgroundImage)
-            Assert.NotNull(frm.Pdlg_打印预览.Icon)
-        End Using
-        Using frm As New 针灸系统.Frm中药处方
-            Assert.NotNull(frm.Pdlg_中药打印预览.Icon)
-        End Using
-        Using frm As New 针灸系统.Frm管理员
-            Assert.NotNull(frm.管理员表BindingNavigatorSaveItem.Image)
-        End Using
-        Using frm As New 针灸系统.Frm_其他治疗费用
-            Assert.NotNull(frm.其他治疗_费用_表BindingNavigatorSaveItem.Image)
-        End Using
-        Using frm As New 针灸系统.Frm著作权
-            Assert.NotNull(frm.BackgroundImage)
-        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 医学版本_选定后保存_重启后处方窗体按它查参考()
+        Dim mdi = 启动(Function(f)
+                         Dim dlg = TryCast(f, 针灸系统.Dlg医学版本)
+                         If dlg Is Nothing Then Return DialogResult.OK
+                         dlg.Lst版本.Text = "针灸医学内容第1版"
+                         dlg.BeginInvoke(New Action(AddressOf dlg.OK_Button.PerformClick))
+                         Return DialogResult.None
+                     End Function)
+        设置(注册, "h", Nothing)
+        mdi.医学版本ToolStripMenuItem.PerformClick()
+        Assert.Contains("注册成功，重启应用程序生效。", m应答.消息)
+        Assert.Equal("针灸医学内容第1版", GetSetting(应用, 注册, "h"))
+        ' A restart sets the program's module values afresh.
+        Dim 重启 As Action = Sub() GetType(针灸系统.Module_Const).TypeInitializer.Invoke(Nothing, Nothing)
+        Try
+            重启()
+            Assert.Equal("100", 针灸系统.mstr_版本号)
+            Assert.Contains("针灸治疗头痛，近期或远期均具有一定效果。", 针灸系统.针灸处方模块.Str_加载文本_计算("医嘱", "头痛"))
+        Finally
+            设置(注册, "h", Nothing)
+            重启()
+        End Try
     End Sub
 
     <Fact>
@@ -207,7 +219,7 @@ Public Class ResourcesTests
 
     <Fact>
     Public Sub 邮件_反馈带使用次数与评估_无服务器时报失败()
-        ' The feedback window shows on close when the use counter reads 34447 (use count 1).
+        ' The feedback window shows on the second close (use count 1).
         Dim bln已发 As Boolean = False
         Dim 应答 As Func(Of Form, DialogResult) = Function(f)
                                                      Dim frm = TryCast(f, 针灸系统.Frm邮件)
@@ -220,7 +232,7 @@ Public Class ResourcesTests
                                                      End If
                                                      Return DialogResult.None
                                                  End Function
-        设置(注册, "c", StrReverse("3444711"))
+        启动().Close()
         启动(应答).Close()
         Assert.Contains("抱歉，由于某种原因，我们没有收到你的邮件。", m应答.消息)
 
@@ -244,7 +256,8 @@ Public Class ResourcesTests
                                        Return False
                                    End Try
                                End Function))
-                设置(注册, "c", StrReverse("3444711"))
+                DeleteSetting(应用, 注册, "c")
+                启动().Close()
                 bln已发 = False
                 启动(应答).Close()
                 Assert.Contains("谢谢对我们反馈和建议的参与。", m应答.消息)

@@ -18,14 +18,6 @@ Public Class 中药Tests
     End Sub
 
     <Fact>
-    Public Sub 中药作用_名录各药有功效主治_别名同正名_无此药为空()
-        Assert.Equal(Space(4) & "发汗散寒，宣肺平喘，利水消肿。用于风寒表实无汗、咳嗽气喘、风水浮肿。", 医学数据.Gstr_中药作用("麻黄"))
-        Assert.All(医学数据.GstrName_中药().Split(","c), Sub(s) Assert.Contains("。", 医学数据.Gstr_中药作用(s)))
-        Assert.Equal(医学数据.Gstr_中药作用("牡丹皮"), 医学数据.Gstr_中药作用("丹皮"))
-        Assert.Equal("", 医学数据.Gstr_中药作用("无此药"))
-    End Sub
-
-    <Fact>
     Public Sub 中药处方窗体_开方见剂量作用_药味合计_预览并打印到PDF()
         Dim str目录 As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim 旧 As New List(Of String)

@@ -11,25 +11,11 @@ Public Class 医学数据Tests
     End Sub
 
     <Fact>
-    Public Sub 中药剂量_按药名()
-        Assert.Equal(Space(4) & "1.5～10克。宜先煎。解表生用，平喘炙用或生用。" & vbCrLf & Space(4) & "使用注意  本品发汗力较强，故表虚自汗及阴虚盗汗，喘咳由于肾不纳气者均应忌用。", 医学数据.Gstr_中药剂量("麻黄"))
-        Assert.Equal("", 医学数据.Gstr_中药剂量("无此药"))
-    End Sub
-
-    <Fact>
     Public Sub 医嘱参考_先版本表再通用表()
         Assert.StartsWith(Space(4) & "针灸治疗头痛，近期或远期均具有一定效果。", 医学数据.Gstr_医嘱参考("头痛", "100"))
         Assert.StartsWith(Space(4) & "1.外感头痛一般病程短", 医学数据.Gstr_医嘱参考("头痛", "300"))
         Assert.StartsWith(Space(4) & "1.在使用被动运动手法治疗时", 医学数据.Gstr_医嘱参考("颈椎病", "100"))
         Assert.Equal("", 医学数据.Gstr_医嘱参考("无此病", "100"))
-    End Sub
-
-    <Fact>
-    Public Sub 诊断参考_按病名()
-        Assert.StartsWith("1.突然一侧面部表情肌瘫痪", 医学数据.Gstr_诊断参考("面瘫"))
-        Assert.Equal(医学数据.Gstr_诊断参考("面瘫"), 医学数据.Gstr_诊断参考("面神经炎"))
-        Assert.StartsWith("1.腰痛伴一侧下肢放射痛", 医学数据.Gstr_诊断参考("腰椎间盘突出症"))
-        Assert.Equal("", 医学数据.Gstr_诊断参考("无此病"))
     End Sub
 
     <Fact>

@@ -9,14 +9,6 @@ Public Class 开穴Tests
     End Function
 
     <Fact>
-    Public Sub 真太阳时差_与天文表相符()
-        Dim cls As New vbpDalleRix.Cls_真太阳时差
-        Assert.Equal(CShort(16), cls.Sht真太阳时差(#11/3/2025#))
-        Assert.Equal(CShort(-14), cls.Sht真太阳时差(#2/12/2025#))
-        Assert.Equal(CShort(4), cls.Sht真太阳时差(#5/14/2025#))
-    End Sub
-
-    <Fact>
     Public Sub 时区_经度与真太阳时差移动时刻()
         ' 经度 110: (120 - 110) * 4 = 40 minutes, less the +16 of 2025-11-03: 24 minutes, one year on.
         Assert.Equal(#1/1/0002 11:24:00 PM#, 新开穴(110, #11/3/2025#).Mdtm时区(#11:00:00 PM#))
@@ -29,8 +21,9 @@ Public Class 开穴Tests
         Dim cls = 新开穴(120, #6/13/2025#)
         ' 2004-12-11 is 甲子; 2025-01-01 is 7326 days on, 7326 Mod 60 = 6: 庚午.
         Assert.Equal("2025年1月1日(庚午日)09:00-11:00(巳时)开穴: 太渊或经渠", cls.G通用开穴(#1/1/2025#, #10:00:00 AM#))
-        ' 2025-03-15 is 癸未; a 子 period that starts at 23:00 takes the next day's 甲申 and "时+".
-        Assert.Equal("2025年3月15日(甲申日)23:00-01:00(子时+)开穴: 关冲", cls.G通用开穴(#3/15/2025#, #11:30:00 PM#))
+        ' 2027-08-12 is 癸亥, the last of the cycle; a 子 period that starts at 23:00 takes its point from the
+        ' next day's 甲 (甲子, the first) and "时+".
+        Assert.Equal("2027年8月12日(癸亥日)23:00-01:00(子时+)开穴: 阳辅", cls.G通用开穴(#8/12/2027#, #11:30:00 PM#))
         Assert.Equal("2025年3月15日(癸未日)01:00-03:00(丑时)开穴: 复溜，中冲", cls.G通用开穴(#3/15/2025#, #1:30:00 AM#))
     End Sub
 

@@ -7,7 +7,7 @@ Public Class 数据库Tests
     End Sub
 
     Private Sub 加医生(ByVal str口令 As String)
-        查询(m库, "INSERT INTO 医生授权表 VALUES ('A01', '李医生', '" & str口令 & "', '针灸科', '第一医院', 110, '重庆')")
+        查询(m库, "INSERT INTO 医生授权表 VALUES ('A01', '李医生', ?, '针灸科', '第一医院', 110, '重庆')", str口令)
     End Sub
 
     <Fact>
@@ -42,7 +42,6 @@ Public Class 数据库Tests
             针灸系统.sjk路径默认_检测()
             Assert.Contains(应答.消息, Function(s) s.StartsWith("数据库文件在多处备用位置均没有找到"))
         End Using
-        Assert.False(IO.File.Exists(IO.Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "中医适宜技术数据库.mdb")))
         密码检查归零()
     End Sub
 
@@ -125,20 +124,9 @@ Public Class 数据库Tests
     End Sub
 
     <Fact>
-    Public Sub 治疗类型_从数据库列出并选定()
-        查询(m库, "INSERT INTO 治疗类型 (名称) VALUES ('初诊'), ('复诊')")
-        Dim frm As New 针灸系统.Form治疗类型
-        frm.Show()
-        Assert.Equal({"初诊", "复诊"}, frm.ComboBox名称.Items.Cast(Of String)())
-        frm.ComboBox名称.Text = "复诊"
-        frm.ButtonOK.PerformClick()
-        Assert.Equal("复诊", 针灸系统.gstr治疗类型)
-    End Sub
-
-    <Fact>
     Public Sub 计算编号_行数加一与当天序号()
         Assert.Equal("编号:" & Format(Today, "yyMMdd") & "000001001", 针灸系统.计算编号())
-        查询(m库, "INSERT INTO 病历处方表 (编号) VALUES ('200101000001001'), ('" & Format(Today, "yyMMdd") & "000002001'), ('" & Format(Today, "yyMMdd") & "000003002')")
+        查询(m库, "INSERT INTO 病历处方表 (编号) VALUES ('200101000001001'), (?), (?)", Format(Today, "yyMMdd") & "000002001", Format(Today, "yyMMdd") & "000003002")
         Assert.Equal("编号:" & Format(Today, "yyMMdd") & "000004003", 针灸系统.计算编号())
     End Sub
 

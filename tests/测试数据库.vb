@@ -22,11 +22,15 @@ Public Module 测试数据库
     End Sub
 
     ''' <summary>
-    ''' Runs SQL on the test database directly, to set up rows or read back what the program wrote.
+    ''' Runs SQL on the test database directly, to set up rows or read back what the program wrote; each ?
+    ''' takes the next value.
     ''' </summary>
-    Public Function 查询(ByVal str文件 As String, ByVal strSQL As String) As DataTable
+    Public Function 查询(ByVal str文件 As String, ByVal strSQL As String, ParamArray 值() As Object) As DataTable
         Dim tbl As New DataTable
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & str文件), da As New Mono.Data.Sqlite.SqliteDataAdapter(strSQL, cn)
+            For Each obj As Object In 值
+                da.SelectCommand.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter() With {.Value = obj})
+            Next
             da.Fill(tbl)
         End Using
         Return tbl

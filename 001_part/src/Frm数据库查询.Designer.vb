@@ -30,10 +30,6 @@ Partial Class Frm数据库查询
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
-        Me.Pnl查找 = New System.Windows.Forms.Panel()
-        Me.Lbl姓名 = New System.Windows.Forms.Label()
-        Me.Txt姓名 = New System.Windows.Forms.TextBox()
-        Me.Btn查找 = New System.Windows.Forms.Button()
         Me.Btn导入 = New System.Windows.Forms.Button()
         Me.病历处方表DataGridView = New System.Windows.Forms.DataGridView()
         Me.编号DataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -69,7 +65,6 @@ Partial Class Frm数据库查询
         CType(Me.病历处方表DataGridView, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.病历处方表BindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.中医适宜技术数据库DataSet, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Pnl查找.SuspendLayout()
         Me.SuspendLayout()
         '
         '病历处方表BindingNavigator
@@ -122,43 +117,9 @@ Partial Class Frm数据库查询
         Me.BindingNavigatorMoveLastItem.Name = "BindingNavigatorMoveLastItem"
         Me.BindingNavigatorMoveLastItem.Text = ">|"
         '
-        'Pnl查找
-        '
-        Me.Pnl查找.Controls.Add(Me.Lbl姓名)
-        Me.Pnl查找.Controls.Add(Me.Txt姓名)
-        Me.Pnl查找.Controls.Add(Me.Btn查找)
-        Me.Pnl查找.Controls.Add(Me.Btn导入)
-        Me.Pnl查找.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Pnl查找.Name = "Pnl查找"
-        Me.Pnl查找.Size = New System.Drawing.Size(800, 30)
-        Me.Pnl查找.TabIndex = 2
-        '
-        'Lbl姓名
-        '
-        Me.Lbl姓名.AutoSize = True
-        Me.Lbl姓名.Location = New System.Drawing.Point(12, 9)
-        Me.Lbl姓名.Name = "Lbl姓名"
-        Me.Lbl姓名.TabIndex = 0
-        Me.Lbl姓名.Text = "姓名："
-        '
-        'Txt姓名
-        '
-        Me.Txt姓名.Location = New System.Drawing.Point(55, 5)
-        Me.Txt姓名.Name = "Txt姓名"
-        Me.Txt姓名.Size = New System.Drawing.Size(120, 21)
-        Me.Txt姓名.TabIndex = 1
-        '
-        'Btn查找
-        '
-        Me.Btn查找.Location = New System.Drawing.Point(185, 4)
-        Me.Btn查找.Name = "Btn查找"
-        Me.Btn查找.Size = New System.Drawing.Size(75, 23)
-        Me.Btn查找.TabIndex = 2
-        Me.Btn查找.Text = "查找"
-        '
         'Btn导入
         '
-        Me.Btn导入.Location = New System.Drawing.Point(270, 4)
+        Me.Btn导入.Dock = System.Windows.Forms.DockStyle.Top
         Me.Btn导入.Name = "Btn导入"
         Me.Btn导入.Size = New System.Drawing.Size(100, 23)
         Me.Btn导入.TabIndex = 3
@@ -351,15 +312,13 @@ Partial Class Frm数据库查询
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 500)
         Me.Controls.Add(Me.病历处方表DataGridView)
-        Me.Controls.Add(Me.Pnl查找)
+        Me.Controls.Add(Me.Btn导入)
         Me.Controls.Add(Me.病历处方表BindingNavigator)
         Me.Name = "Frm数据库查询"
         Me.Text = "数据库查询"
         CType(Me.病历处方表BindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
         Me.病历处方表BindingNavigator.ResumeLayout(False)
         Me.病历处方表BindingNavigator.PerformLayout()
-        Me.Pnl查找.ResumeLayout(False)
-        Me.Pnl查找.PerformLayout()
         CType(Me.病历处方表DataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.病历处方表BindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.中医适宜技术数据库DataSet, System.ComponentModel.ISupportInitialize).EndInit()
@@ -378,10 +337,6 @@ Partial Class Frm数据库查询
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorMoveNextItem As ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As ToolStripButton
-    Friend WithEvents Pnl查找 As Panel
-    Friend WithEvents Lbl姓名 As Label
-    Friend WithEvents Txt姓名 As TextBox
-    Friend WithEvents Btn查找 As Button
     Friend WithEvents Btn导入 As Button
     Friend WithEvents 病历处方表DataGridView As DataGridView
     Friend WithEvents 编号DataGridViewTextBoxColumn As DataGridViewTextBoxColumn

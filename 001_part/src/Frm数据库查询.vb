@@ -1,6 +1,6 @@
 ''' <summary>
-''' 数据库查询: browses the saved records of 病历处方表, finds a patient by name and imports the current
-''' record into the prescription window through 数据库_病历处方_导入, which reads this form's navigator
+''' 数据库查询: browses the saved records of 病历处方表 and imports the current record into the
+''' prescription window through 数据库_病历处方_导入, which reads this form's navigator
 ''' position and grid columns. Records are only read here, so no save password is asked.
 ''' </summary>
 Public Class Frm数据库查询
@@ -13,22 +13,6 @@ L0:
         Exit Sub
 L1:
         WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "数据库查询窗体：Frm数据库查询_Load")
-        Resume L0
-    End Sub
-
-    Private Sub Btn查找_Click(sender As Object, e As EventArgs) Handles Btn查找.Click
-        On Error GoTo L1
-        ' Find returns the first row whose 姓名 equals the text, or -1.
-        Dim intRow As Integer = Me.病历处方表BindingSource.Find("姓名", Trim(Txt姓名.Text))
-        If intRow < 0 Then
-            MsgBox("没有找到姓名为（" & Trim(Txt姓名.Text) & "）的病历。", MsgBoxStyle.OkOnly, "查找！")
-        Else
-            Me.病历处方表BindingSource.Position = intRow
-        End If
-L0:
-        Exit Sub
-L1:
-        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "数据库查询窗体：Btn查找_Click")
         Resume L0
     End Sub
 

@@ -6,17 +6,8 @@ Public Class Frm病名资料
     Private Sub 自定义疾病资料表BindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles 自定义疾病资料表BindingNavigatorSaveItem.Click
         On Error GoTo L1
         Me.Validate()
-        ' Commits the row still being edited, so the check below and UpdateAll both see it.
+        ' Commits the row still being edited, so UpdateAll sees it.
         Me.自定义疾病资料表BindingSource.EndEdit()
-        ' The printing code reads 病名 and 知识介绍 with no DBNull check, so no row is saved without them.
-        For Each row As DataRow In Me.中医适宜技术数据库DataSet.自定义疾病资料表.Rows
-            If row.RowState <> DataRowState.Deleted Then
-                If IsDBNull(row("病名")) Or IsDBNull(row("知识介绍")) Then
-                    MsgBox("病名、知识介绍两栏为必须，因为缺少，保存失败。", vbOKOnly, "失败！")
-                    Exit Sub
-                End If
-            End If
-        Next
         Me.TableAdapterManager.UpdateAll(Me.中医适宜技术数据库DataSet)
 
         MsgBox("保存操作已经完成，即将关闭窗体。", MsgBoxStyle.OkOnly, "成功！")

@@ -198,7 +198,7 @@ Namespace 中医适宜技术数据库DataSetTableAdapters
                     End Select
                     intCount += cmd.ExecuteNonQuery()
                     If row.RowState = DataRowState.Added And bln自动编号 Then
-                        row(str键) = New OleDb.OleDbCommand("SELECT last_insert_rowid()") With {.Connection = cn}.ExecuteScalar()
+                        row(str键) = New OleDb.OleDbCommand("SELECT @@IDENTITY") With {.Connection = cn}.ExecuteScalar()
                     End If
                 Next
             Finally

@@ -8,9 +8,6 @@ Namespace Global.System.Data.OleDb
         Public Property ConnectionString As String
         Friend Sqlite As Mono.Data.Sqlite.SqliteConnection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal connectionString As String)
             Me.ConnectionString = connectionString
         End Sub
@@ -62,7 +59,8 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Friend Function SqliteCommand() As Mono.Data.Sqlite.SqliteCommand
-            Dim cmd As New Mono.Data.Sqlite.SqliteCommand(CommandText, Connection.Sqlite)
+            ' Jet's last autonumber is SQLite's last row id.
+            Dim cmd As New Mono.Data.Sqlite.SqliteCommand(Replace(CommandText, "SELECT @@IDENTITY", "SELECT last_insert_rowid()"), Connection.Sqlite)
             For Each objValue As Object In Parameters.Values
                 cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter() With {.Value = If(objValue, DBNull.Value)})
             Next
