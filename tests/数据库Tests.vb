@@ -155,4 +155,85 @@ Public Class 数据库Tests
         Assert.Equal("李医生", row("医生"))
         Assert.StartsWith(Net.Dns.GetHostName() & "_ ", row("主机地址"))
     End Sub
+
+    <Fact>
+    Public Sub 启动_无数据库_程序关闭时主窗体不再加载()
+        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName)
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "False")
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
+        密码检查归零()
+        Dim frm As 针灸系统.MDI_针灸 = 针灸系统.My.MyProject.Forms.MDI_针灸
+        Using 应答 As New 对话框应答
+            frm.Show()
+            Application.DoEvents()
+            Assert.StartsWith("数据库文件在多处备用位置均没有找到", 应答.消息.Last())
+        End Using
+        Assert.True(frm.IsDisposed)
+        针灸系统.g_bln意外关闭 = False
+        密码检查归零()
+    End Sub
+
+    <Fact>
+    Public Sub 启动_自定义数据库位置_从该文件夹打开()
+        Dim str目录 As String = IO.Path.GetDirectoryName(m库)
+        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetTempPath())
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "False")
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "True_1")
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_位置", str目录)
+        密码检查归零()
+        Using 应答 As New 对话框应答(Function(f) DialogResult.Cancel)
+            针灸系统.sjk路径默认_检测()
+            Assert.Empty(应答.消息)
+        End Using
+        Assert.Equal(str目录 & "\中医适宜技术数据库.mdb", 针灸系统.g_数据库检测后路径)
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
+    End Sub
+
+    <Fact>
+    Public Sub 关闭时备份默认数据库到备份文件夹()
+        Dim str备份 As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_备份地址", str备份)
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("c", "3444723")
+        针灸系统.g_数据库检测后路径 = "|DataDirectory|\中医适宜技术数据库.mdb"
+        针灸系统.bln数据库备份 = True
+        Dim frm As New 针灸系统.MDI_针灸
+        Using 应答 As New 对话框应答
+            GetType(Form).GetMethod("OnFormClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {New FormClosedEventArgs(CloseReason.UserClosing)})
+            Assert.Equal({"数据库备份成功！"}, 应答.消息)
+        End Using
+        Assert.True(IO.File.Exists(IO.Path.Combine(str备份, "针灸数据库-备份", Format(Today, "yyyy-MM-dd"), "中医适宜技术数据库.mdb")))
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_备份地址", "")
+        针灸系统.bln数据库备份 = False
+    End Sub
+
+    <Fact>
+    Public Sub 更改密码_用户代码不存在_提示不正确()
+        加医生("123")
+        Dim frm As New 针灸系统.Form更改密码
+        frm.Show()
+        frm.TextBox用户代码.Text = "B99"
+        frm.TextBox旧.Text = "123"
+        frm.TextBox新.Text = "456"
+        frm.TextBox确认.Text = "456"
+        frm.Button更改.PerformClick()
+        Assert.Equal("    输入用户代码或口令不正确。", frm.Label说明.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 管理员表_新数据库用新添加两行保存()
+        Dim frm As New 针灸系统.Frm管理员
+        frm.Show()
+        ' As one types them: each row into the grid row that 新添 has added, clicked first.
+        For i As Integer = 0 To 1
+            frm.BindingNavigatorAddNewItem.PerformClick()
+            frm.管理员表DataGridView.CurrentCell = frm.管理员表DataGridView(0, i)
+            frm.管理员表DataGridView(0, i).Value = {"Administrator", "Database"}(i)
+            frm.管理员表DataGridView(2, i).Value = "9"
+        Next
+        Using 应答 As New 对话框应答
+            frm.管理员表BindingNavigatorSaveItem.PerformClick()
+            Assert.StartsWith("保存成功！", 应答.消息(0))
+        End Using
+        Assert.Equal({"Administrator", "Database"}, 查询(m库, "SELECT admin FROM 管理员表 ORDER BY admin").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
+    End Sub
 End Class

@@ -66,7 +66,7 @@ ErrorHandler:
                             End If
                         End If
                     End If
-                    If rowCounter = rowNumber Then
+                    If rowCounter = rowNumber - 1 And Label说明.Text = "" Then
                         Label说明.Text = "    输入用户代码或口令不正确。"
                     End If
                     rowCounter += 1

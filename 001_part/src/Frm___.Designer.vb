@@ -35,6 +35,7 @@ Partial Class Frm管理员
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.BindingNavigatorAddNewItem = New System.Windows.Forms.ToolStripButton()
         Me.管理员表BindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
         Me.管理员表DataGridView = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -62,11 +63,11 @@ Partial Class Frm管理员
         '
         '管理员表BindingNavigator
         '
-        Me.管理员表BindingNavigator.AddNewItem = Nothing
+        Me.管理员表BindingNavigator.AddNewItem = Me.BindingNavigatorAddNewItem
         Me.管理员表BindingNavigator.BindingSource = Me.管理员表BindingSource
         Me.管理员表BindingNavigator.CountItem = Me.BindingNavigatorCountItem
         Me.管理员表BindingNavigator.DeleteItem = Nothing
-        Me.管理员表BindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.管理员表BindingNavigatorSaveItem})
+        Me.管理员表BindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.BindingNavigatorAddNewItem, Me.管理员表BindingNavigatorSaveItem})
         Me.管理员表BindingNavigator.Location = New System.Drawing.Point(0, 0)
         Me.管理员表BindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
         Me.管理员表BindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
@@ -145,6 +146,11 @@ Partial Class Frm管理员
         '
         Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
         Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'BindingNavigatorAddNewItem
+        '
+        Me.BindingNavigatorAddNewItem.Name = "BindingNavigatorAddNewItem"
+        Me.BindingNavigatorAddNewItem.Text = "新添"
         '
         '管理员表BindingNavigatorSaveItem
         '
@@ -254,6 +260,7 @@ Partial Class Frm管理员
     Friend WithEvents BindingNavigatorMoveNextItem As ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
+    Friend WithEvents BindingNavigatorAddNewItem As ToolStripButton
     Friend WithEvents 管理员表BindingNavigatorSaveItem As ToolStripButton
     Friend WithEvents 管理员表DataGridView As DataGridView
     Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn

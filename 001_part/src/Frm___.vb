@@ -5,10 +5,10 @@ Public Class Frm管理员
         On Error GoTo CuoWu
         '把Access中的数据填充到这个DataSet中
         '这行代码把“中医适宜技术数据库DataSet.管理员表”中的数据加载到“中医适宜技术数据库DataSet.管理员表”表中。您可以根据需要移动或删除它。
-        ' Mono's grid loses rows filled while its new row is pending: no new row during Fill.
+        ' Mono's grid loses rows filled while its new row is pending, and saves an untouched new row:
+        ' rows are added with the navigator's 新添 instead.
         管理员表DataGridView.AllowUserToAddRows = False
         Me.管理员表TableAdapter.Fill(Me.中医适宜技术数据库DataSet.管理员表)
-        管理员表DataGridView.AllowUserToAddRows = True
         Label说明.Text = "    （Administrator）为管理员权限密码，包括进入修改数据库路径窗体、修改登录方式的密码。" & vbCrLf & vbCrLf & "    （Database）为数据库的登录密码。" & vbCrLf & vbCrLf & "    注意：此处（Database）设置密码必须与数据库登录密码一致，保存后可以自动记录到（IDDbpass.Txt）记事本和注册表中。"
 JieShu:
         Exit Sub

@@ -339,7 +339,7 @@ ALine:
             End If
         Else
             If ZCIDNameShuJiuKu_getSetting("mdb_Ture", "false") = "True_1" Then
-                If Dir(strMdb_Paths & "\中医适宜技术数据库.mdb", FileAttribute.Normal) <> "" Then
+                If Dir(strMdb_Paths & "\中医适宜技术数据库.mdb", FileAttribute.Normal) = "" Then
                     If ShowPrintControl__getsetting("gerenzhiliao", "0") = 1 Then
                         If Dir(strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb", FileAttribute.Normal) = "" And Dir(strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb", FileAttribute.Hidden) = "" Then
                             If Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Normal) <> "" Or Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Hidden) <> "" Then
@@ -453,7 +453,8 @@ ALine:
                         Case Else
                             g_数据库检测后路径 = ""
                             g_bln意外关闭 = True
-                            MDI_针灸.Close()
+                            ' Closed once its Load has ended: Mono cannot show a window closed inside its Load.
+                            MDI_针灸.BeginInvoke(New MethodInvoker(AddressOf MDI_针灸.Close))
                     End Select
                 Else
                     shr密码检查 = 1

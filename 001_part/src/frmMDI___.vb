@@ -64,6 +64,8 @@ Err_:
 
         ColMDICaptionAdd("针灸")
         sjk路径默认_检测()
+        ' With no database the check has closed this window: nothing more to load.
+        If g_bln意外关闭 Then Exit Sub
         g登录时间起 = Now()
         ' The password path locks the doctor-name and hospital/time-zone menus and unlocks
         ' password change. Both paths set bln数据库备份. Without that flag, FormClosed skips the
@@ -615,10 +617,12 @@ Err_:
                         MkDir(bak_path + "\" + "针灸数据库-备份" + "\" + strTodayDate)
                         SetAttr(bak_path + "\" + "针灸数据库-备份" + "\", FileAttribute.Hidden) '隐藏文件属性
                     End If
-                    If GetAttr(g_数据库检测后路径) <> FileAttribute.Hidden Then SetAttr(g_数据库检测后路径, vbHidden)
+                    ' The default database is named by the connection's |DataDirectory|: the program's folder.
+                    Dim str数据库 As String = Replace(g_数据库检测后路径, "|DataDirectory|", If(AppDomain.CurrentDomain.GetData("DataDirectory"), Application.StartupPath))
+                    If GetAttr(str数据库) <> FileAttribute.Hidden Then SetAttr(str数据库, vbHidden)
                     ' Copies into the day's folder with overwrite on, so a second exit on the same
                     ' day replaces the earlier copy.
-                    myObjectfso.CopyFile(g_数据库检测后路径, bak_path + "\" + "针灸数据库-备份" + "\" + strTodayDate + "\", vbTrue)
+                    myObjectfso.CopyFile(str数据库, bak_path + "\" + "针灸数据库-备份" + "\" + strTodayDate + "\", vbTrue)
                     MsgBox("数据库备份成功！", , "备份！")
                 End If
             Catch ex As Exception When shrA = 1
