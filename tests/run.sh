@@ -1,13 +1,14 @@
 #!/usr/bin/env bash
 # Installs what is missing (Mono with WinForms, data, SQLite and CJK encodings, the zh_CN.GBK locale,
-# Xvfb, a CJK font, CUPS with the cups-pdf printer, sqlite3), starts the PDF printer as the default queue, builds all parts and runs
+# Xvfb with the window manager openbox, a CJK font, CUPS with the cups-pdf printer, sqlite3, xdg-utils), starts the PDF printer as the default queue, builds all parts and runs
 # the tests under Xvfb with the xunit console runner.
 set -eu
 cd "$(dirname "$0")/.."
 need=()
 for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil libmono-sqlite4.0-cil \
          libmono-i18n-cjk4.0-cil locales \
-         xvfb xauth fonts-wqy-microhei cups-daemon cups-client printer-driver-cups-pdf sqlite3 python3-aiosmtpd; do
+         xvfb xauth fonts-wqy-microhei cups-daemon cups-client printer-driver-cups-pdf sqlite3 python3-aiosmtpd \
+         openbox xdg-utils; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
@@ -25,8 +26,12 @@ dotnet build tests/Tests.vbproj
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 log=$(mktemp)
 rc=0
-# A registry of its own, so the tests start from no saved settings.
-LANG=zh_CN.GBK LC_ALL=zh_CN.GBK MONO_REGISTRY_PATH=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain 2>&1 | tee "$log" || rc=$?
+# Settings of their own, so the tests start from none and leave the user's alone: Mono keeps them under
+# $HOME/.mono/registry, so the tests get a home of their own. cups-pdf still prints into the real home's PDF.
+home=$(mktemp -d)
+ln -s "$HOME/PDF" "$home/PDF"
+# openbox on the display, as Mono raises Form.Activated only under a window manager.
+LANG=zh_CN.GBK LC_ALL=zh_CN.GBK HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" sh -c 'openbox & exec mono "$@"' sh "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain 2>&1 | tee "$log" || rc=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
   { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
 exit $rc
