@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Installs what is missing (Mono with WinForms, data, SQLite and CJK encodings, the zh_CN.GBK locale,
-# Xvfb with the window manager openbox, a CJK font, CUPS with the cups-pdf printer, sqlite3, xdg-utils), starts the PDF printer as the default queue, builds all parts and runs
-# the tests under Xvfb with the xunit console runner.
+# Xvfb, the window manager openbox, a CJK font, CUPS with the cups-pdf printer, sqlite3, xdg-utils), starts
+# the PDF printer as the default queue, builds all parts and runs the tests under Xvfb with the xunit console runner.
 set -eu
 cd "$(dirname "$0")/.."
 need=()
