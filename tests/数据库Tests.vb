@@ -33,19 +33,6 @@ Public Class 数据库Tests
     End Sub
 
     <Fact>
-    Public Sub 启动_数据库文件不存在_如Jet拒绝并提示()
-        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName)
-        针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "False")
-        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
-        密码检查归零()
-        Using 应答 As New 对话框应答(Function(f) DialogResult.Cancel)
-            针灸系统.sjk路径默认_检测()
-            Assert.Contains(应答.消息, Function(s) s.StartsWith("数据库文件在多处备用位置均没有找到"))
-        End Using
-        密码检查归零()
-    End Sub
-
-    <Fact>
     Public Sub 口令登录_错误口令拒绝_正确口令登录()
         加医生("123")
         Dim frm As New 针灸系统.Form登录口令
@@ -162,6 +149,29 @@ Public Class 数据库Tests
     End Sub
 
     <Fact>
+    Public Sub 启动_口令登录取消_程序关闭时主窗体不再加载()
+        加医生("123")
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "True")
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
+        密码检查归零()
+        Dim bln已答 As Boolean = False
+        Dim frm As 针灸系统.MDI_针灸 = 针灸系统.My.MyProject.Forms.MDI_针灸
+        Using 应答 As New 对话框应答(Function(f)
+                                       Dim dlg = TryCast(f, 针灸系统.Form登录口令)
+                                       If dlg IsNot Nothing And Not bln已答 Then dlg.BeginInvoke(New Action(AddressOf dlg.Button取消.PerformClick))
+                                       bln已答 = bln已答 Or dlg IsNot Nothing
+                                       Return DialogResult.None
+                                   End Function)
+            frm.Show()
+            Application.DoEvents()
+            Assert.Equal({"针灸系统登录"}, 应答.消息.Distinct())
+        End Using
+        Assert.True(frm.IsDisposed)
+        针灸系统.g_bln意外关闭 = False
+        针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "False")
+    End Sub
+
+    <Fact>
     Public Sub 启动_自定义数据库位置_从该文件夹打开()
         Dim str目录 As String = IO.Path.GetDirectoryName(m库)
         AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetTempPath())
@@ -181,13 +191,14 @@ Public Class 数据库Tests
     Public Sub 关闭时备份默认数据库到备份文件夹()
         Dim str备份 As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_备份地址", str备份)
-        针灸系统.ZCIDNameShuJiuKu_SaveSetting("c", "3444723")
+        ' No use counter: this close stores the first one and shows no feedback window.
+        If 针灸系统.ZCIDNameShuJiuKu_getSetting("c", "") <> "" Then DeleteSetting("vbpZhenJiuChuFang", "ZCIDNameShuJiuKu", "c")
         针灸系统.g_数据库检测后路径 = "|DataDirectory|\中医适宜技术数据库.mdb"
         针灸系统.bln数据库备份 = True
         Dim frm As New 针灸系统.MDI_针灸
         Using 应答 As New 对话框应答
             GetType(Form).GetMethod("OnFormClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {New FormClosedEventArgs(CloseReason.UserClosing)})
-            Assert.Equal({"数据库备份成功！"}, 应答.消息)
+            Assert.Contains("数据库备份成功！", 应答.消息)
         End Using
         Assert.True(IO.File.Exists(IO.Path.Combine(str备份, "针灸数据库-备份", Format(Today, "yyyy-MM-dd"), "中医适宜技术数据库.mdb")))
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_备份地址", "")

@@ -86,8 +86,6 @@ ErrHand:
         Me.Close()
         Frm_针灸处方.Close()
         g_bln意外关闭 = True
-        MDI_针灸.Close()
-        MDI_针灸.Dispose()
 ExitH:
         Exit Sub
 errH:

@@ -331,7 +331,7 @@ ALine:
                 Else
                     MsgBox("远程数据库连接失败，请检查网络或联系管理员。" & vbNewLine & "程序必须有数据库支持，所以即将关闭。", , "关闭！")
                     g_bln意外关闭 = True
-                    MDI_针灸.Close()
+                    MDI_针灸.BeginInvoke(New MethodInvoker(AddressOf MDI_针灸.Close))
                 End If
             ElseIf ZCIDNameShuJiuKu_getSetting("mdb_Ture", "false") = "True_2" Then
                 con_string = ZCIDNameShuJiuKu_getSetting("mdb_连接", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True")

@@ -72,6 +72,11 @@ Err_:
         ' licence update and the database backup.
         If ZCIDNameShuJiuKu_getSetting("bln口令登录", False) Then
             Form登录口令.ShowDialog()
+            ' 取消 ends the program: closed once this Load has ended.
+            If g_bln意外关闭 Then
+                BeginInvoke(New MethodInvoker(AddressOf Close))
+                Exit Sub
+            End If
             MnuYishenName.Enabled = False
             MnuOpenYiyanNameshiqu.Enabled = False
             更改口令ToolStripMenuItem.Enabled = True
