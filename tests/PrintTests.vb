@@ -139,6 +139,10 @@ Public Class PrintTests
                 Next
             Next
             Assert.InRange(int最长, 150, 1000)
+            ' The text lines stand on the page as printed, the footer's credit line near the bottom margin.
+            Dim int行 = Enumerable.Range(0, bmp.Height).Where(Function(y) Enumerable.Range(0, bmp.Width).Any(Function(x) bmp.GetPixel(x, y).GetBrightness() < 0.5)).ToList()
+            Assert.InRange(int行.Max(), bmp.Height * 0.85, bmp.Height * 0.92)
+            Assert.InRange(int行.Where(Function(y) Not int行.Contains(y - 1)).Count(), 15, 40)
         End Using
         Assert.Equal(0, g_Paragraphs.Count)
         无打印错误()

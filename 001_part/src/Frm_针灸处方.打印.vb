@@ -20,7 +20,7 @@ Partial Public Class Frm_针灸处方
             If ShowPrintControl__getsetting("CheckBox_耳穴", "0") = 1 Then m_cln人体模特穴位_Print.Add("耳穴")
             bln模特图片打印 = True
         End If
-        打印页(e, m_ParagraphsToPrint, m_clnbmp锻炼图片_Print, m_clnbmp诊断图片_Print, m_cln人体模特穴位_Print)
+        打印页(sender, e, m_ParagraphsToPrint, m_clnbmp锻炼图片_Print, m_clnbmp诊断图片_Print, m_cln人体模特穴位_Print)
 
 exitsub:
         Exit Sub
@@ -87,7 +87,7 @@ Err_Handler:
     ''' </summary>
     Private Sub Prdt_诊断参考打印_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles Prdt_诊断参考打印.PrintPage
         On Error GoTo Err_Handler
-        打印页(e, m_诊断参考ParagraphsToPrint, m_clnbmp诊断图片_Print)
+        打印页(sender, e, m_诊断参考ParagraphsToPrint, m_clnbmp诊断图片_Print)
 exitsub:
         Exit Sub
 Err_Handler:
@@ -99,17 +99,21 @@ Err_Handler:
     ''' One page: header lines and footer, the title on page one, then paragraphs and pictures until the
     ''' page is full. What was printed is removed from the lists, so the next page goes on from there.
     ''' </summary>
-    Private Sub 打印页(ByVal e As Printing.PrintPageEventArgs, ByVal cln段落 As Collection, ByVal ParamArray cln图片() As Collection)
+    Private Sub 打印页(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs, ByVal cln段落 As Collection, ByVal ParamArray cln图片() As Collection)
         Dim sngTop As Single, sngBottom As Single, sngScale As Single
         Dim MySizeF As SizeF
         Dim Format As New StringFormat
         Format.FormatFlags = StringFormatFlags.LineLimit
         Format.Trimming = StringTrimming.Word
         m_PagesPrinted = m_PagesPrinted + 1
-        ' The page is laid out in points: Mono's PostScript printing places text in points whatever the
-        ' page unit, so the margins (hundredths of an inch) are converted.
-        e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim rect页 As New RectangleF(e.MarginBounds.Left * 0.72, e.MarginBounds.Top * 0.72, e.MarginBounds.Width * 0.72, e.MarginBounds.Height * 0.72)
+        ' A printer page is laid out in points: Mono's PostScript printing places text in points whatever
+        ' the page unit, so the margins (hundredths of an inch) are converted. Its preview keeps them.
+        Dim sng单位 As Single = 1
+        If Not CType(sender, Printing.PrintDocument).PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            sng单位 = 0.72
+        End If
+        Dim rect页 As New RectangleF(e.MarginBounds.Left * sng单位, e.MarginBounds.Top * sng单位, e.MarginBounds.Width * sng单位, e.MarginBounds.Height * sng单位)
         sngTop = rect页.Top
 
         Using myFont As New Font("宋体", 8, GraphicsUnit.Point)
@@ -187,8 +191,8 @@ Err_Handler:
                 If IO.File.Exists(strFile) Then
                     img = Image.FromFile(strFile)
                     ' One pixel to a hundredth of an inch (a bitmap may carry no resolution).
-                    sngW = img.Width * 0.72
-                    sngH = img.Height * 0.72
+                    sngW = img.Width * sng单位
+                    sngH = img.Height * sng单位
                     sngScale = Math.Min(1, Math.Min(rect页.Width / sngW, rect页.Height / 2 / sngH))
                     Using myFont As New Font("宋体", 11, GraphicsUnit.Point)
                         MySizeF = e.Graphics.MeasureString(strName, myFont)
