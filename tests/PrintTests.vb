@@ -158,10 +158,7 @@ Public Class PrintTests
                                                                  If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
                                                                      bln已打印 = True
                                                                      str开穴 = frm.Lbl开穴显示1.Text.Substring(2)
-                                                                     ' A click on the printer button, the first of the dialog's ToolBar under Mono.
-                                                                     ' Through BeginInvoke, so that the save's message boxes are answered too.
-                                                                     Dim tb As ToolBar = f.Controls.OfType(Of ToolBar)().First()
-                                                                     f.BeginInvoke(Sub() GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, {New ToolBarButtonClickEventArgs(tb.Buttons(0))}))
+                                                                     对话框应答.预览打印按钮(f)
                                                                      Return DialogResult.None
                                                                  End If
                                                                  Return DialogResult.OK
@@ -214,25 +211,34 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub 治疗类型_打印时选择_加在标题后()
+    Public Sub 治疗类型_菜单打印预览前选择一次_加在标题后_打印时存入病历()
         查询(m文件, "INSERT INTO 治疗类型 (名称) VALUES ('针刺')")
         Module_ZhuChe.PrintShowControl_Savesetting("1", "Cbx_治疗类型")
-        Dim frm = 病历()
+        病历()
+        Dim int选择 As Integer = 0
+        Dim bln已打印 As Boolean = False
         Dim str As String = 打印PDF(Sub()
                                       Using dlg As New 对话框应答(Function(f)
                                                                  If TypeOf f Is Form治疗类型 Then
+                                                                     int选择 += 1
                                                                      Dim d = CType(f, Form治疗类型)
                                                                      d.ComboBox名称.SelectedItem = "针刺"
                                                                      f.BeginInvoke(New Action(AddressOf d.ButtonOK.PerformClick))
                                                                      Return DialogResult.None
                                                                  End If
+                                                                 If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
+                                                                     bln已打印 = True
+                                                                     对话框应答.预览打印按钮(f)
+                                                                     Return DialogResult.None
+                                                                 End If
                                                                  Return DialogResult.OK
                                                              End Function)
-                                          frm.Prt_打印输出.Print()
+                                          针灸系统.My.MyProject.Forms.MDI_针灸.MnuPrintDayingyulan.PerformClick()
                                       End Using
                                   End Sub)
+        Assert.Equal(1, int选择)
         Assert.Contains("测试中医院（针刺）", str)
-        Assert.Equal("针刺", gstr治疗类型)
+        Assert.Equal("针刺", 查询(m文件, "SELECT 治疗类型 FROM 病历处方表").Rows(0)(0))
         无打印错误()
     End Sub
 

@@ -67,14 +67,12 @@ Public Class 中药Tests
 
         Dim frm2 As Frm中药处方 = 针灸系统.My.MyProject.Forms.Frm中药处方
         Dim bln已打印 As Boolean = False
-        ' The preview's print button: Mono's only writes "do print here", and its preview leaves the
-        ' document on its preview controller; .NET prints the document with its own controller.
+        ' The preview's printer button prints to the default printer.
         Using dlg As New 对话框应答(Function(f)
                                      If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
                                          bln已打印 = True
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         doc.PrintController = New Printing.StandardPrintController
-                                         doc.Print()
+                                         对话框应答.预览打印按钮(f)
+                                         Return DialogResult.None
                                      End If
                                      Return DialogResult.OK
                                  End Function)
@@ -89,7 +87,7 @@ Public Class 中药Tests
                 Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & strPDF & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8})
                 str = p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
-                If p.ExitCode <> 0 OrElse str.Trim() = "" Then str = Nothing
+                If p.ExitCode <> 0 OrElse Not str.Contains("王五") Then str = Nothing
             Next
             If str IsNot Nothing Then Exit For
         Next

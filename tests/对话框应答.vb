@@ -29,6 +29,15 @@ Public Class 对话框应答
         Next
     End Sub
 
+    ''' <summary>
+    ''' Clicks the printer button of the preview dialog f, the first of its ToolBar under Mono, through BeginInvoke
+    ''' so that the dialogs of the print are answered too.
+    ''' </summary>
+    Public Shared Sub 预览打印按钮(ByVal f As Form)
+        Dim tb As ToolBar = f.Controls.OfType(Of ToolBar)().First()
+        f.BeginInvoke(Sub() GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, {New ToolBarButtonClickEventArgs(tb.Buttons(0))}))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         m定时.Stop()
     End Sub

@@ -137,6 +137,11 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
         Resume Exit_L
     End Sub
 
+    ''' <summary>Mono's preview: its printer button prints to the printer, as in Frm_针灸处方.</summary>
+    Private Sub Pdlg_中药打印预览_Shown(sender As Object, e As EventArgs) Handles Pdlg_中药打印预览.Shown
+        预览_打印按钮连接(Pdlg_中药打印预览, False)
+    End Sub
+
     Private Sub Prt_中药打印输出_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles Prt_中药打印输出.PrintPage
 
         On Error GoTo Err

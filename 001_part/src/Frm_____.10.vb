@@ -34,14 +34,8 @@ Partial Public Class Frm_针灸处方
         mStr_页眉4 = "本软件在使用过程中有自动生成内容，可能存在不足，仅供参考，注意校正"
 
         ' When printing for save, gstr治疗类型 is left as already set, and the title below uses
-        ' that value.
-        If Not gbln_打印保存 Then
-            If ShowPrintControl__getsetting("Cbx_治疗类型", "0") = 1 Then
-                Form治疗类型.ShowDialog()
-            Else
-                gstr治疗类型 = ""
-            End If
-        End If
+        ' that value; a preview asks it before it opens.
+        If Not gbln_打印保存 And Not Prt_打印输出.PrintController.IsPreview Then 治疗类型_选择()
         ' The treatment type, when set, is appended in full-width parentheses to the clinic
         ' name or the default title.
         If gstr治疗类型 <> "" Then

@@ -55,30 +55,25 @@ Err_Handler:
     End Sub
 
     ''' <summary>
+    ''' Asks the treatment type of the title and the saved record, when the print settings say so. A preview
+    ''' asks it before it opens: Mono's preview runs BeginPrint again while a dialog opened from it shows.
+    ''' </summary>
+    Public Sub 治疗类型_选择()
+        If ShowPrintControl__getsetting("Cbx_治疗类型", "0") = 1 Then
+            Form治疗类型.ShowDialog()
+        Else
+            gstr治疗类型 = ""
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Mono's preview dialog has a ToolBar whose printer button does nothing, and its preview leaves its own
     ''' controller on the document. Here that button prints to the printer, as the button of .NET's dialog
     ''' does (that dialog has a ToolStrip, so nothing is hooked there).
     ''' </summary>
     Private Sub Pdlg_打印预览_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Pdlg_打印预览.Shown
-        For Each tb As ToolBar In Pdlg_打印预览.Controls.OfType(Of ToolBar)()
-            RemoveHandler tb.ButtonClick, AddressOf 预览_打印按钮
-            AddHandler tb.ButtonClick, AddressOf 预览_打印按钮
-        Next
-    End Sub
-
-    Private Sub 预览_打印按钮(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
-        On Error GoTo Err_Handler
-        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then
-            ' Sending the preview to the printer saves the record (BeginPrint, Pdlg_打印预览_保存).
-            gbln_打印保存 = True
-            Prt_打印输出.PrintController = New Printing.StandardPrintController
-            Prt_打印输出.Print()
-        End If
-exitsub:
-        Exit Sub
-Err_Handler:
-        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "针灸处方窗体：预览_打印按钮")
-        Resume exitsub
+        ' Sending the preview to the printer saves the record (BeginPrint, Pdlg_打印预览_保存).
+        预览_打印按钮连接(Pdlg_打印预览, True)
     End Sub
 
     ''' <summary>

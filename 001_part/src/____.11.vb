@@ -265,6 +265,7 @@ ErrHwnd:
         '置保存打印标记为不打印不保存  20180903
 
         gbln_打印保存 = False
+        治疗类型_选择()
 
         Pdlg_打印预览.WindowState = FormWindowState.Maximized
         ' ShowDialog blocks until the preview closes, so the list visibility call runs only

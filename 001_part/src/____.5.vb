@@ -806,4 +806,31 @@ ErrLine:
     Public Sub 中医院版本说明()
 
     End Sub
+
+    ''' <summary>
+    ''' From a preview dialog's Shown (Frm_针灸处方, Frm中药处方): see Pdlg_打印预览_Shown. bln保存 sets
+    ''' gbln_打印保存 before printing.
+    ''' </summary>
+    Public Sub 预览_打印按钮连接(ByVal dlg As PrintPreviewDialog, ByVal bln保存 As Boolean)
+        For Each tb As ToolBar In dlg.Controls.OfType(Of ToolBar)()
+            tb.Tag = bln保存
+            RemoveHandler tb.ButtonClick, AddressOf 预览_打印按钮
+            AddHandler tb.ButtonClick, AddressOf 预览_打印按钮
+        Next
+    End Sub
+
+    Private Sub 预览_打印按钮(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        On Error GoTo Err_Handler
+        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then
+            Dim doc As Printing.PrintDocument = CType(CType(sender, ToolBar).FindForm(), PrintPreviewDialog).Document
+            If CType(sender, ToolBar).Tag Then gbln_打印保存 = True
+            doc.PrintController = New Printing.StandardPrintController
+            doc.Print()
+        End If
+exitsub:
+        Exit Sub
+Err_Handler:
+        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "公用模块：预览_打印按钮")
+        Resume exitsub
+    End Sub
 End Module

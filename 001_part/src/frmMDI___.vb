@@ -515,6 +515,7 @@ Err_:
         On Error GoTo Err_
         ' Cleared before the preview so that printing from it is not treated as a print-and-save.
         gbln_打印保存 = False
+        Frm_针灸处方.治疗类型_选择()
         With Frm_针灸处方.Pdlg_打印预览
             .WindowState = FormWindowState.Maximized
             .ShowDialog()
