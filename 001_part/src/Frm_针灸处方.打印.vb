@@ -101,14 +101,15 @@ Err_Handler:
         Format.FormatFlags = StringFormatFlags.LineLimit
         Format.Trimming = StringTrimming.Word
         m_PagesPrinted = m_PagesPrinted + 1
-        ' A printer page is laid out in points: Mono's PostScript printing places text in points whatever
-        ' the page unit, so the margins (hundredths of an inch) are converted. Its preview keeps them.
-        Dim sng单位 As Single = 1
-        If Not CType(sender, Printing.PrintDocument).PrintController.IsPreview Then
+        ' The page is laid out in points: Mono's PostScript printing places text in points whatever the
+        ' page unit, so the margins (hundredths of an inch) are converted. Its preview draws on a bitmap
+        ' of a pixel per hundredth of an inch, where the page unit Point loses text: scaled instead.
+        If CType(sender, Printing.PrintDocument).PrintController.IsPreview Then
+            e.Graphics.ScaleTransform(1 / 0.72, 1 / 0.72)
+        Else
             e.Graphics.PageUnit = GraphicsUnit.Point
-            sng单位 = 0.72
         End If
-        Dim rect页 As New RectangleF(e.MarginBounds.Left * sng单位, e.MarginBounds.Top * sng单位, e.MarginBounds.Width * sng单位, e.MarginBounds.Height * sng单位)
+        Dim rect页 As New RectangleF(e.MarginBounds.Left * 0.72, e.MarginBounds.Top * 0.72, e.MarginBounds.Width * 0.72, e.MarginBounds.Height * 0.72)
         sngTop = rect页.Top
 
         Using myFont As New Font("宋体", 8, GraphicsUnit.Point)
@@ -186,8 +187,8 @@ Err_Handler:
                 If IO.File.Exists(strFile) Then
                     img = Image.FromFile(strFile)
                     ' One pixel to a hundredth of an inch (a bitmap may carry no resolution).
-                    sngW = img.Width * sng单位
-                    sngH = img.Height * sng单位
+                    sngW = img.Width * 0.72
+                    sngH = img.Height * 0.72
                     sngScale = Math.Min(1, Math.Min(rect页.Width / sngW, rect页.Height / 2 / sngH))
                     Using myFont As New Font("宋体", 11, GraphicsUnit.Point)
                         MySizeF = e.Graphics.MeasureString(strName, myFont)
