@@ -20,7 +20,7 @@ Partial Public Class Frm_针灸处方
             If ShowPrintControl__getsetting("CheckBox_耳穴", "0") = 1 Then m_cln人体模特穴位_Print.Add("耳穴")
             bln模特图片打印 = True
         End If
-        打印页(e, m_ParagraphsToPrint, m_clnbmp锻炼图片_Print, m_clnbmp诊断图片_Print, m_cln人体模特穴位_Print)
+        打印页(sender, e, m_ParagraphsToPrint, m_clnbmp锻炼图片_Print, m_clnbmp诊断图片_Print, m_cln人体模特穴位_Print)
 
 exitsub:
         Exit Sub
@@ -55,30 +55,25 @@ Err_Handler:
     End Sub
 
     ''' <summary>
+    ''' Asks the treatment type of the title and the saved record, when the print settings say so. A preview
+    ''' asks it before it opens: Mono's preview runs BeginPrint again while a dialog opened from it shows.
+    ''' </summary>
+    Public Sub 治疗类型_选择()
+        If ShowPrintControl__getsetting("Cbx_治疗类型", "0") = 1 Then
+            Form治疗类型.ShowDialog()
+        Else
+            gstr治疗类型 = ""
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Mono's preview dialog has a ToolBar whose printer button does nothing, and its preview leaves its own
     ''' controller on the document. Here that button prints to the printer, as the button of .NET's dialog
     ''' does (that dialog has a ToolStrip, so nothing is hooked there).
     ''' </summary>
     Private Sub Pdlg_打印预览_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Pdlg_打印预览.Shown
-        For Each tb As ToolBar In Pdlg_打印预览.Controls.OfType(Of ToolBar)()
-            RemoveHandler tb.ButtonClick, AddressOf 预览_打印按钮
-            AddHandler tb.ButtonClick, AddressOf 预览_打印按钮
-        Next
-    End Sub
-
-    Private Sub 预览_打印按钮(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
-        On Error GoTo Err_Handler
-        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then
-            ' Sending the preview to the printer saves the record (BeginPrint, Pdlg_打印预览_保存).
-            gbln_打印保存 = True
-            Prt_打印输出.PrintController = New Printing.StandardPrintController
-            Prt_打印输出.Print()
-        End If
-exitsub:
-        Exit Sub
-Err_Handler:
-        WriteErr(Err.Description & vbCrLf & "行号：" & Err.Erl, "针灸处方窗体：预览_打印按钮")
-        Resume exitsub
+        ' Sending the preview to the printer saves the record (BeginPrint, Pdlg_打印预览_保存).
+        预览_打印按钮连接(Pdlg_打印预览, True)
     End Sub
 
     ''' <summary>
@@ -87,7 +82,7 @@ Err_Handler:
     ''' </summary>
     Private Sub Prdt_诊断参考打印_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles Prdt_诊断参考打印.PrintPage
         On Error GoTo Err_Handler
-        打印页(e, m_诊断参考ParagraphsToPrint, m_clnbmp诊断图片_Print)
+        打印页(sender, e, m_诊断参考ParagraphsToPrint, m_clnbmp诊断图片_Print)
 exitsub:
         Exit Sub
 Err_Handler:
@@ -99,7 +94,7 @@ Err_Handler:
     ''' One page: header lines and footer, the title on page one, then paragraphs and pictures until the
     ''' page is full. What was printed is removed from the lists, so the next page goes on from there.
     ''' </summary>
-    Private Sub 打印页(ByVal e As Printing.PrintPageEventArgs, ByVal cln段落 As Collection, ByVal ParamArray cln图片() As Collection)
+    Private Sub 打印页(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs, ByVal cln段落 As Collection, ByVal ParamArray cln图片() As Collection)
         Dim sngTop As Single, sngBottom As Single, sngScale As Single
         Dim MySizeF As SizeF
         Dim Format As New StringFormat
@@ -107,8 +102,13 @@ Err_Handler:
         Format.Trimming = StringTrimming.Word
         m_PagesPrinted = m_PagesPrinted + 1
         ' The page is laid out in points: Mono's PostScript printing places text in points whatever the
-        ' page unit, so the margins (hundredths of an inch) are converted.
-        e.Graphics.PageUnit = GraphicsUnit.Point
+        ' page unit, so the margins (hundredths of an inch) are converted. Its preview draws on a bitmap
+        ' of a pixel per hundredth of an inch, where the page unit Point loses text: scaled instead.
+        If CType(sender, Printing.PrintDocument).PrintController.IsPreview Then
+            e.Graphics.ScaleTransform(1 / 0.72, 1 / 0.72)
+        Else
+            e.Graphics.PageUnit = GraphicsUnit.Point
+        End If
         Dim rect页 As New RectangleF(e.MarginBounds.Left * 0.72, e.MarginBounds.Top * 0.72, e.MarginBounds.Width * 0.72, e.MarginBounds.Height * 0.72)
         sngTop = rect页.Top
 
