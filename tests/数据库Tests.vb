@@ -229,10 +229,14 @@ Public Class 数据库Tests
             frm.管理员表DataGridView(0, i).Value = {"Administrator", "Database"}(i)
             frm.管理员表DataGridView(2, i).Value = "9"
         Next
+        ' The last password is still being typed in its cell when 保存 is pressed.
+        frm.管理员表DataGridView.CurrentCell = frm.管理员表DataGridView(2, 1)
+        frm.管理员表DataGridView.BeginEdit(True)
+        frm.管理员表DataGridView.EditingControl.Text = "8"
         Using 应答 As New 对话框应答
             frm.管理员表BindingNavigatorSaveItem.PerformClick()
             Assert.StartsWith("保存成功！", 应答.消息(0))
         End Using
-        Assert.Equal({"Administrator", "Database"}, 查询(m库, "SELECT admin FROM 管理员表 ORDER BY admin").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
+        Assert.Equal({"Administrator9", "Database8"}, 查询(m库, "SELECT admin || password FROM 管理员表 ORDER BY admin").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
     End Sub
 End Class

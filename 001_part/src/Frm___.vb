@@ -82,6 +82,8 @@ CuoWU:
             End If
         Next
         Me.Validate()
+        ' Mono's Validate leaves the grid's cell in edit: its text is ended into the row here.
+        Me.管理员表DataGridView.EndEdit()
         Me.管理员表BindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.中医适宜技术数据库DataSet)
         MsgBox("保存成功！" & vbCrLf & "注意修改数据库Accsee中的密码与Database密码一致，才可正确登录数据库。" & vbCrLf & "同时本密码已经过加密处理保存到数据库路径下（IDDbpass.Txt）记事本和注册表中。", vbOKOnly, "成功！")

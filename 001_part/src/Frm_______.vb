@@ -2,6 +2,8 @@ Public Class Frm_其他治疗费用
     Private Sub 其他治疗_费用_表BindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles 其他治疗_费用_表BindingNavigatorSaveItem.Click
         On Error GoTo L1
         Me.Validate()
+        ' Mono's Validate leaves the grid's cell in edit: its text is ended into the row here.
+        Me.其他治疗_费用_表DataGridView.EndEdit()
         ' Commits the row still being edited. Without it, UpdateAll misses the last grid change.
         Me.其他治疗_费用_表BindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.中医适宜技术数据库DataSet)

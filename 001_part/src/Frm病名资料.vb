@@ -6,6 +6,8 @@ Public Class Frm病名资料
     Private Sub 自定义疾病资料表BindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles 自定义疾病资料表BindingNavigatorSaveItem.Click
         On Error GoTo L1
         Me.Validate()
+        ' Mono's Validate leaves the grid's cell in edit: its text is ended into the row here.
+        Me.自定义疾病资料表DataGridView.EndEdit()
         ' Commits the row still being edited, so UpdateAll sees it.
         Me.自定义疾病资料表BindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.中医适宜技术数据库DataSet)
