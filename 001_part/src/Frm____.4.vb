@@ -163,12 +163,13 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
         Dim HeaderString_医生 As String
         Dim strDate As String        '日期
 
-        ' A printer page is laid out in points, as Mono's printing places text in points whatever the
-        ' page unit (its preview keeps hundredths of an inch); the bounds are converted.
-        Dim sng单位 As Single = 1
-        If Not Prt_中药打印输出.PrintController.IsPreview Then
+        ' The page is laid out in points, as Mono's printing places text in points whatever the page unit;
+        ' the bounds are converted. Its preview draws hundredths of an inch: scaled, as in Frm_针灸处方.
+        Dim sng单位 As Single = 0.72
+        If Prt_中药打印输出.PrintController.IsPreview Then
+            e.Graphics.ScaleTransform(1 / 0.72, 1 / 0.72)
+        Else
             e.Graphics.PageUnit = GraphicsUnit.Point
-            sng单位 = 0.72
         End If
         intPageWidth = e.PageBounds.Width * sng单位       ' 页面宽度
         intLineWidth = e.MarginBounds.Width * sng单位                    ' 行宽度 = 页面宽度-右边距
