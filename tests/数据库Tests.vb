@@ -137,6 +137,8 @@ Public Class 数据库Tests
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "False")
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
         密码检查归零()
+        ' As at a program's start: nothing is backed up or counted on this close.
+        针灸系统.bln数据库备份 = False
         Dim frm As 针灸系统.MDI_针灸 = 针灸系统.My.MyProject.Forms.MDI_针灸
         Using 应答 As New 对话框应答
             frm.Show()
@@ -154,6 +156,7 @@ Public Class 数据库Tests
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("bln口令登录", "True")
         针灸系统.ZCIDNameShuJiuKu_SaveSetting("mdb_Ture", "false")
         密码检查归零()
+        针灸系统.bln数据库备份 = False
         Dim bln已答 As Boolean = False
         Dim frm As 针灸系统.MDI_针灸 = 针灸系统.My.MyProject.Forms.MDI_针灸
         Using 应答 As New 对话框应答(Function(f)
