@@ -111,8 +111,12 @@ L1:
             ' OK also closes and disposes MDI_针灸, and the user has to reopen the program by hand,
             ' as the message says.
             Me.Close()
+            ' Mono closes no window that the open dialogs have disabled, and its loops outlive the main
+            ' window closed from inside them: the program is ended here.
+            MDI_针灸.Enabled = True
             MDI_针灸.Close()
             MDI_针灸.Dispose()
+            End
         Else
             Me.Close()
         End If
