@@ -128,6 +128,9 @@ Public Class FormsTests
         Assert.Equal("李四", frm处方.Txt姓名.Text)
         Assert.Equal("李四头痛三天", frm处方.Txt主诉.Text)
         Assert.Equal("80", frm处方.Txt血压2.Text)
+        ' After the import a typed diagnosis is looked up again.
+        frm处方.Cmb中医诊断1.Text = "头痛"
+        Assert.NotEmpty(frm处方.ComboBox辩证1.Items)
         Assert.Empty(dlg.消息)
         dlg.Dispose()
         frm.Close()

@@ -179,6 +179,9 @@ Public Class PrintTests
     <Fact>
     Public Sub 诊断参考打印_右键菜单_PDF含各诊断的诊断标准参考()
         Dim frm = 病历()
+        ' On 医嘱 the print menu shows: Mono shows a TextBox's own menu (Control.context_menu, which its
+        ' ContextMenu hides) in place of the ContextMenuStrip.
+        Assert.Null(GetType(Control).GetField("context_menu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.Txt医嘱))
         Dim str As String = 打印PDF(Sub() frm.打印诊断参考ToolStripMenuItem.PerformClick())
         str = Text.RegularExpressions.Regex.Replace(str, "\s", "")
         For Each s In {"测试中医院", "姓名:张三", "头痛（诊断标准参考）", "偏头痛（诊断标准参考）"}
@@ -196,6 +199,7 @@ Public Class PrintTests
                                          If TypeOf f Is Dlg_打印页面内容 Then
                                              Dim d = CType(f, Dlg_打印页面内容)
                                              If rdo = "完整" Then d.RadioButton_病历处方完整.Checked = True Else d.RadioButton_含诊断处方.Checked = True
+                                             d.注意事项CheckBox.Checked = (rdo = "完整")
                                              f.BeginInvoke(New Action(AddressOf d.OK_Button.PerformClick))
                                              Return DialogResult.None
                                          End If
@@ -204,6 +208,8 @@ Public Class PrintTests
                 frm.Cmd_设置.PerformClick()
                 Assert.Contains("注册成功！" & vbCrLf & "------可以打印了。", dlg.消息)
             End Using
+            ' The right-click items follow the settings just saved.
+            Assert.Equal(rdo = "完整", frm.打印诊断参考注意事项ToolStripMenuItem.Enabled)
             ' The full record (主诉, 其他治疗, 医生 and 签字) ends its page; the references follow on page 2.
             Assert.Equal(If(rdo = "完整", 2, 1), 预览(frm.Prt_打印输出).Length)
         Next
@@ -239,6 +245,8 @@ Public Class PrintTests
         Assert.Equal(1, int选择)
         Assert.Contains("测试中医院（针刺）", str)
         Assert.Equal("针刺", 查询(m文件, "SELECT 治疗类型 FROM 病历处方表").Rows(0)(0))
+        ' The print-and-save ends with that print: a later print asks the type again.
+        Assert.False(gbln_打印保存)
         无打印错误()
     End Sub
 
@@ -249,6 +257,7 @@ Public Class PrintTests
                                          Dim d = CType(f, Dialog_自定义)
                                          d.Cmb宽度比例.SelectedItem = "0.80"
                                          d.Cmb高度比例.SelectedItem = "0.75"
+                                         d.注意事项CheckBox.Checked = True
                                          f.BeginInvoke(New Action(AddressOf d.OK_Button.PerformClick))
                                          Return DialogResult.None
                                      End If
@@ -259,5 +268,7 @@ Public Class PrintTests
         End Using
         Assert.Equal("0.80", GetSetting("vbpZhenJiuChuFang", 节, "KuanDuBiLi"))
         Assert.Equal("0.75", GetSetting("vbpZhenJiuChuFang", 节, "GaoDuBiLi"))
+        ' Under the key that 页面设置 and printing read.
+        Assert.Equal("1", GetSetting("vbpZhenJiuChuFang", 节, "str注意事项"))
     End Sub
 End Class

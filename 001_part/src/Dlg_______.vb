@@ -114,6 +114,8 @@ L1:
         PrintShowControl_Savesetting(Int(Me.RadioButton_病历处方完整.Checked), "BinLiChuFang_完整")
         PrintShowControl_Savesetting(Me.CheckBox开穴.CheckState, "dalleRix")
         PrintShowControl_Savesetting(Me.Cbx弹出治疗类型.CheckState, "Cbx_治疗类型")
+        ' Mono raises Closed (and its g控件_Enabled) inside the DialogResult setter above, before these saves.
+        Call g控件_Enabled()
         MsgBox("注册成功！" & vbCrLf & "------可以打印了。", MsgBoxStyle.OkOnly, "打印页面内容注册！")
 L0:
         Exit Sub

@@ -72,6 +72,8 @@ Partial Public Class Frm_针灸处方
 
         Call TimNow开穴_Tick(TimNow开穴, EventArgs.Empty)
         Call g控件_Enabled()
+        ' Mono: a TextBox's own ContextMenu wins over its ContextMenuStrip (打印医嘱).
+        Txt医嘱.ContextMenu = Nothing
         Me.Cursor = Cursors.Default
 Exit_Handle:
         Exit Sub

@@ -42,7 +42,7 @@ Public Class Dialog_自定义
         ' 医嘱 and 注意事项 exclude each other through their handlers. If both are stored checked,
         ' loading 注意事项 next unchecks 医嘱.
         CheckBox医嘱.CheckState = ShowPrintControl__getsetting("str医嘱", "0")
-        注意事项CheckBox.CheckState = ShowPrintControl__getsetting("str医嘱与注意事项", "0")
+        注意事项CheckBox.CheckState = ShowPrintControl__getsetting("str注意事项", "0")
         CheckBox操作参考.CheckState = ShowPrintControl__getsetting("ChaoZhouCanKao", "1")
         CheckBox个人资料.Checked = ShowPrintControl__getsetting("gerenzhiliao", "0")
         CheckBox选择打印机.Checked = ShowPrintControl__getsetting("CheckBox_选择打印机", "0")
@@ -212,7 +212,7 @@ Err_:
         PrintShowControl_Savesetting(CInt(CheckBox_诊断与鉴别诊断.CheckState), "str诊断")
         PrintShowControl_Savesetting(CInt(CheckBox操作.CheckState), "str操作")
         PrintShowControl_Savesetting(CInt(CheckBox医嘱.CheckState), "str医嘱")
-        PrintShowControl_Savesetting(CInt(注意事项CheckBox.CheckState), "str医嘱与注意事项")
+        PrintShowControl_Savesetting(CInt(注意事项CheckBox.CheckState), "str注意事项")
 
 
         ' Int applied to a Boolean gives -1 for True and 0 for False. So these keys and the two at

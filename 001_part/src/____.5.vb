@@ -827,6 +827,7 @@ ErrLine:
             If CType(sender, ToolBar).Tag Then gbln_打印保存 = True
             doc.PrintController = New Printing.StandardPrintController
             doc.Print()
+            gbln_打印保存 = False
         End If
 exitsub:
         Exit Sub

@@ -547,6 +547,7 @@ Partial Module 针灸处方模块
         End With
 
         gbln功能打印说明 = True
+        gbln_导入_no计算 = False
 
     End Sub
 
