@@ -18,7 +18,8 @@ fi
 locale -a | grep -qix zh_CN.gbk || localedef -i zh_CN -f GBK zh_CN.GBK
 # The mail host Frm邮件 names points at this machine, where the tests start stubs/mail's server.
 grep -q "smtp.163.com" /etc/hosts || echo "127.0.0.1 smtp.163.com" >> /etc/hosts
-pgrep -x cupsd >/dev/null || cupsd
+# Asks the scheduler itself: a cupsd that was killed may still be listed, as a zombie, by pgrep.
+lpstat -r 2>/dev/null | grep -q "is running" || cupsd
 for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.25; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
 lpadmin -d PDF
