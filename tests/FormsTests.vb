@@ -20,7 +20,7 @@ Public Class FormsTests
                                             If Not bln已答 Then
                                                 bln已答 = True
                                                 CType(f, Frm路径密码).TextBox密码.Text = "00000"
-                                                f.BeginInvoke(New Action(AddressOf CType(f, Frm路径密码).Btn确定.PerformClick))
+                                                对话框应答.排队(f, AddressOf CType(f, Frm路径密码).Btn确定.PerformClick)
                                             End If
                                             Return DialogResult.None
                                         End If
@@ -107,32 +107,35 @@ Public Class FormsTests
     <Fact>
     Public Sub 数据库查询_移到病历并导入处方窗体()
         新数据库()
-        Dim dlg As New 对话框应答()
-        Dim frm处方 As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
-        ' The doctor and the fee the prescription window shows in its status bar.
-        frm处方.ChuFangJianStatusBar.Items(1).Text = "医生"
-        frm处方.ChuFangJianStatusBar.Items(2).Text = "35"
-        For Each str姓名 As String In {"王五", "李四"}
-            frm处方.Txt姓名.Text = str姓名
-            frm处方.Txt主诉.Text = str姓名 & "头痛三天"
-            frm处方.Txt血压1.Text = "120"
-            frm处方.Txt血压2.Text = "80"
-            针灸处方模块.TempSave_数据库保存病历()
-        Next
-        针灸处方模块.Refresh_针灸处方窗体()
-        Dim frm As Frm数据库查询 = Global.针灸系统.My.MyProject.Forms.Frm数据库查询
-        frm.Show()
-        frm.BindingNavigatorMoveNextItem.PerformClick()
-        Assert.Equal("2", frm.病历处方表BindingNavigator.PositionItem.Text)
-        frm.Btn导入.PerformClick()
-        Assert.Equal("李四", frm处方.Txt姓名.Text)
-        Assert.Equal("李四头痛三天", frm处方.Txt主诉.Text)
-        Assert.Equal("80", frm处方.Txt血压2.Text)
-        ' After the import a typed diagnosis is looked up again.
-        frm处方.Cmb中医诊断1.Text = "头痛"
-        Assert.NotEmpty(frm处方.ComboBox辩证1.Items)
-        Assert.Empty(dlg.消息)
-        dlg.Dispose()
-        frm.Close()
+        Using dlg As New 对话框应答()
+            Dim frm处方 As Frm_针灸处方 = Global.针灸系统.My.MyProject.Forms.Frm_针灸处方
+            ' The doctor and the fee the prescription window shows in its status bar.
+            frm处方.ChuFangJianStatusBar.Items(1).Text = "医生"
+            frm处方.ChuFangJianStatusBar.Items(2).Text = "35"
+            For Each str姓名 As String In {"王五", "李四"}
+                frm处方.Txt姓名.Text = str姓名
+                frm处方.Txt主诉.Text = str姓名 & "头痛三天"
+                frm处方.Txt血压1.Text = "120"
+                frm处方.Txt血压2.Text = "80"
+                针灸处方模块.TempSave_数据库保存病历()
+            Next
+            针灸处方模块.Refresh_针灸处方窗体()
+            Dim frm As Frm数据库查询 = Global.针灸系统.My.MyProject.Forms.Frm数据库查询
+            frm.Show()
+            frm.BindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("2", frm.病历处方表BindingNavigator.PositionItem.Text)
+            frm.Btn导入.PerformClick()
+            Assert.Equal("李四", frm处方.Txt姓名.Text)
+            Assert.Equal("李四头痛三天", frm处方.Txt主诉.Text)
+            Assert.Equal("80", frm处方.Txt血压2.Text)
+            ' After the import a typed diagnosis is looked up again. Mono's ComboBox raises no TextChanged when its
+            ' text becomes again the list item it last matched, which a test before may have typed here: another
+            ' diagnosis first, and 头痛's lookup does not depend on that.
+            frm处方.Cmb中医诊断1.Text = "腰痛"
+            frm处方.Cmb中医诊断1.Text = "头痛"
+            Assert.Contains("肝阳上亢", frm处方.ComboBox辩证1.Items.Cast(Of String))
+            Assert.Empty(dlg.消息)
+            frm.Close()
+        End Using
     End Sub
 End Class

@@ -16,22 +16,23 @@ Public Class PrescriptionTests
             frm.Txt姓名.Focus()
             Application.DoEvents()
         End Using
-        Dim dlg打开 As New 对话框应答()
-        m库 = 新数据库()
-        Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸处方_" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(str目录)
-        ChDir(str目录)
-        gscreen注册Width = 1
-        gscreen注册Height = 1
-        glstFont = New Font("宋体", 12)
-        gintJingDu = 120
-        myclsKaiXie_Color.RegJinDu = 120
-        frm.Show()
-        frm.Activate()
-        Refresh_针灸处方窗体()
-        Application.DoEvents()
-        dlg打开.Dispose()
-        Assert.Empty(dlg打开.消息)
+        Using dlg打开 As New 对话框应答()
+            m库 = 新数据库()
+            Dim str目录 As String = IO.Path.Combine(IO.Path.GetTempPath(), "针灸处方_" & Guid.NewGuid().ToString("N"))
+            IO.Directory.CreateDirectory(str目录)
+            ChDir(str目录)
+            gscreen注册Width = 1
+            gscreen注册Height = 1
+            glstFont = New Font("宋体", 12)
+            gintJingDu = 120
+            myclsKaiXie_Color.RegJinDu = 120
+            frm.Show()
+            frm.Activate()
+            Refresh_针灸处方窗体()
+            Application.DoEvents()
+            dlg打开.Dispose()
+            Assert.Empty(dlg打开.消息)
+        End Using
         Return frm
     End Function
 

@@ -118,11 +118,15 @@ Public Class PrintTests
         Dim frm = 病历()
         Dim int页 As Integer = 0
         Dim h As Printing.PrintPageEventHandler = Sub(s, e) int页 += 1
+        ' The pages of the preview last drawn: Mono draws it again when its window is resized.
+        Dim b As Printing.PrintEventHandler = Sub(s, e) int页 = 0
+        AddHandler frm.Prt_打印输出.BeginPrint, b
         AddHandler frm.Prt_打印输出.PrintPage, h
         Using dlg As New 对话框应答(Function(f) If(TypeOf f Is PrintPreviewDialog AndAlso int页 = 0, DialogResult.None, DialogResult.OK))
             frm.Cmd_打印预览.PerformClick()
         End Using
         RemoveHandler frm.Prt_打印输出.PrintPage, h
+        RemoveHandler frm.Prt_打印输出.BeginPrint, b
         Assert.Equal(1, int页)
         Assert.Equal(0, g_Paragraphs.Count)
 
@@ -156,9 +160,8 @@ Public Class PrintTests
         Dim str As String = 打印PDF(Sub()
                                       Using dlg As New 对话框应答(Function(f)
                                                                  If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
-                                                                     bln已打印 = True
                                                                      str开穴 = frm.Lbl开穴显示1.Text.Substring(2)
-                                                                     对话框应答.预览打印按钮(f)
+                                                                     bln已打印 = 对话框应答.预览打印按钮(f)
                                                                      Return DialogResult.None
                                                                  End If
                                                                  Return DialogResult.OK
@@ -200,7 +203,7 @@ Public Class PrintTests
                                              Dim d = CType(f, Dlg_打印页面内容)
                                              If rdo = "完整" Then d.RadioButton_病历处方完整.Checked = True Else d.RadioButton_含诊断处方.Checked = True
                                              d.注意事项CheckBox.Checked = (rdo = "完整")
-                                             f.BeginInvoke(New Action(AddressOf d.OK_Button.PerformClick))
+                                             对话框应答.排队(f, AddressOf d.OK_Button.PerformClick)
                                              Return DialogResult.None
                                          End If
                                          Return DialogResult.OK
@@ -229,12 +232,11 @@ Public Class PrintTests
                                                                      int选择 += 1
                                                                      Dim d = CType(f, Form治疗类型)
                                                                      d.ComboBox名称.SelectedItem = "针刺"
-                                                                     f.BeginInvoke(New Action(AddressOf d.ButtonOK.PerformClick))
+                                                                     对话框应答.排队(f, AddressOf d.ButtonOK.PerformClick)
                                                                      Return DialogResult.None
                                                                  End If
                                                                  If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
-                                                                     bln已打印 = True
-                                                                     对话框应答.预览打印按钮(f)
+                                                                     bln已打印 = 对话框应答.预览打印按钮(f)
                                                                      Return DialogResult.None
                                                                  End If
                                                                  Return DialogResult.OK
@@ -258,7 +260,7 @@ Public Class PrintTests
                                          d.Cmb宽度比例.SelectedItem = "0.80"
                                          d.Cmb高度比例.SelectedItem = "0.75"
                                          d.注意事项CheckBox.Checked = True
-                                         f.BeginInvoke(New Action(AddressOf d.OK_Button.PerformClick))
+                                         对话框应答.排队(f, AddressOf d.OK_Button.PerformClick)
                                          Return DialogResult.None
                                      End If
                                      Return DialogResult.OK

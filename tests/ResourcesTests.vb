@@ -98,7 +98,7 @@ Public Class ResourcesTests
                          Dim dlg = TryCast(f, 针灸系统.Dlg医学版本)
                          If dlg Is Nothing Then Return DialogResult.OK
                          dlg.Lst版本.Text = "针灸医学内容第1版"
-                         dlg.BeginInvoke(New Action(AddressOf dlg.OK_Button.PerformClick))
+                         对话框应答.排队(dlg, AddressOf dlg.OK_Button.PerformClick)
                          Return DialogResult.None
                      End Function)
         设置(注册, "h", Nothing)
@@ -207,7 +207,7 @@ Public Class ResourcesTests
                          If str原文 Is Nothing Then
                              str原文 = frm.Txt宣传.Text
                              frm.Txt宣传.Text = "针灸科 每日开诊"
-                             frm.BeginInvoke(New Action(AddressOf frm.But保存.PerformClick))
+                             对话框应答.排队(frm, AddressOf frm.But保存.PerformClick)
                          End If
                          Return DialogResult.None
                      End Function)
@@ -228,7 +228,7 @@ Public Class ResourcesTests
                                                          bln已发 = True
                                                          frm.Rdb满意.Checked = True
                                                          frm.tbx建议.Text = "很好用"
-                                                         frm.BeginInvoke(New Action(AddressOf frm.Btn发送.PerformClick))
+                                                         对话框应答.排队(frm, AddressOf frm.Btn发送.PerformClick)
                                                      End If
                                                      Return DialogResult.None
                                                  End Function

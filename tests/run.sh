@@ -26,13 +26,20 @@ lpadmin -d PDF
 dotnet build tests/Tests.vbproj
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 log=$(mktemp)
-rc=0
 # Settings of their own, so the tests start from none and leave the user's alone: Mono keeps them under
 # $HOME/.mono/registry, so the tests get a home of their own. cups-pdf still prints into the real home's PDF.
 home=$(mktemp -d)
 ln -s "$HOME/PDF" "$home/PDF"
 # openbox on the display, as Mono raises Form.Activated only under a window manager.
-LANG=zh_CN.GBK LC_ALL=zh_CN.GBK HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" sh -c 'openbox & exec mono "$@"' sh "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain 2>&1 | tee "$log" || rc=$?
-sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1 |
-  { read -r t e f s && echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }
-exit $rc
+LANG=zh_CN.GBK LC_ALL=zh_CN.GBK HOME=$home MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" sh -c 'openbox & exec mono "$@"' sh "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain 2>&1 | tee "$log"
+rc=${PIPESTATUS[0]}
+# The runner's summary decides, not tee's status nor the runner's alone: after its summary Mono may still crash at
+# its exit, in the finalizer of a ToolStripTextBox once GDI+ is shut down. No summary fails the run too.
+sum=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$log" | tail -1)
+if [ -z "$sum" ]; then
+  echo "xunit: no summary, the runner ended with status $rc"
+  exit 1
+fi
+read -r t e f s <<< "$sum"
+echo "xunit: $((t - e - f - s)) passed, $((e + f)) failed, $s skipped"
+[ $((e + f)) -eq 0 ] || exit 1

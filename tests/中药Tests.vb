@@ -62,8 +62,7 @@ Public Class 中药Tests
         ' The preview's printer button prints to the default printer.
         Using dlg As New 对话框应答(Function(f)
                                      If TypeOf f Is PrintPreviewDialog AndAlso Not bln已打印 Then
-                                         bln已打印 = True
-                                         对话框应答.预览打印按钮(f)
+                                         bln已打印 = 对话框应答.预览打印按钮(f)
                                          Return DialogResult.None
                                      End If
                                      Return DialogResult.OK

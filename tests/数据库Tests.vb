@@ -161,7 +161,7 @@ Public Class 数据库Tests
         Dim frm As 针灸系统.MDI_针灸 = 针灸系统.My.MyProject.Forms.MDI_针灸
         Using 应答 As New 对话框应答(Function(f)
                                        Dim dlg = TryCast(f, 针灸系统.Form登录口令)
-                                       If dlg IsNot Nothing And Not bln已答 Then dlg.BeginInvoke(New Action(AddressOf dlg.Button取消.PerformClick))
+                                       If dlg IsNot Nothing And Not bln已答 Then 对话框应答.排队(dlg, AddressOf dlg.Button取消.PerformClick)
                                        bln已答 = bln已答 Or dlg IsNot Nothing
                                        Return DialogResult.None
                                    End Function)
