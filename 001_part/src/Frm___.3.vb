@@ -84,6 +84,7 @@ ErrHand:
         End If
         Exit Sub
 ErrHand:
+        FileClose(1, 2)
         Call WriteErr(Err.Description & vbNewLine & "可能是由于旧版本写入文件缺少<辩证>引起，将尝试使用旧版本重新加载。", "导入：Btn导入病历")
     End Sub
     '单个删除
