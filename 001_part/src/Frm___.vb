@@ -38,7 +38,7 @@ CuoWu:
         intRowCont = objDataset.Rows.Count
         If intRowCont <> 0 Then
             For intRow = 0 To intRowCont - 1
-                strDBMdbPath = objDataset.Rows(intRow).Item("admin")
+                strDBMdbPath = objDataset.Rows(intRow).Item("admin").ToString()
                 If strDBMdbPath Like "Database" Then
                     If Not IsDBNull(objDataset.Rows(intRow).Item("password")) Then
                         str数据库密码 = objDataset.Rows(intRow).Item("password")
