@@ -46,6 +46,11 @@ Public Class 中药Tests
             ' 甘草 2～10克: 30 is above the range, 6 of 麻黄 (1.5～10克) within it.
             Assert.Equal(Color.Red, frm.Txt剂量4.ForeColor)
             Assert.Equal(Color.Black, frm.Txt剂量1.ForeColor)
+            ' A decimal dose is compared as entered: 10.4 of 麻黄 is above its 10.
+            frm.Txt剂量1.Text = "10.4"
+            离开(frm.Txt剂量1)
+            Assert.Equal(Color.Red, frm.Txt剂量1.ForeColor)
+            frm.Txt剂量1.Text = "6"
             ' An alias typed in finds the same actions; a repeated herb is refused.
             frm.Cbx药名5.Text = "银花"
             Assert.Contains(医学数据.Gstr_中药作用("金银花"), frm.rtb主治.Text)

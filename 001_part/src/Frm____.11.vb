@@ -345,10 +345,10 @@ Error_Handle:
                 If IsNumeric(Txt_剂量.Text) Then
                     If int剂量 > 1 Then
                         If IsNumeric(Strings.Left(str剂量, int剂量 - 1)) Then
-                            ' CShort rounds decimals to the nearest even value (4.5 becomes 4). A
-                            ' value outside -32768 to 32767 raises an error. The handler logs it
-                            ' and the colour stays as it was.
-                            If CShort(Strings.Left(str剂量, int剂量 - 1)) > CShort(.Text) Then
+                            ' CDbl keeps decimals, so fractional doses and bounds compare as
+                            ' entered. A conversion error is logged by the handler and the colour
+                            ' stays as it was.
+                            If CDbl(Strings.Left(str剂量, int剂量 - 1)) > CDbl(.Text) Then
                                 ' Example with "3～9克": a dose of 2 turns green, 12 turns red, and
                                 ' 5 stays black.
                                 .ForeColor = Color.Green
@@ -362,7 +362,7 @@ Error_Handle:
                     int克 = InStr(1, str克, "克", CompareMethod.Binary)
                     If int克 > 1 Then
                         If IsNumeric(Strings.Left(str克, int克 - 1)) Then
-                            If CShort(Strings.Left(str克, int克 - 1)) < CShort(.Text) Then
+                            If CDbl(Strings.Left(str克, int克 - 1)) < CDbl(.Text) Then
                                 .ForeColor = Color.Red
                                 Exit Sub
                             End If
