@@ -83,7 +83,9 @@ errHand:
 
     Private Sub Lst文件名_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Lst文件名.SelectedIndexChanged
         On Error GoTo errHand
+        Dim oldImage As System.Drawing.Image = PictureBoxt_图片.Image
         PictureBoxt_图片.Image = System.Drawing.Image.FromFile(mStr_path & Lst文件名.SelectedItem.ToString)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         mBack_ListIndex = Lst文件名.SelectedIndex '记录当前文件号
         Lbl文件名.Text = vbCrLf & Lst文件名.Items(mBack_ListIndex).ToString
 exitHand:
@@ -117,6 +119,7 @@ errHand:
 
     Private Sub But下一幅_Click(sender As Object, e As EventArgs) Handles But下一幅.Click
         On Error GoTo errHand
+        Dim oldImage As System.Drawing.Image = PictureBoxt_图片.Image
         mBack_ListIndex += 1
         ' Wraps from the last picture to the first; with an empty list Items(0) throws and the
         ' error is only logged.
@@ -126,6 +129,7 @@ errHand:
         Else
             PictureBoxt_图片.Image = System.Drawing.Image.FromFile(mStr_path & Lst文件名.Items(mBack_ListIndex).ToString)
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Lbl文件名.Text = vbCrLf & Lst文件名.Items(mBack_ListIndex).ToString
         ' This raises SelectedIndexChanged, which loads the same file again; with one picture the
         ' index does not change, so the event does not fire.
@@ -139,6 +143,7 @@ errHand:
 
     Private Sub But上一幅_Click(sender As Object, e As EventArgs) Handles But上一幅.Click
         On Error GoTo errHand
+        Dim oldImage As System.Drawing.Image = PictureBoxt_图片.Image
         mBack_ListIndex -= 1
         ' Wraps to the last picture; with an empty list the index stays -1 and the lookup error is
         ' logged.
@@ -148,6 +153,7 @@ errHand:
         Else
             PictureBoxt_图片.Image = System.Drawing.Image.FromFile(mStr_path & Lst文件名.Items(mBack_ListIndex).ToString)
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Lbl文件名.Text = vbCrLf & Lst文件名.Items(mBack_ListIndex).ToString
         Lst文件名.SelectedIndex = mBack_ListIndex
 exitHand:
