@@ -117,6 +117,8 @@ Public Class Frm邮件
             Me.Visible = False
             MsgBox("抱歉，由于某种原因，我们没有收到你的邮件。", vbCritical, "邮件发送失败！")
         End Try
+        message.Dispose()
+        client.Dispose()
         Me.Close()
     End Sub
 
