@@ -335,6 +335,7 @@ Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体�
 
 
 Exit_L:
+        If myFont IsNot Nothing Then myFont.Dispose()
         Exit Sub
 Err: WriteErr(Err.Description & vbCrLf & "行号：" & Erl, "中药处方窗体：Prt_中药打印输出_PrintPage")
         Resume Exit_L
