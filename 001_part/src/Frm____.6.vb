@@ -94,8 +94,11 @@ ErrHandle:
         On Error GoTo ErrHandle
 
 
-        ' This handler refreshes the reference but does not call 药名剂量Visible_49_60.
+        ' This handler refreshes the reference and then may call 药名剂量Visible_49_60.
         Changed_副数_参考(Cbx药名49)
+        If Not (Cln_Cbx药名.Count < 47) Then
+            药名剂量Visible_49_60()
+        End If
 
 ExitHandle:
         Exit Sub
