@@ -233,7 +233,7 @@ Err_Handle:
     End Sub
 
     Private Sub CheckedListBox功能锻炼_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CheckedListBox功能锻炼.SelectedIndexChanged
-        If CheckedListBox功能锻炼.CheckedItems.Count >= 0 Then
+        If CheckedListBox功能锻炼.CheckedItems.Count > 0 Then
             Cmd添加_锻炼.Visible = True
         End If
 
