@@ -103,7 +103,7 @@ Err_Renamed:
     Private Sub Txt时5_Enter(sender As System.Object, e As System.EventArgs) Handles Txt时5.Enter
         On Error GoTo Err_Renamed
         Txt时_Enter(Txt天5, Txt天4, Txt时5)
-        Visible_Listbox_隐藏显示(True, False, False)
+        Visible_Listbox_隐藏显示("", True, False)
 Exit_Err:
         Exit Sub
 Err_Renamed:
