@@ -150,6 +150,7 @@ err_:
                 ' the next click collapses it.
                 Txt天1.Text = gCln_开穴天_更多(str)
                 Txt时1.Text = gCln_开穴时_更多(str)
+                Lbl开穴显示1.Text = str
                 gCln_开穴天_更多.Remove(str)
                 gCln_开穴时_更多.Remove(str)
                 gCln_开穴显示_更多.Remove(str)
