@@ -412,8 +412,8 @@ Error_Handler:
         ' 6 characters and the key is the space bar (32). For example, "合谷" (2 characters) passes,
         ' while a 6-character word is refused.
         b_OK = Rich_参考文本.SelectionLength >= 1 And Len(strText) < 6 And KeyAscii = 32
-        ' gbln参考文本复制 is a global switch. While it is False, every key press here takes the red (?)
-        ' branch.
+        ' gbln参考文本复制 is a global switch. While it is False, every space press on a selection here
+        ' takes the red (?) branch.
         If b_OK = True And gbln参考文本复制 = True Then
             '复制文本到“添加处方按钮”代码段
             If Cmd添加_针灸处方.Visible = False Then
@@ -528,10 +528,10 @@ Error_Handler:
                     End If
                 End With
             End If
-        Else
-            ' Reached on any key press that fails the acceptance test, or on any key while the
-            ' copy switch is off. The selection is rewritten as its trimmed first line plus a red
-            ' (?).
+        ElseIf KeyAscii = 32 And Rich_参考文本.SelectionLength >= 1 Then
+            ' Reached when the space bar is pressed on a selection that fails the acceptance test,
+            ' or while the copy switch is off. The selection is rewritten as its trimmed first line
+            ' plus a red (?).
             Rich_参考文本.SelectionColor = Color.Red
             Rich_参考文本.SelectedText = strText + "(?)"
             Rich_参考文本.SelectionColor = Color.Black
@@ -592,7 +592,7 @@ Error_Handler:
 
     Private Sub Cmd_关闭窗体_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_设置.MouseMove
         On Error GoTo Error_Handler
-        ChuFangJianStatusBar.Items(0).Text = "指关闭本窗体。"
+        ChuFangJianStatusBar.Items(0).Text = "页面设置：选择打印页面的内容。"
         bn_StatusBar = True
 Exit_Handler:
         Exit Sub
