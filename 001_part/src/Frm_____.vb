@@ -77,7 +77,7 @@ L1:
         Dim ErrorNO As Short
         ' The fixed file name is appended to the folder text, e.g. "C:\Data" becomes
         ' "C:\Data\中医适宜技术数据库.mdb", so the box must hold a folder, not a file path.
-        Dim cn1 As OleDb.OleDbConnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Txt自定义位置.Text + "\中医适宜技术数据库.mdb;;User ID=;Jet OLEDB:Database Password=" + TextBox数据库密码.Text + "; Persist Security Info=false")
+        Dim cn1 As OleDb.OleDbConnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Txt自定义位置.Text + "\中医适宜技术数据库.mdb;;User ID=;Jet OLEDB:Database Password=""" + Replace(TextBox数据库密码.Text, """", """""") + """; Persist Security Info=false")
         Try
             cn1.Open() '连接数据库
             cn1.Close()

@@ -145,7 +145,7 @@ Module Module_Const
     ''' this module becomes unusable through a TypeInitializationException. The Jet 4.0 provider is
     ''' 32-bit only, so the process must run as x86.
     ''' </summary>
-    Public con_string As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & 公用模块.pas数据库解密() & ";Persist Security Info=True"
+    Public con_string As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(公用模块.pas数据库解密(), """", """""") & """;Persist Security Info=True"
     ''' <summary>
     ''' Must name the same database file as con_string above.
     ''' </summary>

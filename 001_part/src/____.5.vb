@@ -326,7 +326,7 @@ ALine:
         If ZCIDNameShuJiuKu_getSetting("bln口令登录", False) Then '局域网创新
             If ZCIDNameShuJiuKu_getSetting("mdb_Ture", "false") = "True_1" Then
                 If My.Computer.FileSystem.FileExists(str设置数常态Mdb_p & "\中医适宜技术数据库.mdb") Then
-                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str设置数常态Mdb_p & "\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str设置数常态Mdb_p & "\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                     g_数据库检测后路径 = str设置数常态Mdb_p & "\中医适宜技术数据库.mdb"
                 Else
                     MsgBox("远程数据库连接失败，请检查网络或联系管理员。" & vbNewLine & "程序必须有数据库支持，所以即将关闭。", , "关闭！")
@@ -334,7 +334,7 @@ ALine:
                     MDI_针灸.BeginInvoke(New MethodInvoker(AddressOf MDI_针灸.Close))
                 End If
             ElseIf ZCIDNameShuJiuKu_getSetting("mdb_Ture", "false") = "True_2" Then
-                con_string = ZCIDNameShuJiuKu_getSetting("mdb_连接", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True")
+                con_string = ZCIDNameShuJiuKu_getSetting("mdb_连接", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True")
                 g_数据库检测后路径 = "当前使用其他数据库连接语句。"
             End If
         Else
@@ -346,7 +346,7 @@ ALine:
                                 If Not My.Computer.FileSystem.DirectoryExists(strMy文档Bac & "\针灸系统") Then My.Computer.FileSystem.CreateDirectory(strMy文档Bac & "\针灸系统")
                                 MsgBox("将从程序路径下的备份初始数据库复制到<" & strMy文档Bac & "\针灸系统>路径下，不会将数据库内容迁移", , "更改数据库！")
                                 My.Computer.FileSystem.CopyFile(CurDir() & "\中医适宜技术数据库 - 副本.mdb", strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
-                                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                                 g_数据库检测后路径 = strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb"
                             Else
                                 Select Case MsgBox("自定义数据库位置路径以打开：" & vbNewLine _
@@ -357,17 +357,17 @@ ALine:
                                     Case MsgBoxResult.Ok
                                         Frm版本.ShowDialog()
                                     Case MsgBoxResult.Cancel
-                                        con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                                        con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                                         g_数据库检测后路径 = "|DataDirectory|\中医适宜技术数据库.mdb"
                                 End Select
                             End If
                         Else
-                            con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                            con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                             g_数据库检测后路径 = strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb"
                         End If
                     Else
                         If Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Normal) <> "" And (Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Hidden) = "" Or Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.ReadOnly) = "") Then
-                            con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & CurDir() & "\中医适宜技术数据库 - 副本.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                            con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & CurDir() & "\中医适宜技术数据库 - 副本.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                             g_数据库检测后路径 = CurDir() & "\中医适宜技术数据库 - 副本.mdb"
                         Else
                             Select Case MsgBox("自定义数据库位置路径以打开：" & vbNewLine _
@@ -379,20 +379,20 @@ ALine:
                                 Case MsgBoxResult.Ok
                                     Frm版本.ShowDialog()
                                 Case MsgBoxResult.Cancel
-                                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                                     g_数据库检测后路径 = "|DataDirectory|\中医适宜技术数据库.mdb"
                             End Select
                         End If
                     End If
                 Else
-                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMdb_Paths & "\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMdb_Paths & "\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                     g_数据库检测后路径 = strMdb_Paths & "\中医适宜技术数据库.mdb"
                 End If
             ElseIf ZCIDNameShuJiuKu_getSetting("mdb_Ture", "false") = "True_2" Then
-                con_string = ZCIDNameShuJiuKu_getSetting("mdb_连接", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True")
+                con_string = ZCIDNameShuJiuKu_getSetting("mdb_连接", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True")
                 g_数据库检测后路径 = "当前使用其他数据库连接语句。"
             Else
-                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                 g_数据库检测后路径 = "|DataDirectory|\中医适宜技术数据库.mdb"
             End If
         End If
@@ -417,7 +417,7 @@ ALine:
                 If Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Normal) <> "" Or Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.Hidden) <> "" Or Dir(CurDir() & "\中医适宜技术数据库 - 副本.mdb", FileAttribute.ReadOnly) <> "" Then
                     If Not My.Computer.FileSystem.DirectoryExists(strMy文档Bac & "\针灸系统") Then My.Computer.FileSystem.CreateDirectory(strMy文档Bac & "\针灸系统")
                     My.Computer.FileSystem.CopyFile(CurDir() & "\中医适宜技术数据库 - 副本.mdb", strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
-                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                    con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                     g_数据库检测后路径 = strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb"
                 Else
                     If shr密码检查 = 1 Then
@@ -429,7 +429,7 @@ ALine:
                     End If
                 End If
             Else
-                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=" & pas数据库解密() & ";Persist Security Info=True"
+                con_string = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb;Jet OLEDB:Database password=""" & Replace(pas数据库解密(), """", """""") & """;Persist Security Info=True"
                 g_数据库检测后路径 = strMy文档Bac & "\针灸系统\中医适宜技术数据库.mdb"
             End If
             shrErr = 1
