@@ -33,6 +33,7 @@ Partial Class Frm病历资料保存口令
         Me.TextBox口令.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.TextBox口令.Location = New System.Drawing.Point(24, 48)
         Me.TextBox口令.Name = "TextBox口令"
+        Me.TextBox口令.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.TextBox口令.Size = New System.Drawing.Size(161, 26)
         Me.TextBox口令.TabIndex = 0
         '
