@@ -696,6 +696,7 @@ err_:
         ' The log text is the error description followed by Err.Erl. Execution then resumes at
         ' exit_, and the function returns no value.
         WriteErr(Err.Description & Err.Erl, "病历处方模块：G_Structure_病历处方_导入")
+        gbln_导入_no计算 = False
         Resume exit_
     End Function
 
