@@ -239,7 +239,7 @@ Error_Handle:
                 ' append below puts it at the end, so a repeated load moves it instead of
                 ' duplicating it. Example: text "abcXYdef" (length 8), reference "XY" found at 4:
                 ' Left gives "abc", Right takes 8-(4+2)+1 = 3 chars "def", result "abcdefXY".
-                If Str_Wordlen <> "" And Int_FirstIndex <> 0 Then Str_GeneralValue = Left(Str_GeneralValue, Int_FirstIndex - 1) & Right(Str_GeneralValue, Int_SelLen - (Int_FirstIndex + Int_Find_FromIndex) + 1)
+                If Str_Wordlen <> "" And Int_FirstIndex <> 0 Then Str_GeneralValue = Left(Str_GeneralValue, Int_FirstIndex - 1) & Right(Str_GeneralValue, Len(Str_GeneralValue) - (Int_FirstIndex + Int_Find_FromIndex) + 1)
                 Str_GeneralValue = Str_GeneralValue & Str_Wordlen
                 Dim Str_操作 As String = ""
                 If intCount <> 0 Then
@@ -249,8 +249,8 @@ Error_Handle:
                         If Trim(Obj中医诊断) Like Str_病名 Then
                             If Str_操作 <> "" Then
                                 Str_Find约定次数 = Len(Trim(Str_操作))
-                                Int_FirstIndex = InStr(Str_GeneralValue, Str_Wordlen, CompareMethod.Text)
-                                If Str_操作 <> "" And Int_FirstIndex <> 0 Then Str_GeneralValue = Left(Str_GeneralValue, Int_FirstIndex - 1) & Right(Str_GeneralValue, Int_SelLen - (Int_FirstIndex + Str_Find约定次数) + 1)
+                                Int_FirstIndex = InStr(Str_GeneralValue, Trim(Str_操作), CompareMethod.Text)
+                                If Str_操作 <> "" And Int_FirstIndex <> 0 Then Str_GeneralValue = Left(Str_GeneralValue, Int_FirstIndex - 1) & Right(Str_GeneralValue, Len(Str_GeneralValue) - (Int_FirstIndex + Str_Find约定次数) + 1)
                                 Str_GeneralValue = Str_GeneralValue & Str_操作
                             End If
                         End If
