@@ -339,13 +339,11 @@ ErrHwnd:
         str辩证2 = Me.Cmb中医诊断2.Text & "-" & Me.ComboBox辩证2.Text
         str辩证3 = Me.Cmb中医诊断3.Text & "-" & Me.ComboBox辩证3.Text
 
-        ' Each text is also its own key, so the three pairs must differ from one another and from
-        ' pairs moved by earlier clicks. This collection is never cleared here. A repeated key
-        ' raises an error and jumps to ErrHwnd. Adds made before it stay, and no list items are
-        ' added or fields cleared.
-        gCln_中医诊断辩证_更多.Add(str辩证1, str辩证1)
-        gCln_中医诊断辩证_更多.Add(str辩证2, str辩证2)
-        gCln_中医诊断辩证_更多.Add(str辩证3, str辩证3)
+        ' Each text is also its own key. This collection is never cleared here. A pair already
+        ' held, from this click or an earlier one, is not added to it again.
+        If Not gCln_中医诊断辩证_更多.Contains(str辩证1) Then gCln_中医诊断辩证_更多.Add(str辩证1, str辩证1)
+        If Not gCln_中医诊断辩证_更多.Contains(str辩证2) Then gCln_中医诊断辩证_更多.Add(str辩证2, str辩证2)
+        If Not gCln_中医诊断辩证_更多.Contains(str辩证3) Then gCln_中医诊断辩证_更多.Add(str辩证3, str辩证3)
 
         Listbox_中医诊断.Items.Add(str辩证1)
         Listbox_中医诊断.Items.Add(str辩证2)
@@ -413,11 +411,11 @@ ErrHwnd:
         str辩证2 = Me.Cmb西医诊断2.Text
         str辩证3 = Me.Cmb西医诊断3.Text
 
-        ' Same rule as the TCM diagnoses: the key is the text itself, so duplicates, including two
-        ' empty combos, stop the handler here.
-        gCln_西医诊断_更多.Add(str辩证1, str辩证1)
-        gCln_西医诊断_更多.Add(str辩证2, str辩证2)
-        gCln_西医诊断_更多.Add(str辩证3, str辩证3)
+        ' Same rule as the TCM diagnoses: the key is the text itself, so a repeated text, including
+        ' two empty combos, is added to the collection once.
+        If Not gCln_西医诊断_更多.Contains(str辩证1) Then gCln_西医诊断_更多.Add(str辩证1, str辩证1)
+        If Not gCln_西医诊断_更多.Contains(str辩证2) Then gCln_西医诊断_更多.Add(str辩证2, str辩证2)
+        If Not gCln_西医诊断_更多.Contains(str辩证3) Then gCln_西医诊断_更多.Add(str辩证3, str辩证3)
 
         Listbox_西医诊断.Items.Add(str辩证1)
         Listbox_西医诊断.Items.Add(str辩证2)
@@ -491,25 +489,25 @@ ErrHwnd:
         str方法7 = Me.Cmb方法7.Text
         str方法8 = Me.Cmb方法8.Text
 
-        gCln_穴位_更多.Add(str穴位1, str穴位1)
-        gCln_穴位_更多.Add(str穴位2, str穴位2)
-        gCln_穴位_更多.Add(str穴位3, str穴位3)
-        gCln_穴位_更多.Add(str穴位4, str穴位4)
-        gCln_穴位_更多.Add(str穴位5, str穴位5)
-        gCln_穴位_更多.Add(str穴位6, str穴位6)
-        gCln_穴位_更多.Add(str穴位7, str穴位7)
-        gCln_穴位_更多.Add(str穴位8, str穴位8)
+        If Not gCln_穴位_更多.Contains(str穴位1) Then gCln_穴位_更多.Add(str穴位1, str穴位1)
+        If Not gCln_穴位_更多.Contains(str穴位2) Then gCln_穴位_更多.Add(str穴位2, str穴位2)
+        If Not gCln_穴位_更多.Contains(str穴位3) Then gCln_穴位_更多.Add(str穴位3, str穴位3)
+        If Not gCln_穴位_更多.Contains(str穴位4) Then gCln_穴位_更多.Add(str穴位4, str穴位4)
+        If Not gCln_穴位_更多.Contains(str穴位5) Then gCln_穴位_更多.Add(str穴位5, str穴位5)
+        If Not gCln_穴位_更多.Contains(str穴位6) Then gCln_穴位_更多.Add(str穴位6, str穴位6)
+        If Not gCln_穴位_更多.Contains(str穴位7) Then gCln_穴位_更多.Add(str穴位7, str穴位7)
+        If Not gCln_穴位_更多.Contains(str穴位8) Then gCln_穴位_更多.Add(str穴位8, str穴位8)
 
-        ' The method is keyed by its acupoint text, so a method is found by its point. The eight
-        ' acupoint texts must therefore be distinct, or the Add raises an error.
-        gCln_方法_更多.Add(str方法1, str穴位1)
-        gCln_方法_更多.Add(str方法2, str穴位2)
-        gCln_方法_更多.Add(str方法3, str穴位3)
-        gCln_方法_更多.Add(str方法4, str穴位4)
-        gCln_方法_更多.Add(str方法5, str穴位5)
-        gCln_方法_更多.Add(str方法6, str穴位6)
-        gCln_方法_更多.Add(str方法7, str穴位7)
-        gCln_方法_更多.Add(str方法8, str穴位8)
+        ' The method is keyed by its acupoint text, so a method is found by its point. An acupoint
+        ' text already held keeps its first method.
+        If Not gCln_方法_更多.Contains(str穴位1) Then gCln_方法_更多.Add(str方法1, str穴位1)
+        If Not gCln_方法_更多.Contains(str穴位2) Then gCln_方法_更多.Add(str方法2, str穴位2)
+        If Not gCln_方法_更多.Contains(str穴位3) Then gCln_方法_更多.Add(str方法3, str穴位3)
+        If Not gCln_方法_更多.Contains(str穴位4) Then gCln_方法_更多.Add(str方法4, str穴位4)
+        If Not gCln_方法_更多.Contains(str穴位5) Then gCln_方法_更多.Add(str方法5, str穴位5)
+        If Not gCln_方法_更多.Contains(str穴位6) Then gCln_方法_更多.Add(str方法6, str穴位6)
+        If Not gCln_方法_更多.Contains(str穴位7) Then gCln_方法_更多.Add(str方法7, str穴位7)
+        If Not gCln_方法_更多.Contains(str穴位8) Then gCln_方法_更多.Add(str方法8, str穴位8)
 
         ' A row with a method shows as "acupoint*method", e.g. "足三里*针刺". Without a method it shows
         ' the acupoint alone.
