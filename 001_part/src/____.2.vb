@@ -53,8 +53,8 @@ err_Renamed:
     Private Sub Cbx药名25_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Cbx药名25.KeyPress
         Dim KeyAscii As Int16 = Asc(e.KeyChar)
         On Error GoTo err_Renamed
-        ' Herb-name handlers run no visibility test and always send focus to the next numbered
-        ' herb box.
+        ' This herb-name handler runs no visibility test and always sends focus to the next
+        ' numbered herb box.
         If KeyAscii = 13 Then
             e.Handled = True
             ' The jump skips dose 25 entirely, so a name and its dose are filled in two separate
@@ -149,7 +149,11 @@ err_Renamed:
         On Error GoTo err_Renamed
         If KeyAscii = 13 Then
             e.Handled = True
-            Cbx药名29.Focus()
+            If Cbx药名29.Visible = True Then
+                Cbx药名29.Focus()
+            Else
+                Btn打印预览.Focus()
+            End If
         End If
 exit_Renamed:
         Exit Sub
