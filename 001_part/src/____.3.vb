@@ -380,7 +380,7 @@ Err_Renamed:
         On Error GoTo Err_Renamed
         Call Changed_副数_参考(Cbx药名2)
         shr_Cln_Cbx药名 = Cln_Cbx药名.Count
-        If shr_Cln_Cbx药名 >= 22 Then Call 药名剂量Visible_13_24()
+        If shr_Cln_Cbx药名 >= 11 Then Call 药名剂量Visible_13_24()
         If shr_Cln_Cbx药名 >= 23 Then Call 药名剂量Visible_25_36()
         If shr_Cln_Cbx药名 >= 35 Then Call 药名剂量Visible_37_48()
         If shr_Cln_Cbx药名 >= 47 Then Call 药名剂量Visible_49_60()
