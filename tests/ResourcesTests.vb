@@ -218,6 +218,29 @@ Public Class ResourcesTests
     End Sub
 
     <Fact>
+    Public Sub 宣传文本_工作目录无此文件_存入我的文档并读回()
+        IO.File.Delete(IO.Path.Combine(m目录, "宣传文本.Txt"))
+        Dim mdi = 启动(Function(f)
+                         Dim frm = TryCast(f, 针灸系统.Frm_宣传文本)
+                         If frm Is Nothing Then Return DialogResult.OK
+                         If frm.Txt宣传.Text = "" Then
+                             frm.Txt宣传.Text = "针灸科 每日开诊"
+                             对话框应答.排队(frm, AddressOf frm.But保存.PerformClick)
+                         Else
+                             ' Still open after 保存: nothing was saved.
+                             对话框应答.排队(frm, AddressOf frm.Close)
+                         End If
+                         Return DialogResult.None
+                     End Function)
+        mdi.MnuXianChuan.PerformClick()
+        Assert.Contains("保存成功！", m应答.消息)
+        Using frm As New 针灸系统.Frm_宣传文本
+            frm.Show()
+            Assert.Equal("针灸科 每日开诊", frm.Txt宣传.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub 邮件_反馈带使用次数与评估_无服务器时报失败()
         ' The feedback window shows on the second close (use count 1).
         Dim bln已发 As Boolean = False

@@ -32,6 +32,7 @@ Public Class Frm_宣传文本
                 CurDir() & "\宣传文本.Txt",
                 strAppData & "\针灸系统\宣传文本.Txt", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
                 End If
+                strBring = strAppData & "\针灸系统\宣传文本.Txt"
             Else
                 ' Dir with Normal skips hidden files, so a hidden copy in the working folder is
                 ' ignored and the copy under My Documents is read instead.
@@ -57,6 +58,7 @@ ErrHandleExit:
         Exit Sub
 ErrHandle:
         WriteErr(Err.Description, "宣传文本：Frm_宣传文本_Load")
+        FileClose(1)
         Resume ErrHandleExit
     End Sub
     Private Sub But保存_Click(sender As Object, e As EventArgs) Handles But保存.Click
@@ -133,6 +135,12 @@ ErrHandle:
                         My.Computer.FileSystem.CopyFile(
                 CurDir() & "\宣传文本.Txt",
                 strAppData & "\针灸系统\宣传文本.Txt", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
+                    Else
+                        FileOpen(1, strMyFile, OpenMode.Output)
+                        WriteLine(1, Txt宣传.Text)
+                        FileClose(1)
+                        MsgBox("保存成功！", , "宣传文本保存")
+                        Me.Close()
                     End If
                 End If
             Else
