@@ -167,7 +167,7 @@ Partial Public Class cls_时区经度
                 Case "江孜县"
                     XiZhang = "90"
                 Case "定日县"
-                    XiZhang = "97"
+                    XiZhang = "87"
                 Case "萨迦县"
                     XiZhang = "88"
                 Case "拉孜县"
