@@ -285,10 +285,14 @@ Err_Renamed:
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii = 13 Then
             e.Handled = True
-            ' Unlike Txt剂量12, this handler has no visibility test. Focus on a hidden control
-            ' returns False and does not move the cursor, so Enter leaves the cursor in this box
+            ' As in Txt剂量12, row 13 is tested for visibility first. Focus on a hidden control
+            ' returns False and does not move the cursor, so Enter goes to btn打印预览
             ' while row 13 is hidden.
-            Cbx药名13.Focus()
+            If Cbx药名13.Visible Then
+                Cbx药名13.Focus()
+            Else
+                btn打印预览.Focus()
+            End If
         End If
         Exit Sub
 Err_Renamed:
@@ -418,9 +422,13 @@ Err_Renamed:
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii = 13 Then
             e.Handled = True
-            ' Same as Cbx药名12: no visibility test before focusing Cbx药名17, so Enter stays put
-            ' while that block is hidden.
-            Cbx药名17.Focus()
+            ' Same as Cbx药名12: visibility is tested before focusing Cbx药名17, so Enter goes to
+            ' btn打印预览 while that block is hidden.
+            If Cbx药名17.Visible Then
+                Cbx药名17.Focus()
+            Else
+                btn打印预览.Focus()
+            End If
         End If
         Exit Sub
 Err_Renamed:
@@ -539,8 +547,12 @@ Err_Renamed:
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii = 13 Then
             e.Handled = True
-            ' Same as Cbx药名12: no visibility test before focusing Cbx药名21.
-            Cbx药名21.Focus()
+            ' Same as Cbx药名12: visibility is tested before focusing Cbx药名21.
+            If Cbx药名21.Visible Then
+                Cbx药名21.Focus()
+            Else
+                btn打印预览.Focus()
+            End If
         End If
         Exit Sub
 Err_Renamed:
