@@ -93,13 +93,13 @@ Partial Public Class cls_时区经度
         ElseIf str省 = "广东" And str地市 = "东莞市" Then '莞城区，南城区，万江区，东城区
             Select Case strName
                 Case "莞城区"
-                    s时区 = "120" '时区 东八
+                    s时区 = "114" '时区 东八
                 Case "南城区"
-                    s时区 = "120" '时区 东八
+                    s时区 = "114" '时区 东八
                 Case "万江区"
-                    s时区 = "120" '时区 东八
+                    s时区 = "114" '时区 东八
                 Case "东城区"
-                    s时区 = "120" '时区 东八
+                    s时区 = "114" '时区 东八
             End Select
         ElseIf str省 = "广东" And str地市 = "中山市" Then '城区|火炬开发区
             Select Case strName
