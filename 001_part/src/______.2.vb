@@ -63,6 +63,7 @@ ErrHand:
         With g_Structure_病历处方
 
             Int3 = InStr(28, Str_开穴显示, "开穴:")
+            If Int3 = 0 Then Exit Function
             ' Text after "开穴:" is taken only if the marker starts at character 28 or later. Right
             ' keeps Len - Int3 - 3 characters, which skips the one character right after the
             ' colon: with the marker at 30 in a 40-character string, characters 34 to 40 are kept.
