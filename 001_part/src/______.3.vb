@@ -14,9 +14,9 @@ Partial Module 针灸处方模块
                     gCln_Cmb穴位.Remove(Right(Cmb穴位.Name, 1))
                 End If
                 For Each Item As Object In gCln_Cmb穴位
-                    ' Like treats the stored entry as a pattern, so * ? # or [ in it match more
-                    ' than exact equality.
-                    If struiText Like Item Then
+                    ' The stored entry is compared as plain text, so * ? # or [ in it match only
+                    ' themselves.
+                    If struiText = CStr(Item) Then
                         MsgBox("穴位 {  " & struiText & "  } 已出现,需要重新输入", , "穴位")
                         ' On a duplicate, the box is cleared and refocused, and the colour restore
                         ' below is skipped.
