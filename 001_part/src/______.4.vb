@@ -92,15 +92,15 @@ Partial Module 针灸处方模块
     Public Sub Cln_lbl开穴显示_清空添加()
         gCln_lbl开穴显示.Clear()
         With Frm_针灸处方
-            ' The label text is also the key, so two labels with the same text add a duplicate
-            ' key. Collection rejects that with an error.
-            If .Lbl开穴显示1.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示1.Text, .Lbl开穴显示1.Text)
-            If .Lbl开穴显示2.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示2.Text, .Lbl开穴显示2.Text)
-            If .Lbl开穴显示3.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示3.Text, .Lbl开穴显示3.Text)
-            If .Lbl开穴显示4.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示4.Text, .Lbl开穴显示4.Text)
-            If .Lbl开穴显示5.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示5.Text, .Lbl开穴显示5.Text)
-            If .Lbl开穴显示6.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示6.Text, .Lbl开穴显示6.Text)
-            If .Lbl开穴显示7.Text <> "" Then gCln_lbl开穴显示.Add(.Lbl开穴显示7.Text, .Lbl开穴显示7.Text)
+            ' The label text is also the key, so a label whose text is already in the collection
+            ' is skipped.
+            If .Lbl开穴显示1.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示1.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示1.Text, .Lbl开穴显示1.Text)
+            If .Lbl开穴显示2.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示2.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示2.Text, .Lbl开穴显示2.Text)
+            If .Lbl开穴显示3.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示3.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示3.Text, .Lbl开穴显示3.Text)
+            If .Lbl开穴显示4.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示4.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示4.Text, .Lbl开穴显示4.Text)
+            If .Lbl开穴显示5.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示5.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示5.Text, .Lbl开穴显示5.Text)
+            If .Lbl开穴显示6.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示6.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示6.Text, .Lbl开穴显示6.Text)
+            If .Lbl开穴显示7.Text <> "" AndAlso Not gCln_lbl开穴显示.Contains(.Lbl开穴显示7.Text) Then gCln_lbl开穴显示.Add(.Lbl开穴显示7.Text, .Lbl开穴显示7.Text)
         End With
     End Sub
 
@@ -174,8 +174,8 @@ Partial Module 针灸处方模块
                         Str_自定义病名 = dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")
                     End If
                     ' The 病名 value is used as a Like pattern, so *, ? and # in it act as
-                    ' wildcards. When 病名 is null, the pattern from the previous row is kept.
-                    If Trim(gstrEnter_诊断) Like Str_自定义病名 Then
+                    ' wildcards. A row whose 病名 is null matches no diagnosis.
+                    If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")) = False AndAlso Trim(gstrEnter_诊断) Like Str_自定义病名 Then
                         If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("医嘱")) = False Then
                             Str_医嘱 = dtb自定义诊断医嘱.Rows(Int200以内).Item("医嘱")
                         End If
@@ -192,7 +192,7 @@ Partial Module 针灸处方模块
 
                     ' When several rows match, the last one wins; only its advice is appended
                     ' after the loop.
-                    If Trim(Str_诊断) Like Str_自定义病名 Then
+                    If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")) = False AndAlso Trim(Str_诊断) Like Str_自定义病名 Then
                         If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("医嘱")) = False Then
                             Str_诊断医嘱 = dtb自定义诊断医嘱.Rows(Int200以内).Item("医嘱")
                         End If
@@ -221,7 +221,7 @@ Partial Module 针灸处方模块
                     If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")) = False Then
                         Str_自定义病名 = dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")
                     End If
-                    If Trim(gstrEnter_诊断) Like Str_自定义病名 Then
+                    If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")) = False AndAlso Trim(gstrEnter_诊断) Like Str_自定义病名 Then
                         If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("操作")) = False Then
                             Str_操作 = dtb自定义诊断医嘱.Rows(Int200以内).Item("操作")
                         End If
@@ -234,7 +234,7 @@ Partial Module 针灸处方模块
                             Microsoft.VisualBasic.Left(Str操作, Int操作位置 - 1) & Microsoft.VisualBasic.Right(Str操作, Int_Txt操作 - (Int操作位置 + Int_病名) + 1)
                     End If
 
-                    If Trim(Str_诊断) Like Str_自定义病名 Then
+                    If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("病名")) = False AndAlso Trim(Str_诊断) Like Str_自定义病名 Then
                         If IsDBNull(dtb自定义诊断医嘱.Rows(Int200以内).Item("操作")) = False Then
                             Str_诊断操作 = dtb自定义诊断医嘱.Rows(Int200以内).Item("操作")
                         End If
