@@ -953,8 +953,8 @@ Partial Module 针灸处方模块
                 .Top = 428 * gscreen注册Height
                 .Height = BtnHeight
                 .Width = BtnWidth
+                .Font = New System.Drawing.Font("宋体", .Font.Size * gscreen注册Height, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
             End With
-            .Font = New System.Drawing.Font("宋体", .Font.Size * gscreen注册Height, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
 
             With .Cmd添加_其他治疗
                 .Left = AddBtnLeft
