@@ -195,6 +195,22 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub 诊断与鉴别诊断_匹配的自定义行不在最后_诊断只印一次()
+        查询(m文件, "INSERT INTO 自定义疾病资料表 (病名, 诊断标准) VALUES ('头痛', '头痛自定标准'), ('腰痛', '腰痛自定标准')")
+        Module_ZhuChe.PrintShowControl_Savesetting("0", "GongNenDuanLian")
+        Dim 原病历 = g_Structure_病历处方
+        g_Structure_病历处方.中医诊断 = {"头痛"}
+        g_Structure_病历处方.西医诊断 = {""}
+        g_Paragraphs.Clear()
+        针灸处方模块.疾病知识_其他阐述打印()
+        Dim 段落 = g_Paragraphs.Cast(Of ParagraphInfo)().Select(Function(p) p.Text).ToList()
+        g_Paragraphs.Clear()
+        g_Structure_病历处方 = 原病历
+        Assert.Equal(1, 段落.Where(Function(str) str = "头痛").Count())
+        Assert.Contains(段落, Function(str) str.EndsWith("<自>头痛自定标准"))
+    End Sub
+
+    <Fact>
     Public Sub 页面设置_选病历处方完整_打印换页_再选含诊断处方_一页()
         Dim frm = 病历()
         For Each rdo In {"完整", "含诊断处方"}

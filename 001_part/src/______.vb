@@ -156,7 +156,8 @@ Error_Handle:
         Dim Object_DA As New OleDbDataAdapter
         Object_DA.SelectCommand = Object_Comm
         ' Fill adds to the module-level table that 疾病知识阐述 reads, so this must run before that
-        ' lookup. Rows from earlier calls stay in the table.
+        ' lookup. Rows from earlier calls are cleared first.
+        m_Dtb_自定义疾病资料表.Clear()
         Object_DA.Fill(m_Dtb_自定义疾病资料表)
 
         If ShowPrintControl__getsetting("str操作", "0") = 1 Then
@@ -236,7 +237,7 @@ Error_Handle:
                     If lngCount <> 0 Then
                         lngRow = 1
                         ' This loop has no Exit For, so every matching row adds its own heading.
-                        ' The fallback fires only when the last row does not match.
+                        ' The fallback fires only when no row matches.
                         For Short_参数 = 0 To lngCount - 1
                             str疾病 = dtb_临时.Rows(Short_参数)("病名")
                             If Trim(strZBZD) Like str疾病 Then
@@ -260,8 +261,8 @@ Error_Handle:
                                     g_Paragraphs.Add(New ParagraphInfo(11, Trim(strZBZD), StringAlignment.Center))
                                     If str诊断 <> "" Then g_Paragraphs.Add(New ParagraphInfo(11, str诊断, StringAlignment.Near))
                                 End If
+                                lngRow = lngRow + 1
                             End If
-                            lngRow = lngRow + 1
                         Next
                     Else
                         g_Paragraphs.Add(New ParagraphInfo(11, Trim(strZBZD), StringAlignment.Center))
@@ -302,8 +303,8 @@ Error_Handle:
                                     g_Paragraphs.Add(New ParagraphInfo(11, Trim(strXBZD), StringAlignment.Center))
                                     If str诊断 <> "" Then g_Paragraphs.Add(New ParagraphInfo(11, str诊断, StringAlignment.Near))
                                 End If
+                                lngRow = lngRow + 1
                             End If
-                            lngRow = lngRow + 1
                         Next
                     Else
                         g_Paragraphs.Add(New ParagraphInfo(11, Trim(strXBZD), StringAlignment.Center))
@@ -329,7 +330,7 @@ Error_Handle:
                 FileOpen(1, strXanChuan_FIlePath, OpenMode.Input)
                 ' Input reads a single delimited field. Only the text up to the first ASCII comma
                 ' or line break is printed.
-                Input(1, strXanChuan)
+                If Not EOF(1) Then Input(1, strXanChuan)
                 FileClose(1)
                 If strXanChuan <> "" Then
                     g_Paragraphs.Add(New ParagraphInfo(11, strXanChuan, StringAlignment.Near))
@@ -379,8 +380,8 @@ Error_Handle:
                                 If str功能锻炼 <> "" And lngRow = lngCount Then
                                     g_Paragraphs.Add(New ParagraphInfo(11, Space(4) & "▷" & Trim(str动作) & "：" & Trim(str功能锻炼), StringAlignment.Near))
                                 End If
+                                lngRow = lngRow + 1
                             End If
-                            lngRow = lngRow + 1
                         Next
                     Else
                         If str功能锻炼 <> "" Then
