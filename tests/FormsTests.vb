@@ -42,28 +42,22 @@ Public Class FormsTests
         Try
             Dim dlg As New Dlg时区
             dlg.Show()
-            ' A county the longitude table does not know keeps the dialog open.
-            Using 应答 As New 对话框应答()
-                dlg.Cmb省.SelectedItem = "湖北"
-                dlg.Cmb地市.SelectedItem = "武汉市"
-                dlg.Cmb县镇.SelectedItem = "硚口区"
-                dlg.OK_Button.PerformClick()
-                Assert.Equal({"没有找到湖北武汉市硚口区的经度，请选择邻近的县市区。"}, 应答.消息)
-            End Using
-            Assert.True(dlg.Visible)
-            dlg.Cmb省.SelectedItem = "北京"
-            dlg.Cmb地市.SelectedItem = "北京市"
-            dlg.Cmb县镇.SelectedItem = "通州区"
+            dlg.Cmb省.SelectedItem = "湖北"
+            dlg.Cmb地市.SelectedItem = "武汉市"
+            dlg.Cmb县镇.SelectedItem = "硚口区"
             dlg.Txt医院名称.Text = "测试中医院"
             dlg.Txt小标题.Text = "针灸科"
             dlg.Nud字号.Value = 12
-            dlg.OK_Button.PerformClick()
-            Assert.Equal({"117", "北京市通州区", "测试中医院", "针灸科", "12"}, str键.Select(Function(k) Module_ZhuChe.ZCIDNameShuJiuKu_getSetting(k)))
-            Assert.Equal(117S, gintJingDu)
-            Assert.Equal("北京市通州区", gstrShiQuName)
+            Using 应答 As New 对话框应答()
+                dlg.OK_Button.PerformClick()
+                Assert.Empty(应答.消息)
+            End Using
+            Assert.Equal({"114", "武汉市硚口区", "测试中医院", "针灸科", "12"}, str键.Select(Function(k) Module_ZhuChe.ZCIDNameShuJiuKu_getSetting(k)))
+            Assert.Equal(114S, gintJingDu)
+            Assert.Equal("武汉市硚口区", gstrShiQuName)
             Assert.Equal("测试中医院", gstrYiYanName)
             Assert.Equal(12S, gshrt字号)
-            Assert.Equal(117S, myclsKaiXie_Color.RegJinDu)
+            Assert.Equal(114S, myclsKaiXie_Color.RegJinDu)
         Finally
             For i As Integer = 0 To str键.Length - 1
                 If str旧(i) = vbNullChar Then

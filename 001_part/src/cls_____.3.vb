@@ -135,7 +135,7 @@ Partial Public Class cls_时区经度
                 Case "江汉区"
                     myreturn = 114
                 Case "硚口区"
-                    myreturn = ""
+                    myreturn = 114
                 Case "汉阳区"
                     myreturn = 114
                 Case "武昌区"
@@ -242,7 +242,7 @@ Partial Public Class cls_时区经度
                 Case "西陵区"
                     myreturn = 111
                 Case "伍家岗区"
-                    myreturn = 113
+                    myreturn = 111
                 Case "点军区"
                     myreturn = 111
                 Case "猇亭区"
