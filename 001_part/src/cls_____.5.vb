@@ -232,7 +232,7 @@ Partial Public Class cls_时区经度
                     ShiChuan = "105"
                 Case "威远县"
                     ShiChuan = "105"
-                ' 市中区 also appears under 乐山市. Both give 105, but they are separate entries, so
+                ' 市中区 also appears under 乐山市, where it gives 104. They are separate entries, so
                 ' each one can be changed without affecting the other.
                 Case "市中区"
                     ShiChuan = "105"
@@ -240,7 +240,7 @@ Partial Public Class cls_时区经度
         ElseIf str省 = "四川" And str地市 = "乐山市" Then
             Select Case strName
                 Case "市中区"
-                    ShiChuan = "105"
+                    ShiChuan = "104"
                 Case "峨眉山市"
                     ShiChuan = "103"
                 Case "五通桥区"
