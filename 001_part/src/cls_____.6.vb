@@ -178,7 +178,7 @@ Partial Public Class cls_时区经度
                 Case "辉县市"
                     strResult = "114"
                 Case "新乡县"
-                    strResult = "115"
+                    strResult = "114"
                 Case "获嘉县"
                     strResult = "114"
                 Case "原阳县"
