@@ -274,6 +274,9 @@ Exit_:
         Exit Sub
 Err_:
         WriteErr(Err.Description + vbCrLf + "行号：" + CStr(Err.Erl), "MDI针灸门诊病历处方系统：Mnu耳穴_Click_1")
+        Timer随手笔记复制.Enabled = False
+        ProgressBar登录.Visible = False
+        mshr_随手笔记复制 = 0
         Resume Exit_
     End Sub
     Private Sub Mnu特殊检查_Click(sender As Object, e As EventArgs) Handles Mnu特殊检查.Click
@@ -300,6 +303,9 @@ Exit_:
         Exit Sub
 Err_:
         WriteErr(Err.Description + vbCrLf + "行号：" + CStr(Err.Erl), "MDI针灸门诊病历处方系统：Mnu特殊检查_Click")
+        Timer随手笔记复制.Enabled = False
+        ProgressBar登录.Visible = False
+        mshr_随手笔记复制 = 0
         Resume Exit_
     End Sub
     Private Sub 随手笔记ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 随手笔记ToolStripMenuItem.Click
@@ -377,6 +383,9 @@ Exit_:
         Exit Sub
 Err_:
         WriteErr(Err.Description + vbCrLf + "行号：" + CStr(Err.Erl), "MDI针灸门诊病历处方系统：X图片ToolStripMenuItem_Click")
+        Timer随手笔记复制.Enabled = False
+        ProgressBar登录.Visible = False
+        mshr_随手笔记复制 = 0
         Resume Exit_
     End Sub
     Private Sub 解剖图片ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 解剖图片ToolStripMenuItem.Click
@@ -659,6 +668,9 @@ Exit_:
         Exit Sub
 Err_:
         WriteErr(Err.Description + vbCrLf + "行号：" + CStr(Err.Erl), "MDI针灸门诊病历处方系统：穴位歌ToolStripMenuItem_Click")
+        Timer随手笔记复制.Enabled = False
+        ProgressBar登录.Visible = False
+        mshr_随手笔记复制 = 0
         Resume Exit_
     End Sub
     Private Sub Frm穴位歌_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Frm穴位歌.FormClosed
@@ -695,6 +707,9 @@ Exit_:
         Exit Sub
 Err_:
         WriteErr(Err.Description + vbCrLf + "行号：" + CStr(Err.Erl), "MDI针灸门诊病历处方系统：使用手册ToolStripMenuItem_Click")
+        Timer随手笔记复制.Enabled = False
+        ProgressBar登录.Visible = False
+        mshr_随手笔记复制 = 0
         Resume Exit_
     End Sub
     Private Sub Frm使用手册_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Frm使用手册.FormClosed
