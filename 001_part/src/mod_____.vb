@@ -130,7 +130,7 @@ Partial Module 针灸处方模块
                         Else : Frm_针灸处方.Cmb中医诊断3.Text = strPara
                         End If
                     End If
-                    If intPos2 = 3 Then
+                    If intLength = 3 Then
                         Frm_针灸处方.Cmd更多_中医诊断.Visible = True
                     End If
                 Else
@@ -199,7 +199,7 @@ Partial Module 针灸处方模块
                     intPos2 = 0
                     intPos2 = InStr(1, strTemp, "|")
                     If intPos2 > 0 Then Frm_针灸处方.Cmb西医诊断3.Text = Microsoft.VisualBasic.Left(strTemp, intPos2 - 1)
-                    If intPos2 = 3 Then
+                    If intLength = 3 Then
                         Frm_针灸处方.Cmd更多_西医诊断.Visible = True
                     End If
                 Else
@@ -496,7 +496,7 @@ Partial Module 针灸处方模块
                     intPos2 = 0
                     intPos2 = InStr(1, strTemp, "|")
                     If intPos2 > 0 Then Frm_针灸处方.Cmb其他治疗4.Text = Microsoft.VisualBasic.Left(strTemp, intPos2 - 1)
-                    If intPos2 = 4 Then
+                    If intLength = 4 Then
                         Frm_针灸处方.Cmd更多_其他治疗.Visible = True
                     End If
                 Else
