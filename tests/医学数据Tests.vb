@@ -11,6 +11,12 @@ Public Class 医学数据Tests
     End Sub
 
     <Fact>
+    Public Sub 穴位操作_按穴名查针刺深度()
+        Assert.Equal("操作 直刺1～1.5寸。", 医学数据.Gstr_穴位操作("腹哀", "300"))
+        Assert.Equal("操作 直刺或斜刺0.8～1.2寸。不宜深刺,以免伤及内部重要脏器。", 医学数据.Gstr_穴位操作("膀胱俞", "300"))
+    End Sub
+
+    <Fact>
     Public Sub 医嘱参考_先版本表再通用表()
         Assert.StartsWith(Space(4) & "针灸治疗头痛，近期或远期均具有一定效果。", 医学数据.Gstr_医嘱参考("头痛", "100"))
         Assert.StartsWith(Space(4) & "1.外感头痛一般病程短", 医学数据.Gstr_医嘱参考("头痛", "300"))
