@@ -70,7 +70,7 @@ Partial Public Class Cls医学数据
                     str_Help = Space(8) & "风邪袭络：" & vbCrLf
                     str_Help = str_Help & Space(2) & "毫针刺用泻法，留针。" & vbCrLf
                     str_Help = str_Help & Space(4) & "巅顶部：百会  通天  行间  阿是穴" & vbCrLf
-                    str_Help = str_Help & Space(4) & "前头部：上星  头维  合谷  阿是穴" & vbCr
+                    str_Help = str_Help & Space(4) & "前头部：上星  头维  合谷  阿是穴" & vbCrLf
                     str_Help = str_Help & Space(4) & "侧头部：率谷 太阳  侠溪  阿是穴" & vbCrLf
                     str_Help = str_Help & Space(4) & "后头部：后顶  天柱  昆仑  阿是穴" & vbCrLf
 
@@ -85,7 +85,7 @@ Partial Public Class Cls医学数据
                     str_Help = str_Help & Space(8) & "血瘀阻络：" & vbCrLf
                     str_Help = str_Help & Space(2) & "毫针刺用泻法，留针，或点刺出血。" & vbCrLf
                     str_Help = str_Help & Space(2) & "外伤血瘀阻络，选取上星、头维、率谷、太阳、后顶等穴采用点刺出血。"
-                Case "三又神经痛"
+                Case "三叉神经痛", "三又神经痛"
                     str_Help = Space(2) & "毫针刺用泻法，持续捻针，留针。" & vbCrLf
                     str_Help = str_Help & Space(4) & "第一支：攒竹 阳白 鱼腰" & vbCrLf
                     str_Help = str_Help & Space(4) & "第二支：四白 巨髎  颧髎" & vbCrLf
@@ -147,13 +147,13 @@ Partial Public Class Cls医学数据
                     str_Help = str_Help & Space(4) & "期门  支沟  阳陵泉  足三里  太冲" & vbCrLf
                     str_Help = str_Help & Space(6) & "虚证：" & vbCrLf
                     str_Help = str_Help & Space(4) & "毫针刺用补法，或平补平泻法。" & vbCrLf
-                    str_Help = str_Help & Space(4) & "肝俞  肾俞  期门  行间  足三里  三阴交" & vbCr & Space(6) & "皮肤针" & vbCrLf
+                    str_Help = str_Help & Space(4) & "肝俞  肾俞  期门  行间  足三里  三阴交" & vbCrLf & Space(6) & "皮肤针" & vbCrLf
                     str_Help = str_Help & Space(2) & "用皮肤针叩胸胁痛部，加拔火罐。本法适用于劳伤胁痛，有止痛化瘀作用。"
                 Case "痿证"
                     str_Help = Space(2) & "属于肺热及湿热者，单针不灸，用泻法，或兼用皮肤针叩刺；肝肾阴亏者，针用补法。" & vbCrLf
                     str_Help = str_Help & Space(4) & " 上肢：肩髃  曲池  合谷  阳溪" & vbCrLf
-                    str_Help = str_Help & Space(4) & "下肢：髀关  梁丘  足三里  解溪" & vbCr & Space(2) & "随证配穴  肺热：尺泽  肺俞  大椎；湿热：阴陵泉 脾俞；肝肾亏损：肝俞 肾俞 悬钟  阳陵泉"
-                Case "痫证 "
+                    str_Help = str_Help & Space(4) & "下肢：髀关  梁丘  足三里  解溪" & vbCrLf & Space(2) & "随证配穴  肺热：尺泽  肺俞  大椎；湿热：阴陵泉 脾俞；肝肾亏损：肝俞 肾俞 悬钟  阳陵泉"
+                Case "痫证", "痫证 "
                     str_Help = Space(4) & "发作时：百会  人中  后溪  涌泉；间歇期：鸠尾  大椎  腰奇  间使  丰隆"
                 Case "癫狂"
                     str_Help = Space(8) & "癫证：" & vbCrLf
@@ -335,7 +335,7 @@ Partial Public Class Cls医学数据
                     str_Help = Space(2) & "湿热，针用泻法，不灸；寒湿，针用平补平泻法，多灸。" & vbCrLf
                     str_Help = str_Help & Space(4) & "带脉  白环俞  气海  三阴交" & vbCrLf
                     str_Help = str_Help & Space(4) & "随证配穴  湿热：行间  阴陵泉；寒湿：关元  足三里"
-                Case "胎位不正 "
+                Case "胎位不正", "胎位不正 "
                     str_Help = Space(6) & "选穴  至阴" & vbCrLf
                     str_Help = str_Help & Space(4) & "方法  操作时须解松腰带，坐在靠背椅上或仰卧床上，以艾条灸两侧至阴穴15～20分钟。每天1～2次，至胎位转正后为止。据报道，成功率达80%以上，经产妇较初产妇效果更好，以妊娠七个月者成功率最高，八个月以上者次之，也有采用针刺或电针者，但多数用灸法。"
                 Case "滞产"
