@@ -8,6 +8,7 @@ Public Class 医学数据Tests
         Assert.Equal("半身不遂|闭证|脱证|", 医学数据.Gstr_诊断辩证("中风", "100"))
         Assert.Equal("", 医学数据.Gstr_诊断辩证("中风", "200"))
         Assert.Equal("", 医学数据.Gstr_诊断辩证("无此病", "100"))
+        Assert.NotEqual("", 医学数据.Gstr_诊断辩证("三叉神经痛", "100"))
     End Sub
 
     <Fact>
