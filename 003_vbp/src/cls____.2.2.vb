@@ -77,7 +77,7 @@ Public Module cls错误处理
             Else
                 ' The file exists. If it is read-only, or the current directory matches those
                 ' checks, the entry goes to the Documents folder instead.
-                If Dir(strPath, FileAttribute.ReadOnly) <> "" Or Dir(CurDir(), FileAttribute.ReadOnly) <> "" Or Dir(CurDir(), FileAttribute.Hidden) <> "" Then
+                If (GetAttr(strPath) And FileAttribute.ReadOnly) <> 0 Or Dir(CurDir(), FileAttribute.ReadOnly) <> "" Or Dir(CurDir(), FileAttribute.Hidden) <> "" Then
                     If Not My.Computer.FileSystem.DirectoryExists(myDoc & "\针灸系统") Then
                         My.Computer.FileSystem.CreateDirectory(myDoc & "\针灸系统")
                     End If
@@ -124,6 +124,7 @@ ExitFunction:
         Exit Function
 errHandle:
         ' Failures while logging are only shown, never logged, so WriteErr does not call itself.
+        FileClose(1)
         MsgBox(Err.Description, 0, "WriteErr")
         Resume ExitFunction
     End Function
