@@ -17,7 +17,7 @@ Partial Public Class Cls医学数据
             strReturn = "密波,疏波,疏密波,断续波,锯齿波"
         Case "拔罐"
             strReturn = "留罐,走罐,闪罐,留针拔罐,刺血拔罐,药罐"
-        Case "针用补法", "泻法"
+        Case "针用补法", "补法", "泻法"
             strReturn = "捻转补泻,提插补泻,徐疾补泻,迎随补泻,呼吸补泻,开阖补泻"
         Case Else
         End Select
