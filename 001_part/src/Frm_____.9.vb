@@ -590,7 +590,7 @@ Error_Handler:
         Resume Exit_Handler
     End Sub
 
-    Private Sub Cmd_关闭窗体_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_设置.MouseMove
+    Private Sub Cmd_设置_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_设置.MouseMove
         On Error GoTo Error_Handler
         ChuFangJianStatusBar.Items(0).Text = "页面设置：选择打印页面的内容。"
         bn_StatusBar = True
@@ -599,7 +599,7 @@ Exit_Handler:
 
 Error_Handler:
         Dim str As String = Err.Description & vbCrLf & "行号：" & Err.Erl
-        WriteErr(str, "针灸处方窗体：Cmd_关闭窗体_MouseMove")
+        WriteErr(str, "针灸处方窗体：Cmd_设置_MouseMove")
         Resume Exit_Handler
     End Sub
 
