@@ -210,8 +210,7 @@ Error_Handle:
         Dim Int_FirstIndex As Int16
         Dim Int_Find_FromIndex As Int16
         Dim Str_GeneralValue As String = ""
-        Dim Int_SelLen As Int16 = 0,
-            Str_Wordlen As String = ""
+        Dim Str_Wordlen As String = ""
         Dim Str_Find约定次数 As String = ""
         Dim cnaBase As New OleDb.OleDbConnection(con_string)
         Dim cmdBase As New OleDb.OleDbCommand
@@ -226,7 +225,6 @@ Error_Handle:
         Dim n As Int16
         Dim Str_病名 As String = ""
         Str_GeneralValue = Frm_针灸处方.Txt操作.Text
-        Int_SelLen = Len(Str_GeneralValue)
         ' Must run before the loop, which enumerates gCln_Cmb中医诊断.
         Cln_Cmb中医诊断_清空添加()
         For Each Obj中医诊断 As Object In gCln_Cmb中医诊断 '如果有中医诊断则加载 其他治疗
