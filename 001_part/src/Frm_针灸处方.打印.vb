@@ -78,7 +78,7 @@ Err_Handler:
 
     ''' <summary>
     ''' The diagnosis-reference printout: m_诊断参考ParagraphsToPrint, then the western-diagnosis pictures.
-    ''' Its EndPrint (Frm_____.11.vb) resets the page count and the lists.
+    ''' Its EndPrint (Frm_针灸处方.诊断参考打印.vb) resets the page count and the lists.
     ''' </summary>
     Private Sub Prdt_诊断参考打印_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles Prdt_诊断参考打印.PrintPage
         On Error GoTo Err_Handler

@@ -1,6 +1,6 @@
 ' Stand-in for the COM object Scripting.FileSystemObject (scrrun.dll on Windows), compiled into part 001 so that
 ' CreateObject("Scripting.FileSystemObject") finds it. Only what the program calls: CopyFolder (the 随手笔记 folder,
-' frmMDI___.vb) and CopyFile (the database backup on close). Paths come in Windows form; "\" is read as the
+' MDI_针灸.vb) and CopyFile (the database backup on close). Paths come in Windows form; "\" is read as the
 ' folder separator. A destination ending in "\" is a folder to copy into, as with the COM object.
 <Runtime.InteropServices.ProgId("Scripting.FileSystemObject")>
 Public Class FileSystemObject

@@ -1,5 +1,5 @@
 ' My.Resources of 针灸系统 (manifest resource 针灸系统.Resources, from Resources.resx).
-' 著作权 is the background of Frm著作权 (Frm___.2.Designer.vb); its picture is a blank placeholder.
+' 著作权 is the background of Frm著作权 (Frm著作权.Designer.vb); its picture is a blank placeholder.
 Namespace My.Resources
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
