@@ -1,4 +1,4 @@
-' The program's start in a program folder laid out from what 001 ships (its files land in the test output), and the
+' The program's start in a program folder laid out from what 针灸系统 ships (its files land in the test output), and the
 ' jobs of its menus clicked as a user would: help windows, 解剖图片, 宣传文本, 随手笔记, 医学版本, the database backup and
 ' the feedback mail on close. My Documents\针灸系统 is set aside for each test and put back after it; so are the
 ' settings touched.

@@ -1,4 +1,4 @@
-' 003's herb list and herb actions, and the herbal prescription window's job.
+' vbp医学数据's herb list and herb actions, and the herbal prescription window's job.
 Imports 针灸系统
 Imports 针灸系统.Module_Const
 

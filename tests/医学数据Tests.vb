@@ -1,4 +1,4 @@
-' 003's built-in medical text, as the prescription windows look it up.
+' vbp医学数据's built-in medical text, as the prescription windows look it up.
 Public Class 医学数据Tests
     Private ReadOnly 医学数据 As New vbp医学数据.Cls医学数据
 

@@ -1,4 +1,4 @@
-' 002's open-point timing through its public calls.
+' vbpDalleRix's open-point timing through its public calls.
 Public Class 开穴Tests
 
     Private Shared Function 新开穴(ByVal sht经度 As Short, ByVal dtm真太阳 As Date) As vbpDalleRix.ClsJiShuan_KaiXie_Color

@@ -1,4 +1,4 @@
-' The database jobs of part 001 through the Jet stand-in, the schema and the typed DataSet.
+' The database jobs of 针灸系统 through the Jet stand-in, the schema and the typed DataSet.
 Public Class 数据库Tests
     Private ReadOnly m库 As String = 新数据库()
 

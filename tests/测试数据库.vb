@@ -1,4 +1,4 @@
-' Test helper: a fresh, empty database made from 001's schema script in a folder of its own, which is
+' Test helper: a fresh, empty database made from 针灸系统's schema script in a folder of its own, which is
 ' also |DataDirectory|, with con_string pointed at it.
 Public Module 测试数据库
     ''' <summary>The folder of the test assembly and of what the build copies beside it.</summary>

@@ -1,7 +1,7 @@
 ' Stand-in for the Jet OLE DB provider (System.Data.OleDb with Microsoft.Jet.OLEDB.4.0), which Mono
-' does not implement and which needs a Windows DLL. Compiled into part 001, it reads the Jet connection
+' does not implement and which needs a Windows DLL. Compiled into 针灸系统, it reads the Jet connection
 ' string the program builds and hands the SQL on to SQLite through Mono.Data.Sqlite: the database file
-' named by Data Source is an SQLite file made from 001_part/src/中医适宜技术数据库.sql.
+' named by Data Source is an SQLite file made from 针灸系统/中医适宜技术数据库.sql.
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection

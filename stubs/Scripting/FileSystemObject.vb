@@ -1,4 +1,4 @@
-' Stand-in for the COM object Scripting.FileSystemObject (scrrun.dll on Windows), compiled into part 001 so that
+' Stand-in for the COM object Scripting.FileSystemObject (scrrun.dll on Windows), compiled into 针灸系统 so that
 ' CreateObject("Scripting.FileSystemObject") finds it. Only what the program calls: CopyFolder (the 随手笔记 folder,
 ' MDI_针灸.vb) and CopyFile (the database backup on close). Paths come in Windows form; "\" is read as the
 ' folder separator. A destination ending in "\" is a folder to copy into, as with the COM object.

@@ -1,4 +1,4 @@
-' Stand-in for the COM object Shell.Application (the Windows shell), compiled into part 001 so that
+' Stand-in for the COM object Shell.Application (the Windows shell), compiled into 针灸系统 so that
 ' CreateObject("shell.application") finds it. Only what the program calls: ShellExecute, which opens the
 ' 随手笔记 folder (MDI_针灸.vb). The file or folder, relative to vDir when not rooted, is handed to the
 ' desktop's opener, xdg-open; the verb, arguments and window style are the Windows shell's own and are not used.

@@ -1,5 +1,5 @@
 #!/usr/bin/python3
-# Stand-in for the mail server Frm邮件 (001_part/src/Frm邮件.vb) sends feedback to through SmtpClient, on the
+# Stand-in for the mail server Frm邮件 (针灸系统/Frm邮件.vb) sends feedback to through SmtpClient, on the
 # host the code names and SMTP's port 25. A line in /etc/hosts points that host at 127.0.0.1, where this listens
 # (Debian's python3-aiosmtpd). Each message received is kept as a text file (subject, then the decoded body) in the
 # folder given as the first argument, /tmp/邮件 by default. Run as root for port 25:
