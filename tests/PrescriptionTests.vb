@@ -137,6 +137,29 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
+    Public Sub 开穴_六行即可更多_天数接着最后一行_天数非数字提示并清空开穴显示()
+        Dim frm = 打开窗体()
+        费用表()
+        Using dlg As New 对话框应答()
+            For Each txt In {frm.Txt时1, frm.Txt时2, frm.Txt时3, frm.Txt时4, frm.Txt时5, frm.Txt时6}
+                输入(txt, "10")
+            Next
+            输入(frm.Txt姓名, "")
+            Assert.True(frm.Cmd更多_开穴.Visible)
+            单击(frm.Cmd更多_开穴)
+            Assert.Equal("7", frm.Txt天1.Text)
+            Assert.False(frm.Txt天2.Visible)
+            Assert.Equal(6, frm.Listbox_开穴.Items.Count)
+            Assert.Empty(dlg.消息)
+            输入(frm.Txt时1, "10")
+            输入(frm.Txt天1, "x")
+            输入(frm.Txt姓名, "")
+            Assert.Equal({"天数只能输入1—32767之间数字。"}, dlg.消息)
+            Assert.Equal("", frm.Lbl开穴显示1.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub 新建病历_按钮与菜单清空窗体和更多集合()
         Dim frm = 打开窗体()
         费用表()

@@ -155,6 +155,10 @@ Public Class PrintTests
     <Fact>
     Public Sub 打印_从预览打印到默认打印机_PDF含病历处方与开穴()
         Dim frm = 病历()
+        ' A point listed twice, and a 宣传文本 saved with quotes inside.
+        frm.Cmb穴位3.Text = "合谷"
+        IO.File.WriteAllText(IO.Path.Combine(m目录, "宣传文本.Txt"), """针灸科 """"每日""""开诊""" & vbCrLf)
+        Module_ZhuChe.PrintShowControl_Savesetting("1", "XanChuan")
         Dim bln已打印 As Boolean = False
         Dim str开穴 As String = ""
         Dim str As String = 打印PDF(Sub()
@@ -171,7 +175,7 @@ Public Class PrintTests
                                   End Sub)
         ' Lines may wrap anywhere.
         str = Text.RegularExpressions.Regex.Replace(str, "\s", "")
-        For Each s In {"测试中医院", "姓名:张三", "年龄:45岁", "头痛-肝阳上亢", "偏头痛", "合谷(泻法)", "太冲", "留针(置)时间：30分钟", "米字操", "开穴：", str开穴, "第1页"}
+        For Each s In {"测试中医院", "姓名:张三", "年龄:45岁", "头痛-肝阳上亢", "偏头痛", "合谷(泻法)", "太冲", "留针(置)时间：30分钟", "米字操", "开穴：", str开穴, "第1页", "针灸科""每日""开诊"}
             Assert.Contains(s.Replace(" ", ""), str)
         Next
         ' Printing from the preview saves the record.

@@ -86,10 +86,15 @@ Public Class ResourcesTests
 
     <Fact>
     Public Sub 资源_程序启动显示处方窗体()
+        ' No database folder set, and a spare copy beside the program, for a database that fails to open.
+        设置(注册, "mdb_位置", Nothing)
+        IO.File.Copy(IO.Path.Combine(m目录, "中医适宜技术数据库.mdb"), IO.Path.Combine(m目录, "中医适宜技术数据库 - 副本.mdb"))
         Dim mdi = 启动()
         ' icoMDI.ico lets MDI_针灸_Load go on to show the prescription window.
         Assert.Equal(16, mdi.Icon.Width)
         Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is 针灸系统.Frm_针灸处方)
+        ' The default database opened, so it stays in use.
+        Assert.Equal("|DataDirectory|\中医适宜技术数据库.mdb", 针灸系统.g_数据库检测后路径)
     End Sub
 
     <Fact>
@@ -215,6 +220,16 @@ Public Class ResourcesTests
         Assert.Equal("宣传文本", str原文)
         Assert.Contains("保存成功！", m应答.消息)
         Assert.Equal("""针灸科 每日开诊""" & vbCrLf, IO.File.ReadAllText(IO.Path.Combine(m目录, "宣传文本.Txt")))
+        ' Quotes inside the text come back whole.
+        Using frm As New 针灸系统.Frm_宣传文本
+            frm.Show()
+            frm.Txt宣传.Text = "针灸科 ""每日""开诊"
+            frm.But保存.PerformClick()
+        End Using
+        Using frm As New 针灸系统.Frm_宣传文本
+            frm.Show()
+            Assert.Equal("针灸科 ""每日""开诊", frm.Txt宣传.Text)
+        End Using
     End Sub
 
     <Fact>

@@ -43,12 +43,11 @@ Public Class Frm_宣传文本
 
         End If
         If My.Computer.FileSystem.FileExists(strBring) Then
-            ' File number 1 must not be open elsewhere while this runs.
-            FileOpen(1, strBring, OpenMode.Input)
-            ' WriteLine in the save handler stores the text as one quoted field, and Input reads
-            ' that field back without the quotes; only this first field is loaded.
-            Input(1, strUsr)
-            FileClose(1)
+            ' WriteLine in the save handler stores the text as one quoted field, doubling each quote
+            ' inside it. The whole file is read back without the outer quotes, as Input would stop at
+            ' the first inner quote.
+            strUsr = My.Computer.FileSystem.ReadAllText(strBring)
+            strUsr = Replace(Mid(strUsr, 2, InStrRev(strUsr, """") - 2), """""", """")
         End If
         Txt宣传.Text = strUsr
 

@@ -199,9 +199,8 @@ Partial Public Class Frm_针灸处方
             End If
             g_Paragraphs.Add(New ParagraphInfo(14, "诊断：" & Trim(strAppend), StringAlignment.Near))
         End If
-        ' Each point name is added to g_cln人体模特穴位_all as its own key, so the same point listed
-        ' twice in 穴位 makes Collection.Add raise a duplicate-key error; the handler then logs
-        ' it and the rest of the printout is not built.
+        ' Each point name is added to g_cln人体模特穴位_all once, as its own key, even when 穴位 lists
+        ' it twice.
         g_cln人体模特穴位_all.Clear()
 
         If ShowPrintControl__getsetting("BinLiChuFang_完整", "0") = 1 Then
@@ -214,7 +213,7 @@ Partial Public Class Frm_针灸处方
                     Else
                         strAppend = strAppend & Space(2) & g_Structure_病历处方.穴位(int穴位行号1)
                     End If
-                    g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号1), g_Structure_病历处方.穴位(int穴位行号1))
+                    If Not g_cln人体模特穴位_all.Contains(g_Structure_病历处方.穴位(int穴位行号1)) Then g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号1), g_Structure_病历处方.穴位(int穴位行号1))
                 End If
 
             Next
@@ -229,7 +228,7 @@ Partial Public Class Frm_针灸处方
                         Else
                             strAppend = strAppend & Space(2) & g_Structure_病历处方.穴位(int穴位行号2)
                         End If
-                        g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号2), g_Structure_病历处方.穴位(int穴位行号2))
+                        If Not g_cln人体模特穴位_all.Contains(g_Structure_病历处方.穴位(int穴位行号2)) Then g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号2), g_Structure_病历处方.穴位(int穴位行号2))
                     End If
 
                 Next
@@ -251,7 +250,7 @@ Partial Public Class Frm_针灸处方
                             Else
                                 strAppend = strAppend & Space(2) & g_Structure_病历处方.穴位(int穴位行号2)
                             End If
-                            g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号2), g_Structure_病历处方.穴位(int穴位行号2))
+                            If Not g_cln人体模特穴位_all.Contains(g_Structure_病历处方.穴位(int穴位行号2)) Then g_cln人体模特穴位_all.Add(g_Structure_病历处方.穴位(int穴位行号2), g_Structure_病历处方.穴位(int穴位行号2))
                         End If
                     Next
                     If Trim(strAppend) <> "" Then
@@ -511,10 +510,12 @@ Partial Public Class Frm_针灸处方
 exitsub:
         Exit Sub
 
-' The handler only logs the error and does not set e.Cancel, so printing continues with whatever
-' paragraphs were added before the failure.
+' The job is cancelled, so a half-built prescription is not printed. The reset EndPrint does runs
+' here too, as Mono raises no EndPrint for a job cancelled in BeginPrint.
 Err_Handler:
         公用模块.WriteErr(Err.Description & vbNewLine & "行号：" & Err.Erl, "针灸处方窗体：Prt_打印输出_BeginPrint")
+        e.Cancel = True
+        Prt_打印输出_EndPrint(sender, e)
         Resume exitsub
 
     End Sub

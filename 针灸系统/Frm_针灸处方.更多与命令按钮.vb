@@ -702,10 +702,9 @@ ErrHwnd:
             Listbox_开穴.Items.Add(str开穴显示)
         End If
 
-        ' Day numbering continues from row 7, whichever rows were filled. For example, Txt天7 "7"
-        ' makes Txt天1 "8". Txt天7 must hold a number. Otherwise the conversion fails and the
-        ' handler jumps to ErrHwnd after the list is filled but before any field is cleared.
-        Me.Txt天1.Text = Me.Txt天7.Text + 1
+        ' Day numbering continues from the last row moved. For example, Txt天7 "7" makes Txt天1 "8",
+        ' and with row 7 empty Txt天6 "6" makes it "7".
+        Me.Txt天1.Text = gCln_开穴天_更多(gCln_开穴天_更多.Count) + 1
 
         Me.Txt天2.Text = ""
         Me.Txt天3.Text = ""

@@ -408,7 +408,7 @@ ALine:
             Dim frmcn As New OleDb.OleDbConnection(con_string)
             frmcn.Open()
             frmcn.Close()
-            If Dir(str设置数常态Mdb_p & "\中医适宜技术数据库.mdb", FileAttribute.Normal) = "" Then
+            If Dir(str设置数常态Mdb_p & "\中医适宜技术数据库.mdb", FileAttribute.Normal) = "" And Dir(str设置数常态Mdb_p & "\中医适宜技术数据库.mdb", FileAttribute.Hidden) <> "" Then
                 SetAttr(str设置数常态Mdb_p & "\中医适宜技术数据库.mdb", vbHidden)
             End If
         Catch When shrErr = 0

@@ -354,9 +354,10 @@ Err_Handler:
             MsgBox("只能输入0—23之间数字。", MsgBoxStyle.OkOnly, "开穴时间！")
             Txt时.Text = ""
             Txt时.Focus()
+        ElseIf Val(Txt天) < 1 Or Val(Txt天) > Short.MaxValue Or IsNumeric(Txt天) = False Then
+            MsgBox("天数只能输入1—32767之间数字。", MsgBoxStyle.OkOnly, "开穴时间！")
+            Lbl开穴显示.Text = ""
         Else
-            ' Both CShort calls here depend on the text being numeric, and only str_Time has been
-            ' checked above.
             Lbl开穴显示.Text = "即：" & Lbl_疗程_按时开穴(CShort(Txt天), CShort(str_Time))
         End If
         ' The reference text box is hidden on every exit, whether or not the input was valid.

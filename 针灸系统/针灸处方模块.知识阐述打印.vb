@@ -325,13 +325,10 @@ Error_Handle:
             ' folder.
             Dim strXanChuan_FIlePath As String = CurDir() & "\宣传文本.Txt"
             If My.Computer.FileSystem.FileExists(strXanChuan_FIlePath) Then
-                ' File number 1 is fixed. It fails into the error handler if #1 is already open
-                ' elsewhere.
-                FileOpen(1, strXanChuan_FIlePath, OpenMode.Input)
-                ' Input reads a single delimited field. Only the text up to the first ASCII comma
-                ' or line break is printed.
-                If Not EOF(1) Then Input(1, strXanChuan)
-                FileClose(1)
+                ' The text is read as Frm_宣传文本 reads it: the quoted field that its save wrote,
+                ' with the inner quotes undoubled.
+                strXanChuan = My.Computer.FileSystem.ReadAllText(strXanChuan_FIlePath)
+                If strXanChuan <> "" Then strXanChuan = Replace(Mid(strXanChuan, 2, InStrRev(strXanChuan, """") - 2), """""", """")
                 If strXanChuan <> "" Then
                     g_Paragraphs.Add(New ParagraphInfo(11, strXanChuan, StringAlignment.Near))
                 End If
